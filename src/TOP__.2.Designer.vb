@@ -1,0 +1,51 @@
+Partial Class TOP画面
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents Chart入力波 As DataVisualization.Charting.Chart
+    Friend WithEvents BT入力波選択 As Button
+    Friend WithEvents CB入力層 As ComboBox
+    Friend WithEvents Label入力層No As Label
+    Friend WithEvents Label解析手法 As Label
+    Friend WithEvents CB解析手法 As ComboBox
+    Friend WithEvents BT増幅倍率 As Button
+    Friend WithEvents BTフーリエスペクトル As Button
+    Friend WithEvents BT時刻歴 As Button
+    Friend WithEvents BT応答スペクトル As Button
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents Chart応答加速度 As DataVisualization.Charting.Chart
+    Friend WithEvents Chart応答速度 As DataVisualization.Charting.Chart
+    Friend WithEvents Chart応答せん断応力 As DataVisualization.Charting.Chart
+    Friend WithEvents Chart応答変位 As DataVisualization.Charting.Chart
+    Friend WithEvents Chart応答せん断ひずみ As DataVisualization.Charting.Chart
+    Friend WithEvents BT一次元地盤応答解析 As Button
+    Friend WithEvents BT報告書作成 As Button
+    Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents TSMI_数値データ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TSMI_Y軸範囲自動 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSMI_X軸範囲自動 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSMI_グラフの設定 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label加速度MAX As Label
+    Friend WithEvents Labelデータ間隔 As Label
+    Friend WithEvents Label継続時間 As Label
+    Friend WithEvents Label単位2 As Label
+    Friend WithEvents Label単位1 As Label
+    Friend WithEvents Label終了時刻 As Label
+    Friend WithEvents Label開始時刻 As Label
+    Friend WithEvents RangeSlider1 As RangeSlider
+    Friend WithEvents BT周波数範囲 As Button
+    Friend WithEvents GroupBox解析考慮範囲 As GroupBox
+    Friend WithEvents NUD終了時刻 As NumericUpDown
+    Friend WithEvents NUD開始時刻 As NumericUpDown
+    Friend WithEvents TSMI解析出力設定 As ToolStripMenuItem
+    Friend WithEvents BT解析方法設定 As Button
+    Friend WithEvents 地盤データ入力ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 入力波選択ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 解析周波数範囲ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents グラフの設定ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Y軸範囲自動ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents X軸範囲自動ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 入力波グラフToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 解析結果速度グラフToolStripMenuItem As ToolStripMenuItem
+End Class

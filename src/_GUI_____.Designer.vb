@@ -1,0 +1,53 @@
+Partial Class 地盤入力
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripStatusLabel1 As ToolStripStatusLabel
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents 戻るボタン As Button
+    Friend WithEvents GroupBoxVs As GroupBox
+    Friend WithEvents RB_Vs_水道指針 As RadioButton
+    Friend WithEvents RB_Vs_道示 As RadioButton
+    Friend WithEvents RB_Vs_直接入力 As RadioButton
+    Friend WithEvents GroupBoxGmax As GroupBox
+    Friend WithEvents RB_Gmax_Vs推定 As RadioButton
+    Friend WithEvents RB_Gmax_直接入力 As RadioButton
+    Friend WithEvents LabelTip As Label
+    Friend WithEvents RTB説明 As RichTextBox
+    Friend WithEvents BT_ソート As Button
+    Friend WithEvents TSM_Item_行を削除 As ToolStripMenuItem
+    Friend WithEvents TSM_Item_行を挿入 As ToolStripMenuItem
+    Friend WithEvents SplitContainer1 As SplitContainer
+    Friend WithEvents RB_Vs_今井式 As RadioButton
+    Friend WithEvents TSM_Item_コピー As ToolStripMenuItem
+    Friend WithEvents TSM_Item_貼り付け As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents TSM_Item_切り取り As ToolStripMenuItem
+    Friend WithEvents TSM_Item_削除 As ToolStripMenuItem
+    Friend WithEvents 層No As DataGridViewTextBoxColumn
+    Friend WithEvents 深度 As DataGridViewTextBoxColumn
+    Friend WithEvents 層厚 As DataGridViewTextBoxColumn
+    Friend WithEvents 水位層 As DataGridViewCheckBoxColumn
+    Friend WithEvents 単重 As DataGridViewTextBoxColumn
+    Friend WithEvents N値 As DataGridViewTextBoxColumn
+    Friend WithEvents c As DataGridViewTextBoxColumn
+    Friend WithEvents φ As DataGridViewTextBoxColumn
+    Friend WithEvents 土質 As DataGridViewComboBoxColumn
+    Friend WithEvents Vs As DataGridViewTextBoxColumn
+    Friend WithEvents Gmax As DataGridViewTextBoxColumn
+    Friend WithEvents Gmax拘束圧考慮 As DataGridViewTextBoxColumn
+    Friend WithEvents モデル As DataGridViewComboBoxColumn
+    Friend WithEvents モデルID As DataGridViewTextBoxColumn
+    Friend WithEvents モデル設定 As DataGridViewButtonColumn
+    Friend WithEvents hmin As DataGridViewTextBoxColumn
+    Friend WithEvents 地震波入力層 As DataGridViewCheckBoxColumn
+    Friend WithEvents σv As DataGridViewTextBoxColumn
+    Friend WithEvents α As DataGridViewTextBoxColumn
+    Friend WithEvents hxω As DataGridViewTextBoxColumn
+    Friend WithEvents h_ω As DataGridViewTextBoxColumn
+    Friend WithEvents 拘束圧 As DataGridViewTextBoxColumn
+    Friend WithEvents 拘束圧べき As DataGridViewTextBoxColumn
+    Friend WithEvents 表指定リニア数 As DataGridViewTextBoxColumn
+    Friend WithEvents 散乱減衰Type As DataGridViewTextBoxColumn
+    Friend WithEvents f依存べき As DataGridViewTextBoxColumn
+    Friend WithEvents 材料ID As DataGridViewTextBoxColumn
+End Class

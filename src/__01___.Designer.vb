@@ -1,0 +1,53 @@
+Partial Class 出力01時刻歴
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridView1 As DataGridView
+    Friend WithEvents StatusStrip1 As StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As ToolStripStatusLabel
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents TSM_Item_切り取り As ToolStripMenuItem
+    Friend WithEvents TSM_Item_コピー As ToolStripMenuItem
+    Friend WithEvents TSM_Item_貼り付け As ToolStripMenuItem
+    Friend WithEvents TSM_Item_削除 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents TSM_Item_選択範囲全てをON As ToolStripMenuItem
+    Friend WithEvents TSM_Item_選択範囲全てをOFF As ToolStripMenuItem
+    Friend WithEvents TabControl1 As TabControl
+    Friend WithEvents TabPage1 As TabPage
+    Friend WithEvents TabPage2 As TabPage
+    Friend WithEvents BT解析 As Button
+    Friend WithEvents 戻るボタン As Button
+    Friend WithEvents 更新ボタン As Button
+    Friend WithEvents CB_Uavd_表示層1 As ComboBox
+    Friend WithEvents Chart時刻歴Uv As DataVisualization.Charting.Chart
+    Friend WithEvents Chart時刻歴Ua As DataVisualization.Charting.Chart
+    Friend WithEvents CB_Uavd_表示層3 As ComboBox
+    Friend WithEvents CB_Uavd_表示層2 As ComboBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents SplitContainer1 As SplitContainer
+    Friend WithEvents SplitContainer2 As SplitContainer
+    Friend WithEvents SplitContainer3 As SplitContainer
+    Friend WithEvents SplitContainerUa As SplitContainer
+    Friend WithEvents SplitContainerUv As SplitContainer
+    Friend WithEvents SplitContainerUd As SplitContainer
+    Friend WithEvents SplitContainer7 As SplitContainer
+    Friend WithEvents CB_γτ_表示層3 As ComboBox
+    Friend WithEvents CB_γτ_表示層2 As ComboBox
+    Friend WithEvents CB_γτ_表示層1 As ComboBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents SplitContainer8 As SplitContainer
+    Friend WithEvents SplitContainerγ As SplitContainer
+    Friend WithEvents Chart時刻歴γ As DataVisualization.Charting.Chart
+    Friend WithEvents SplitContainer9 As SplitContainer
+    Friend WithEvents SplitContainerτ As SplitContainer
+    Friend WithEvents Chart時刻歴τ As DataVisualization.Charting.Chart
+    Friend WithEvents ContextMenuStrip2 As ContextMenuStrip
+    Friend WithEvents TSMI_Y軸範囲自動 As ToolStripMenuItem
+    Friend WithEvents TSMI_X軸範囲自動 As ToolStripMenuItem
+    Friend WithEvents TSMI_グラフの設定 As ToolStripMenuItem
+    Friend WithEvents TSMI_数値データ As ToolStripMenuItem
+End Class

@@ -1,0 +1,53 @@
+Partial Class 出力02スペクトル
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents StatusStrip1 As StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As ToolStripStatusLabel
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents TSM_Item_切り取り As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSM_Item_コピー As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSM_Item_貼り付け As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSM_Item_削除 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TSM_Item_選択範囲全てをON As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSM_Item_選択範囲全てをOFF As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents BT解析 As System.Windows.Forms.Button
+    Friend WithEvents 戻るボタン As System.Windows.Forms.Button
+    Friend WithEvents 更新ボタン As System.Windows.Forms.Button
+    Friend WithEvents CB_Uavd_表示層1 As System.Windows.Forms.ComboBox
+    Friend WithEvents ChartスペクトルUd As DataVisualization.Charting.Chart
+    Friend WithEvents ChartスペクトルUv As DataVisualization.Charting.Chart
+    Friend WithEvents ChartスペクトルUa As DataVisualization.Charting.Chart
+    Friend WithEvents CB_Uavd_表示層3 As System.Windows.Forms.ComboBox
+    Friend WithEvents CB_Uavd_表示層2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainer3 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainerUa As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainerUv As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainerUd As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainer7 As System.Windows.Forms.SplitContainer
+    Friend WithEvents CB_γτ_表示層3 As System.Windows.Forms.ComboBox
+    Friend WithEvents CB_γτ_表示層2 As System.Windows.Forms.ComboBox
+    Friend WithEvents CB_γτ_表示層1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents SplitContainer8 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainerγ As System.Windows.Forms.SplitContainer
+    Friend WithEvents Chartスペクトルγ As DataVisualization.Charting.Chart
+    Friend WithEvents SplitContainer9 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainerτ As System.Windows.Forms.SplitContainer
+    Friend WithEvents Chartスペクトルτ As DataVisualization.Charting.Chart
+    Friend WithEvents ContextMenuStrip2 As ContextMenuStrip
+    Friend WithEvents TSMI_Y軸範囲自動 As ToolStripMenuItem
+    Friend WithEvents TSMI_X軸範囲自動 As ToolStripMenuItem
+    Friend WithEvents TSMI_グラフの設定 As ToolStripMenuItem
+End Class

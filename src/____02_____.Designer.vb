@@ -1,0 +1,354 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class 材料入力02土研砂質土
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
+    'Windows フォーム デザイナーを使用して変更できます。  
+    'コード エディターを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(材料入力02土研砂質土))
+        Dim ChartArea1 As System.Windows.Forms.DataVisualization.Charting.ChartArea = New System.Windows.Forms.DataVisualization.Charting.ChartArea()
+        Dim Legend1 As System.Windows.Forms.DataVisualization.Charting.Legend = New System.Windows.Forms.DataVisualization.Charting.Legend()
+        Dim Series1 As System.Windows.Forms.DataVisualization.Charting.Series = New System.Windows.Forms.DataVisualization.Charting.Series()
+        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.層No = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Ko = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.σv = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.σm = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.hmax = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.hmin = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.単位変換 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
+        Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.戻るボタン = New System.Windows.Forms.Button()
+        Me.更新ボタン = New System.Windows.Forms.Button()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
+        Me.CB_hmin = New System.Windows.Forms.CheckBox()
+        Me.SplitContainer2 = New System.Windows.Forms.SplitContainer()
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.Chart1 = New System.Windows.Forms.DataVisualization.Charting.Chart()
+        Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.TSM_Item_切り取り = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TSM_Item_コピー = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TSM_Item_貼り付け = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TSM_Item_削除 = New System.Windows.Forms.ToolStripMenuItem()
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.StatusStrip1.SuspendLayout()
+        CType(Me.SplitContainer1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SplitContainer1.Panel1.SuspendLayout()
+        Me.SplitContainer1.Panel2.SuspendLayout()
+        Me.SplitContainer1.SuspendLayout()
+        CType(Me.SplitContainer2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SplitContainer2.Panel1.SuspendLayout()
+        Me.SplitContainer2.Panel2.SuspendLayout()
+        Me.SplitContainer2.SuspendLayout()
+        CType(Me.Chart1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ContextMenuStrip1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'DataGridView1
+        '
+        Me.DataGridView1.AllowUserToAddRows = False
+        Me.DataGridView1.AllowUserToDeleteRows = False
+        Me.DataGridView1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.層No, Me.Ko, Me.σv, Me.σm, Me.hmax, Me.hmin, Me.単位変換})
+        Me.DataGridView1.Location = New System.Drawing.Point(12, 12)
+        Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.RowTemplate.Height = 21
+        Me.DataGridView1.Size = New System.Drawing.Size(445, 401)
+        Me.DataGridView1.TabIndex = 10
+        '
+        '層No
+        '
+        Me.層No.HeaderText = "層No"
+        Me.層No.Name = "層No"
+        Me.層No.ReadOnly = True
+        Me.層No.Width = 30
+        '
+        'Ko
+        '
+        Me.Ko.HeaderText = "静止土圧係数 Ko"
+        Me.Ko.Name = "Ko"
+        Me.Ko.Width = 70
+        '
+        'σv
+        '
+        Me.σv.HeaderText = "鉛直有効主応力σv (kN/m2)"
+        Me.σv.Name = "σv"
+        Me.σv.ReadOnly = True
+        Me.σv.Width = 70
+        '
+        'σm
+        '
+        Me.σm.HeaderText = "平均有効主応力σm (kN/m2)"
+        Me.σm.Name = "σm"
+        Me.σm.Width = 70
+        '
+        'hmax
+        '
+        Me.hmax.HeaderText = "最大減衰定数 hmax (%)"
+        Me.hmax.Name = "hmax"
+        Me.hmax.Width = 70
+        '
+        'hmin
+        '
+        Me.hmin.HeaderText = "最小減衰定数 hmin (%)"
+        Me.hmin.Name = "hmin"
+        Me.hmin.Width = 70
+        '
+        '単位変換
+        '
+        Me.単位変換.HeaderText = "単位変換"
+        Me.単位変換.Name = "単位変換"
+        Me.単位変換.Width = 70
+        '
+        'StatusStrip1
+        '
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1})
+        Me.StatusStrip1.Location = New System.Drawing.Point(0, 503)
+        Me.StatusStrip1.Name = "StatusStrip1"
+        Me.StatusStrip1.Size = New System.Drawing.Size(867, 22)
+        Me.StatusStrip1.TabIndex = 70
+        Me.StatusStrip1.Text = "StatusStrip1"
+        '
+        'ToolStripStatusLabel1
+        '
+        Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"
+        Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(119, 17)
+        Me.ToolStripStatusLabel1.Text = "ToolStripStatusLabel1"
+        '
+        '戻るボタン
+        '
+        Me.戻るボタン.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.戻るボタン.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.戻るボタン.Location = New System.Drawing.Point(261, 464)
+        Me.戻るボタン.Name = "戻るボタン"
+        Me.戻るボタン.Size = New System.Drawing.Size(95, 36)
+        Me.戻るボタン.TabIndex = 30
+        Me.戻るボタン.Text = "戻る"
+        Me.戻るボタン.UseVisualStyleBackColor = True
+        '
+        '更新ボタン
+        '
+        Me.更新ボタン.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.更新ボタン.Location = New System.Drawing.Point(362, 464)
+        Me.更新ボタン.Name = "更新ボタン"
+        Me.更新ボタン.Size = New System.Drawing.Size(95, 36)
+        Me.更新ボタン.TabIndex = 40
+        Me.更新ボタン.Text = "更新"
+        Me.更新ボタン.UseVisualStyleBackColor = True
+        '
+        'Label1
+        '
+        Me.Label1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(10, 438)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(317, 24)
+        Me.Label1.TabIndex = 21
+        Me.Label1.Text = "Koの初期値または未入力の場合はKo=0.5が設定されます。" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "hmaxの初期値または未入力の場合はhmax=30%が設定されます。"
+        '
+        'SplitContainer1
+        '
+        Me.SplitContainer1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.SplitContainer1.Location = New System.Drawing.Point(0, 0)
+        Me.SplitContainer1.Name = "SplitContainer1"
+        '
+        'SplitContainer1.Panel1
+        '
+        Me.SplitContainer1.Panel1.Controls.Add(Me.CB_hmin)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.DataGridView1)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.Label1)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.更新ボタン)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.戻るボタン)
+        '
+        'SplitContainer1.Panel2
+        '
+        Me.SplitContainer1.Panel2.Controls.Add(Me.SplitContainer2)
+        Me.SplitContainer1.Size = New System.Drawing.Size(867, 503)
+        Me.SplitContainer1.SplitterDistance = 462
+        Me.SplitContainer1.TabIndex = 41
+        Me.SplitContainer1.TabStop = False
+        '
+        'CB_hmin
+        '
+        Me.CB_hmin.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.CB_hmin.AutoSize = True
+        Me.CB_hmin.Location = New System.Drawing.Point(12, 419)
+        Me.CB_hmin.Name = "CB_hmin"
+        Me.CB_hmin.Size = New System.Drawing.Size(202, 16)
+        Me.CB_hmin.TabIndex = 20
+        Me.CB_hmin.Text = "減衰定数の最低値hminを設定する。"
+        Me.CB_hmin.UseVisualStyleBackColor = True
+        '
+        'SplitContainer2
+        '
+        Me.SplitContainer2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.SplitContainer2.Location = New System.Drawing.Point(0, 0)
+        Me.SplitContainer2.Name = "SplitContainer2"
+        Me.SplitContainer2.Orientation = System.Windows.Forms.Orientation.Horizontal
+        '
+        'SplitContainer2.Panel1
+        '
+        Me.SplitContainer2.Panel1.Controls.Add(Me.TextBox1)
+        '
+        'SplitContainer2.Panel2
+        '
+        Me.SplitContainer2.Panel2.Controls.Add(Me.Chart1)
+        Me.SplitContainer2.Size = New System.Drawing.Size(401, 503)
+        Me.SplitContainer2.SplitterDistance = 251
+        Me.SplitContainer2.TabIndex = 51
+        Me.SplitContainer2.TabStop = False
+        '
+        'TextBox1
+        '
+        Me.TextBox1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.TextBox1.BackColor = System.Drawing.SystemColors.Control
+        Me.TextBox1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox1.Location = New System.Drawing.Point(5, 3)
+        Me.TextBox1.Multiline = True
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.ReadOnly = True
+        Me.TextBox1.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.TextBox1.Size = New System.Drawing.Size(393, 245)
+        Me.TextBox1.TabIndex = 50
+        Me.TextBox1.TabStop = False
+        Me.TextBox1.Text = resources.GetString("TextBox1.Text")
+        Me.TextBox1.WordWrap = False
+        '
+        'Chart1
+        '
+        Me.Chart1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.Chart1.BackColor = System.Drawing.SystemColors.Control
+        ChartArea1.BackColor = System.Drawing.SystemColors.Control
+        ChartArea1.Name = "ChartArea1"
+        Me.Chart1.ChartAreas.Add(ChartArea1)
+        Legend1.BackColor = System.Drawing.SystemColors.Control
+        Legend1.BorderColor = System.Drawing.SystemColors.Control
+        Legend1.Name = "Legend1"
+        Me.Chart1.Legends.Add(Legend1)
+        Me.Chart1.Location = New System.Drawing.Point(5, 3)
+        Me.Chart1.Name = "Chart1"
+        Series1.ChartArea = "ChartArea1"
+        Series1.ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Line
+        Series1.Legend = "Legend1"
+        Series1.Name = "Series1"
+        Me.Chart1.Series.Add(Series1)
+        Me.Chart1.Size = New System.Drawing.Size(393, 242)
+        Me.Chart1.TabIndex = 60
+        Me.Chart1.TabStop = False
+        Me.Chart1.Text = "Chart1"
+        '
+        'ContextMenuStrip1
+        '
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TSM_Item_切り取り, Me.TSM_Item_コピー, Me.TSM_Item_貼り付け, Me.TSM_Item_削除})
+        Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
+        Me.ContextMenuStrip1.Size = New System.Drawing.Size(156, 92)
+        '
+        'TSM_Item_切り取り
+        '
+        Me.TSM_Item_切り取り.Name = "TSM_Item_切り取り"
+        Me.TSM_Item_切り取り.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
+        Me.TSM_Item_切り取り.Size = New System.Drawing.Size(155, 22)
+        Me.TSM_Item_切り取り.Text = "切り取り"
+        '
+        'TSM_Item_コピー
+        '
+        Me.TSM_Item_コピー.Name = "TSM_Item_コピー"
+        Me.TSM_Item_コピー.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
+        Me.TSM_Item_コピー.Size = New System.Drawing.Size(155, 22)
+        Me.TSM_Item_コピー.Text = "コピー"
+        '
+        'TSM_Item_貼り付け
+        '
+        Me.TSM_Item_貼り付け.Name = "TSM_Item_貼り付け"
+        Me.TSM_Item_貼り付け.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
+        Me.TSM_Item_貼り付け.Size = New System.Drawing.Size(155, 22)
+        Me.TSM_Item_貼り付け.Text = "貼り付け"
+        '
+        'TSM_Item_削除
+        '
+        Me.TSM_Item_削除.Name = "TSM_Item_削除"
+        Me.TSM_Item_削除.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D), System.Windows.Forms.Keys)
+        Me.TSM_Item_削除.Size = New System.Drawing.Size(155, 22)
+        Me.TSM_Item_削除.Text = "削除"
+        '
+        '材料入力02土研砂質土
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(867, 525)
+        Me.Controls.Add(Me.SplitContainer1)
+        Me.Controls.Add(Me.StatusStrip1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "材料入力02土研砂質土"
+        Me.Text = "材料入力　土研式モデル（砂質土）"
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.StatusStrip1.ResumeLayout(False)
+        Me.StatusStrip1.PerformLayout()
+        Me.SplitContainer1.Panel1.ResumeLayout(False)
+        Me.SplitContainer1.Panel1.PerformLayout()
+        Me.SplitContainer1.Panel2.ResumeLayout(False)
+        CType(Me.SplitContainer1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SplitContainer1.ResumeLayout(False)
+        Me.SplitContainer2.Panel1.ResumeLayout(False)
+        Me.SplitContainer2.Panel1.PerformLayout()
+        Me.SplitContainer2.Panel2.ResumeLayout(False)
+        CType(Me.SplitContainer2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SplitContainer2.ResumeLayout(False)
+        CType(Me.Chart1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ContextMenuStrip1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents 戻るボタン As System.Windows.Forms.Button
+    Friend WithEvents 更新ボタン As System.Windows.Forms.Button
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents Chart1 As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents CB_hmin As System.Windows.Forms.CheckBox
+    Friend WithEvents 層No As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Ko As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents σv As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents σm As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents hmax As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents hmin As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents 単位変換 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents TSM_Item_切り取り As ToolStripMenuItem
+    Friend WithEvents TSM_Item_コピー As ToolStripMenuItem
+    Friend WithEvents TSM_Item_貼り付け As ToolStripMenuItem
+    Friend WithEvents TSM_Item_削除 As ToolStripMenuItem
+End Class
