@@ -42,7 +42,6 @@ Partial Public Class 出力03応答スペクトル
     ''' These are jagged arrays, so each inner array may have its own length and bounds must be read
     ''' per row rather than taken from the first one.
     ''' </summary>
-    Private 層ケース()() As Integer
     Private 減衰ケース()() As Double
 
     ' Y軸対数表示、X軸対数表示のステータスを追跡するフィールド

@@ -1,7 +1,6 @@
 Partial Public Class DS1
     Inherits Global.System.Data.DataSet
     
-    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
     Partial Public Class DT時刻歴_結果τRowChangeEvent
         Inherits Global.System.EventArgs
         

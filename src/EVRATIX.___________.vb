@@ -47,7 +47,7 @@ Partial Public Class 出力01時刻歴
                 Exit Sub
             End If
 
-            Dim sb As New Text.StringBuilder()
+            Dim sb As New System.Text.StringBuilder()
 
             ' 改行/列数の計算を「選択セル数」ではなく「選択する全DataRowに含まれる要素数」を行数・列数として計算しないと、クリップボードに入れた後「空セル数」分だけずれる
             Dim minRow As Integer = CInt(drSorted(0)("row"))

@@ -14,8 +14,7 @@ Partial Public Class TOP画面
 
     '一次元波動論
 
-    Public c入力波Ca_EF_基準層 As Complex()(),
-           c入力波Cd_EF_基準層 As Complex()()
+    Public c入力波Ca_EF_基準層 As Complex()()
 
     'フーリエ変換関連変数
     Public ω() As Double

@@ -19,6 +19,27 @@ Public Class ProgressForm
         lblStatus.Text = "中断しています..."
     End Sub
 
+    ' =========================================================
+    ' 進捗表示（ワーカースレッドから呼ばれた場合は UI スレッドへ回す）
+    ' =========================================================
+    Public Sub UpdateProgress(現在回数 As Integer, iMax As Integer, 収束率 As Double, 収束率表示 As String)
+        If InvokeRequired Then BeginInvoke(New Action(Sub() UpdateProgress(現在回数, iMax, 収束率, 収束率表示))) : Return
+        lblCount.Text = $"試行回数：{現在回数} / {iMax}"
+        lblError.Text = $"計算誤差：{収束率表示}"
+    End Sub
+
+    ' 収束しないまま最大回数に達したとき
+    Public Sub UpdateButtonOK()
+        If InvokeRequired Then Invoke(New Action(AddressOf UpdateButtonOK)) : Return
+        lblStatus.Text = "最大回数に達しました（未収束）"
+        btnCancel.Text = "OK"
+    End Sub
+
+    Public Sub SetProgressMax(最大値 As Integer)
+        If InvokeRequired Then BeginInvoke(New Action(Sub() SetProgressMax(最大値))) : Return
+        lblCount.Text = $"解析ケース数： {最大値}"
+    End Sub
+
     ''' <summary>
     ''' 任意のアクションをバックグラウンドスレッドで実行し、
     ''' ホスト上で PROGRESS ダイアログを重ねて表示する共通処理

@@ -2,8 +2,6 @@ Imports System.Text
 Imports System.Xml
 
 Partial Module ReportBuild
-    'アイテムの高さ定数
-    Const lineH As Double = 0.6D
     '各アイテムのY軸開始位置（Cm）→Xml_Pageにて最終確定
     '地盤の層数
     'インデント設定位置（Cm）→Xml_Pageにて確定

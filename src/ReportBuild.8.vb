@@ -84,7 +84,7 @@ Partial Module ReportBuild
                     ' + 2.
                     strChart = strChart & vbCrLf & Xml_Chart波形_安全(DT結果Ua, "DT応答スペクトル_結果Ua", x軸TorF表示, DT結果Ua.Columns(i + 2).ColumnName, x軸TorF表示, strUaAnalysisName, _
                                                strXaxis, "加速度(m/s²)", _
-                                               UaUvUdメモリY_Min, UaUvUdメモリY_Max, UaUvUdメモリX_Min, UaUvUdメモリX_Max, , , , , , , x軸対数表示, y軸対数表示, DblUxMarkerT, DblUyMarkerTaT)
+                                               UaUvUdメモリY_Min, UaUvUdメモリY_Max, UaUvUdメモリX_Min, UaUvUdメモリX_Max, 0, 0, 0, 0, 0, 0, x軸対数表示, y軸対数表示, DblUxMarkerT, DblUyMarkerTaT)
 
                 End If
             Next
@@ -126,7 +126,7 @@ Partial Module ReportBuild
 
                     strChart = strChart & vbCrLf & Xml_Chart波形_安全(DT結果Uv, "DT応答スペクトル_結果Uv", x軸TorF表示, DT結果Uv.Columns(i + 2).ColumnName, x軸TorF表示, strUvAnalysisName, _
                                                strXaxis, "速度(m/s)", _
-                                               UaUvUdメモリY_Min, UaUvUdメモリY_Max, UaUvUdメモリX_Min, UaUvUdメモリX_Max, , , , , , , x軸対数表示, y軸対数表示, DblUxMarkerT, DblUyMarkerTvT)
+                                               UaUvUdメモリY_Min, UaUvUdメモリY_Max, UaUvUdメモリX_Min, UaUvUdメモリX_Max, 0, 0, 0, 0, 0, 0, x軸対数表示, y軸対数表示, DblUxMarkerT, DblUyMarkerTvT)
                 End If
             Next
         End If
@@ -165,7 +165,7 @@ Partial Module ReportBuild
 
                     strChart = strChart & vbCrLf & Xml_Chart波形_安全(DT結果Ud, "DT応答スペクトル_結果Ud", x軸TorF表示, DT結果Ud.Columns(i + 2).ColumnName, x軸TorF表示, strUdAnalysisName, _
                                                strXaxis, "変位(m)", _
-                                               UaUvUdメモリY_Min, UaUvUdメモリY_Max, UaUvUdメモリX_Min, UaUvUdメモリX_Max, , , , , , , x軸対数表示, y軸対数表示, DblUxMarkerT, DblUyMarkerTdT)
+                                               UaUvUdメモリY_Min, UaUvUdメモリY_Max, UaUvUdメモリX_Min, UaUvUdメモリX_Max, 0, 0, 0, 0, 0, 0, x軸対数表示, y軸対数表示, DblUxMarkerT, DblUyMarkerTdT)
                 End If
             Next
         End If

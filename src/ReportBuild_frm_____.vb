@@ -55,7 +55,7 @@ Partial Module ReportBuild
                             </Tablix>
 
         '整形
-        Dim ss() As String = Split(x.ToString, vbCrLf)
+        Dim ss() As String = x.ToString.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.None)
         Dim posColumn As Integer
         Dim posRows As Integer
         Dim posColumnHierarchy As Integer

@@ -181,7 +181,7 @@ Partial Public Class TOP画面
                     If String.IsNullOrEmpty(base64) Then
                         Throw New FormatException("有効なデータが含まれていません。")
                     End If
-                    Dim bytes() As Byte = Convert.FromBase64String(base64)
+                    Dim bytes() As Byte = System.Convert.FromBase64String(base64)
                     Dim decoded As String = Encoding.UTF8.GetString(bytes)
                     Dim parts() As String = decoded.Split(ControlChars.Tab)
                     ' 期待フォーマット: [SerialKey, 登録名, ...]

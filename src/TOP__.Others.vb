@@ -49,10 +49,6 @@ Partial Public Class TOP画面
                 値(0) = Dbl0(Me.DS1.DTMat土研沖積粘土.Rows(MatIndex)("Ko"))
                 値(1) = Dbl0(Me.DS1.DTMat土研沖積粘土.Rows(MatIndex)("単位変換"))
 
-            Case "非線形(土研式モデル,洪積粘土)"
-            Case "非線形(建築基準法モデル,砂)"
-            Case "非線形(建築基準法モデル,粘土)"
-
             Case "非線形(双曲線モデル)"
                 If Not 条件成立(Me.DS1.DTMat双曲線モデル, MatIndex) Then Exit Select
 
@@ -82,7 +78,7 @@ Partial Public Class TOP画面
                 値(2) = Dbl0(Me.DS1.DTMatROモデル.Rows(MatIndex)("β"))
                 値(3) = Dbl0(Me.DS1.DTMatROモデル.Rows(MatIndex)("hmin")) / 100
 
-            Case "非線形(直接表指定)"
+            Case "非線形(直接表指定)", "非線形(土研式モデル,洪積粘土)", "非線形(建築基準法モデル,砂)", "非線形(建築基準法モデル,粘土)"
 
                 ' Without a basic-settings row the default one-element array is returned, not two
                 ' codes.

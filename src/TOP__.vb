@@ -133,19 +133,6 @@ Partial Public Class TOP画面
     Public isProcessing As Boolean = False  'NumericUpDownの変更処理中かどうかのフラグ
 
     '-【FFT】---------------------------------------------------------------------
-    Public cE()()() As Complex
-    ''' <summary>
-    ''' These are three-level jagged arrays, so every level must be allocated separately before use,
-    ''' and inner lengths may differ. They are Nothing until assigned.
-    ''' </summary>
-    Public cF()()() As Complex
-    Public cK()()() As Complex
-    Public cG()()() As Complex
-
-    Public cCγ()()() As Complex      'γ(伝達関数)
-
-    Public c入力波Ca_EF_基準層()() As Complex
-    Public c入力波Cd_EF_基準層()() As Complex
 
     '-【コントロール描画】----------------------------------------------------------------------
     Public 親コントロール As Control = Nothing

@@ -80,7 +80,12 @@ Partial Public Class 出力01時刻歴
                 c入力波_基準層Vb_WA(b)(Fn) = cE(b)(層数 - 1)(Fn) * c入力波Ca_EF_基準層(b)(Fn)
             Next
         Next
-        Dim ParallelOut = Parallel.For(0, ケースNo, AddressOf 並列出力時刻歴)
+        Dim 計算 As New bv With {.tx = fProgress, .ty = ケースNo, .tz = DirectionSetting, .ua = 層数, .ub = Fn5, .uc = Fn初期,
+            .ud = cE, .ue = cF, .uf = c入力波Ca_EF_基準層, .ug = c入力波_基準層Ca, .uh = c入力波_基準層Vb_WA,
+            .ui = Hz間隔, .uj = f初期, .uk = f1, .ul = f4, .um = f5, .un = Fn1, .uo = Fn4, .up = NN, .us = NHarf,
+            .uq = q結果Uavdstep, .ut = q結果Uvstep, .uu = q結果Udstep, .uy = q結果γstep, .vc = q結果τstep,
+            .ur = 速度相対絶対SW, .uz = せん断応力の算出方法, .uv = cK, .uw = c入力波Cd_EF_基準層, .ux = LAY_Hi, .va = LAY_G, .vb = cG, .ve = Me}
+        Dim ParallelOut = Parallel.For(0, ケースNo, AddressOf 計算.vg)
         If (fProgress IsNot Nothing AndAlso fProgress.CancelRequested) OrElse Not ParallelOut.IsCompleted Then
             Throw New OperationCanceledException("ユーザーにより中断されました。")
         End If
@@ -154,7 +159,7 @@ Partial Public Class 出力01時刻歴
             Await Task.Delay(100)
             Dim DS As EVRATIX.DS1 = TOP画面.DS1
             Dim TOPForm As TOP画面 = TOP画面
-            Dim 解析成功 As Boolean = Await Mod_ツール制御.RunAsync(Me, Sub(fProgress As ProgressForm) 初期解析計算(fProgress, DS, TOPForm), "エラー", "初期解析中にエラーが発生しました。")
+            Dim 解析成功 As Boolean = Await Mod_ツール制御.RunAsync(Me, Sub(fProgress As ProgressForm) 解析実行(fProgress, DS, TOPForm), "エラー", "初期解析中にエラーが発生しました。")
             If Not 解析成功 Then Exit Sub
             グラフ作図Uavd()
             グラフ作図γτ()

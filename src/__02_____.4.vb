@@ -158,7 +158,7 @@ Partial Public Class 出力02スペクトル
                     Dim boxProgress As Integer = 0
                     If fProgress IsNot Nothing AndAlso Not fProgress.IsDisposed Then
                         fProgress.BeginInvoke(Sub()
-                                                SetProgressValue(fProgress, boxProgress)
+                                                SetProgressValue(fProgress, 0, NNumberOfCase)
                                             End Sub)
                     End If
 
@@ -186,8 +186,9 @@ Partial Public Class 出力02スペクトル
                             Dim ka_最大 As Integer = Math.Min(終了k4, cE(m)(層数 - 1).Length - 1)
 
                             For ka = ka_最小 To ka_最大
-                                ' Acceleration uses the sum of the E and F terms of layer index 層数
-                                ' - 1 times the input wave, while velocity uses the E term alone.
+                                ' The base layer (index 層数 - 1): cCa0 holds its E and F terms times
+                                ' the input wave, cCv0 its E term alone; they are the references of
+                                ' the relative motion of cases 1 and 2 below.
                                 cCa0(m)(ka) = (cE(m)(層数 - 1)(ka) + cF(m)(層数 - 1)(ka)) * c入力波Ca_EF_基準層(m)(ka)
                                 cCv0(m)(ka) = cE(m)(層数 - 1)(ka) * c入力波Ca_EF_基準層(m)(ka)
                             Next
@@ -214,7 +215,7 @@ Partial Public Class 出力02スペクトル
                                     boxProgress = boxProgress + 1
                                     If fProgress IsNot Nothing AndAlso Not fProgress.IsDisposed Then
                                         fProgress.BeginInvoke(Sub()
-                                                                  SetProgressValue(fProgress, boxProgress)
+                                                                  SetProgressValue(fProgress, Math.Min(boxProgress * 5, NNumberOfCase), NNumberOfCase)
                                                               End Sub)
                                     End If
                                 End SyncLock
@@ -223,41 +224,69 @@ Partial Public Class 出力02スペクトル
 
                         Dim 層ケースk As Integer = 層ケースij(KaseNo)
 
-                        ' A case whose layer is 0 or out of range, or whose arrays are missing,
-                        ' keeps a null spectrum.
-                        If cE IsNot Nothing AndAlso 層 IsNot Nothing AndAlso 0 < 層(KaseNo) AndAlso 層(KaseNo) - 1 < cE.Length AndAlso cE(層(KaseNo) - 1) IsNot Nothing AndAlso
-                        cG IsNot Nothing AndAlso 0 < 層(KaseNo) AndAlso 層(KaseNo) <= cG.Length AndAlso cG(層(KaseNo) - 1) IsNot Nothing AndAlso
-                        cK IsNot Nothing AndAlso 0 < 層(KaseNo) AndAlso 層(KaseNo) < cK.Length AndAlso cK(層(KaseNo) - 1) IsNot Nothing AndAlso
-                        cF IsNot Nothing AndAlso 0 < 層(KaseNo) AndAlso 層(KaseNo) <= cF.Length AndAlso cF(層(KaseNo) - 1) IsNot Nothing AndAlso
-                        c入力波Ca_EF_基準層 IsNot Nothing AndAlso KaseNo < c入力波Ca_EF_基準層.Length AndAlso c入力波Ca_EF_基準層(KaseNo) IsNot Nothing Then   'データ有り
+                        ' Every case gets all five spectra, zero where they do not apply: one
+                        ' empty array would leave the result tables without rows.
+                        cCa(KaseNo) = New Complex(終了k4) {}
+                        cCv(KaseNo) = New Complex(終了k4) {}
+                        cCd(KaseNo) = New Complex(終了k4) {}
+                        cCγ(KaseNo) = New Complex(終了k4) {}
+                        cCτ(KaseNo) = New Complex(終了k4) {}
 
+                        ' Direction 1, as the base-layer spectra above. A case whose layer is out
+                        ' of range, or whose arrays are missing, keeps zero spectra.
+                        If cE IsNot Nothing AndAlso 1 < cE.Length AndAlso cE(1) IsNot Nothing AndAlso 層 IsNot Nothing AndAlso 0 < 層(KaseNo) AndAlso 層(KaseNo) <= Math.Min(層数, cE(1).Length) AndAlso
+                        cG IsNot Nothing AndAlso 1 < cG.Length AndAlso cG(1) IsNot Nothing AndAlso 層(KaseNo) <= cG(1).Length AndAlso
+                        cK IsNot Nothing AndAlso 1 < cK.Length AndAlso cK(1) IsNot Nothing AndAlso 層(KaseNo) <= cK(1).Length AndAlso
+                        cF IsNot Nothing AndAlso 1 < cF.Length AndAlso cF(1) IsNot Nothing AndAlso 層(KaseNo) <= cF(1).Length AndAlso
+                        c入力波Ca_EF_基準層 IsNot Nothing AndAlso 1 < c入力波Ca_EF_基準層.Length AndAlso c入力波Ca_EF_基準層(1) IsNot Nothing AndAlso
+                        c入力波Cd_EF_基準層 IsNot Nothing AndAlso 1 < c入力波Cd_EF_基準層.Length AndAlso c入力波Cd_EF_基準層(1) IsNot Nothing Then   'データ有り
+
+                            Dim L As Integer = 層(KaseNo) - 1
                             Dim ka_最小 As Integer = 開始k1
 
-                            Dim ka_最大 As Integer = Math.Min(終了k4, cE(層(KaseNo) - 1).Length - 1)
+                            Dim ka_最大 As Integer = Math.Min(終了k4, cE(1)(L).Length - 1)
 
                             Select Case 層ケースk
                                 Case 1, 2
-
+                                    ' The per-case formulas of the time history (出力01時刻歴.bv.vg):
+                                    ' case 1 takes the layer's E and F terms, case 2 its E term alone,
+                                    ' times the input wave; the relative motion is taken against
+                                    ' the base layer's same sum (cCa0 or cCv0) before filtering.
+                                    Dim acc As Complex() = New Complex(終了k4) {}
                                     For ka = ka_最小 To ka_最大
-
-                                        ' Cases 1 and 2 take the direction-1 spectrum built above.
-                                        ' The array is assigned, not copied, so all such cases
-                                        ' share one array, and writing into one changes every one
-                                        ' of them.
-                                        cCa(KaseNo) = cCa0(1)
-                                        cCv(KaseNo) = cCv0(1)
+                                        acc(ka) = If(層ケースk = 1, cE(1)(L)(ka) + cF(1)(L)(ka), cE(1)(L)(ka)) * c入力波Ca_EF_基準層(1)(ka)
                                     Next ka
-
-                                Case 3
+                                    Dim relAcc As Complex() = Mod_WaveConvert.相対値(acc, If(層ケースk = 1, cCa0(1), cCv0(1)), ka_最小, ka_最大)
+                                    acc = Mod_func.バンドパスフィルターComplex(acc, df, f1h, f1, f4, f4h, 開始k1, 終了k2, 開始k3, 終了k4)
+                                    relAcc = Mod_func.バンドパスフィルターComplex(relAcc, df, f1h, f1, f4, f4h, 開始k1, 終了k2, 開始k3, 終了k4)
+                                    cCa(KaseNo) = acc
 
                                     Select Case 速度相対絶対SW
-                                        Case FIXEDPARAMETER.Direction_NS, FIXEDPARAMETER.Direction_Z
-                                            For ka = ka_最小 To ka_最大
-                                                cCa(KaseNo) = cCa0(1)
-                                                cCv(KaseNo) = cCv0(1)
-                                            Next ka
-                                        Case Else
+                                        Case "絶対"
+                                            cCv(KaseNo) = Mod_WaveConvert.積分_周波数領域iω_1階(acc, _iω, ka_最小, ka_最大)
+                                        Case "相対"
+                                            cCv(KaseNo) = Mod_WaveConvert.積分_周波数領域iω_1階(relAcc, _iω, ka_最小, ka_最大)
                                     End Select
+                                    ' Displacement always comes from the relative motion.
+                                    cCd(KaseNo) = Mod_WaveConvert.積分_周波数領域iω_2階(relAcc, _negω2, ka_最小, ka_最大)
+
+                                Case 3
+                                    ' The base layer has no strain; its row offers no γτ case.
+                                    If L <= 層数 - 2 Then
+                                        Dim strain As Complex() = Mod_02ReponseAnalysis.ひずみ算定_増幅比(cE(1)(L), cF(1)(L), cK(1)(L), c入力波Cd_EF_基準層(1), LAY_Hi(L), ka_最小, 終了k4)
+                                        strain = Mod_func.バンドパスフィルターComplex(strain, df, f1h, f1, f4, f4h, 開始k1, 終了k2, 開始k3, 終了k4)
+                                        cCγ(KaseNo) = strain
+                                        Select Case せん断応力の算出方法
+                                            Case "せん断弾性係数"
+                                                For ka = ka_最小 To ka_最大
+                                                    cCτ(KaseNo)(ka) = LAY_G(L) * strain(ka)
+                                                Next ka
+                                            Case "複素剛性"
+                                                For ka = ka_最小 To ka_最大
+                                                    cCτ(KaseNo)(ka) = cG(1)(L)(ka) * strain(ka)
+                                                Next ka
+                                        End Select
+                                    End If
                                 Case Else
                                     '何もしない
                             End Select
@@ -369,6 +398,16 @@ Partial Public Class 出力02スペクトル
         End If
 
     End Sub '----- Public Sub SpectrumCalculation
+
+    ''' <summary>
+    ''' One progress step on the progress form: cases done out of all, as 出力01時刻歴 and 出力04増幅比
+    ''' write it inline.
+    ''' </summary>
+    Friend Shared Sub SetProgressValue(fProgress As ProgressForm, 現在 As Integer, 全数 As Integer)
+        If fProgress.IsDisposed Then Return
+        fProgress.lblCount.Text = $"解析ケース： {現在} / {全数}"
+        fProgress.lblError.Text = $"計算中... ({現在 / 全数:P0})"
+    End Sub
 
     ''' <summary>
     ''' Smooths only the cases picked in the three Uavd combos, where item 0 means none, so

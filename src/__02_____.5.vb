@@ -94,9 +94,9 @@ Partial Public Class 出力02スペクトル
                     ' Every ReDim Preserve here must stay paired with the other three. The table
                     ' builder receives the four arrays side by side.
                     ReDim Preserve 平滑化波形γs(数)
-                    平滑化波形γs(数) = If(cCγ(selectedResultIndex) IsNot Nothing, 平滑化_ラグウインドウF(cCγ(selectedResultIndex), NN, dt, 平滑化周波数), Array.Empty(Of Double))
+                    平滑化波形γs(数) = If(cCγ(selectedResultIndex) IsNot Nothing, 平滑化_ラグウインドウF(cCγ(selectedResultIndex), NN, dt, 平滑化周波数), System.Array.Empty(Of Double))
                     ReDim Preserve 平滑化波形τs(数)
-                    平滑化波形τs(数) = If(cCτ(selectedResultIndex) IsNot Nothing, 平滑化_ラグウインドウF(cCτ(selectedResultIndex), NN, dt, 平滑化周波数), Array.Empty(Of Double))
+                    平滑化波形τs(数) = If(cCτ(selectedResultIndex) IsNot Nothing, 平滑化_ラグウインドウF(cCτ(selectedResultIndex), NN, dt, 平滑化周波数), System.Array.Empty(Of Double))
                     ReDim Preserve 名称s(数)
                     名称s(数) = "ケース" & (selectedResultIndex + 1).ToString()
                     ReDim Preserve 表示s(数)
@@ -120,9 +120,9 @@ Partial Public Class 出力02スペクトル
                     If layerNumber <= 層数 - 1 Then
                         数 += 1
                         ReDim Preserve 平滑化波形γs(数)
-                        平滑化波形γs(数) = If(cCγ(selectedResultIndex) IsNot Nothing, 平滑化_ラグウインドウF(cCγ(selectedResultIndex), NN, dt, 平滑化周波数), Array.Empty(Of Double))
+                        平滑化波形γs(数) = If(cCγ(selectedResultIndex) IsNot Nothing, 平滑化_ラグウインドウF(cCγ(selectedResultIndex), NN, dt, 平滑化周波数), System.Array.Empty(Of Double))
                         ReDim Preserve 平滑化波形τs(数)
-                        平滑化波形τs(数) = If(cCτ(selectedResultIndex) IsNot Nothing, 平滑化_ラグウインドウF(cCτ(selectedResultIndex), NN, dt, 平滑化周波数), Array.Empty(Of Double))
+                        平滑化波形τs(数) = If(cCτ(selectedResultIndex) IsNot Nothing, 平滑化_ラグウインドウF(cCτ(selectedResultIndex), NN, dt, 平滑化周波数), System.Array.Empty(Of Double))
                         ReDim Preserve 名称s(数)
                         名称s(数) = "ケース" & (selectedResultIndex + 1).ToString()
                         ReDim Preserve 表示s(数)
@@ -148,9 +148,9 @@ Partial Public Class 出力02スペクトル
                     If layerNumber <= 層数 - 1 Then
                         数 += 1
                         ReDim Preserve 平滑化波形γs(数)
-                        平滑化波形γs(数) = If(cCγ(selectedResultIndex) IsNot Nothing, 平滑化_ラグウインドウF(cCγ(selectedResultIndex), NN, dt, 平滑化周波数), Array.Empty(Of Double))
+                        平滑化波形γs(数) = If(cCγ(selectedResultIndex) IsNot Nothing, 平滑化_ラグウインドウF(cCγ(selectedResultIndex), NN, dt, 平滑化周波数), System.Array.Empty(Of Double))
                         ReDim Preserve 平滑化波形τs(数)
-                        平滑化波形τs(数) = If(cCτ(selectedResultIndex) IsNot Nothing, 平滑化_ラグウインドウF(cCτ(selectedResultIndex), NN, dt, 平滑化周波数), Array.Empty(Of Double))
+                        平滑化波形τs(数) = If(cCτ(selectedResultIndex) IsNot Nothing, 平滑化_ラグウインドウF(cCτ(selectedResultIndex), NN, dt, 平滑化周波数), System.Array.Empty(Of Double))
                         ReDim Preserve 名称s(数)
                         名称s(数) = "ケース" & (selectedResultIndex + 1).ToString()
                         ReDim Preserve 表示s(数)
@@ -190,14 +190,12 @@ Partial Public Class 出力02スペクトル
             Dim 平滑化波形γs(UB - 1)() As Double, 平滑化波形τs(UB - 1)() As Double
             Dim 層Numbers As Integer() = 層ケース(0)
             ' Each parallel iteration writes only its own slot of the two result arrays, so the
-            ' writes never overlap. cCγ and cCτ are indexed by the value stored in 層Sets, not by
-            ' the loop position.
-            Dim 層Sets As Integer() = 層ケース(1)
+            ' writes never overlap. cCγ and cCτ are indexed by case, like cCa, cCv and cCd.
 
             '①平滑化後の規格化したデータテーブルへの格納
             Parallel.For(0, UB, Sub(数)
-                                    平滑化波形γs(数) = If(cCγ(層Sets(数)) IsNot Nothing, 平滑化_ラグウインドウF(cCγ(層Sets(数)), NN, dt, 平滑化周波数), Array.Empty(Of Double))
-                                    平滑化波形τs(数) = If(cCτ(層Sets(数)) IsNot Nothing, 平滑化_ラグウインドウF(cCτ(層Sets(数)), NN, dt, 平滑化周波数), Array.Empty(Of Double))
+                                    平滑化波形γs(数) = If(cCγ(数) IsNot Nothing, 平滑化_ラグウインドウF(cCγ(数), NN, dt, 平滑化周波数), System.Array.Empty(Of Double))
+                                    平滑化波形τs(数) = If(cCτ(数) IsNot Nothing, 平滑化_ラグウインドウF(cCτ(数), NN, dt, 平滑化周波数), System.Array.Empty(Of Double))
                                 End Sub)
 
 

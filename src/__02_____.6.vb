@@ -177,7 +177,7 @@ Partial Public Class 出力02スペクトル
             Dim 成功 As Boolean = Await RunAsync(Me,
                 Sub(Prog As ProgressForm)
 
-                    初期設定_グラフスケール退避()
+                    解析実行(Prog, データセット, TOP)
 
                 End Sub,
                 "エラー", "処理中にエラーが発生しました。")
@@ -256,7 +256,7 @@ Partial Public Class 出力02スペクトル
 
             Dim 成功 As Boolean = Await RunAsync(Me,
                 Sub(Prog As ProgressForm)
-
+                    解析実行(Prog, データセット, TOP)
                 End Sub,
                 "エラー", "解析中にエラーが発生しました")
 
@@ -352,7 +352,7 @@ Partial Public Class 出力02スペクトル
 
             Dim 成功 As Boolean = Await RunAsync(Me,
                 Sub(Prog As ProgressForm)
-
+                    解析実行(Prog, データセット, TOP)
                 End Sub,
                 "エラー", "更新処理中にエラーが発生しました。")
 

@@ -5,8 +5,6 @@ Imports Microsoft.SqlServer.Server
 Partial Public Class 出力03応答スペクトル
     Inherits System.Windows.Forms.Form
 
-    Private 層ケース()() As Integer
-
     Private Sub データ登録()
         If My.Forms.m_TOP画面 IsNot Nothing AndAlso My.Forms.TOP画面.DS1 IsNot Nothing Then
             DTコピー_列固定(DT応答スペクトル_ケース, My.Forms.TOP画面.DS1.DT応答スペクトル_ケース)
@@ -77,7 +75,7 @@ Partial Public Class 出力03応答スペクトル
         Dim 入力波考慮範囲f_開始遷移帯幅 As Double = GetSafeDTtoDouble(DTVarious, "入力波考慮範囲f_開始遷移帯幅", 0, 0.0)
         Dim 入力波考慮範囲f_終了遷移帯幅 As Double = GetSafeDTtoDouble(DTVarious, "入力波考慮範囲f_終了遷移帯幅", 0, 0.0)
 
-        Dim ky() As Double, wy() As Double, ky２() As Double, wy２() As Double
+        Dim ky As Integer, wy As Integer, ky２ As Integer, wy２ As Integer
         Dim zeros_real As Double = 入力波考慮範囲f_開始 - 入力波考慮範囲f_開始遷移帯幅
         Dim poles_real As Double = 入力波考慮範囲f_開始
         Dim poles_real２ As Double = 入力波考慮範囲f_終了
@@ -141,7 +139,7 @@ Partial Public Class 出力03応答スペクトル
         Next
 
         Dim 計算済数 As Integer = 0
-        fProgress.BeginInvoke(Sub() 進捗表示初期化(fProgress, 計算総数))
+        fProgress.BeginInvoke(Sub() fProgress.SetProgressMax(計算総数))
         Dim loopResult As ParallelLoopResult = Parallel.For(0, 減衰ケースHsize,
             Sub(caseIndex As Integer, loopState As ParallelLoopState) 応答スペクトル計算_減衰ケース(caseIndex, loopState, fProgress, 計算総数, DirectionSetting, cE, cF, c入力波Ca_EF_基準層, df,
                                                                                               zeros_real, poles_real, poles_real２, zeros_real２, ky, wy, ky２, wy２, NN, N_Steps, 入力波STEP数_考慮範囲, Ta, ω, dT,
@@ -173,6 +171,83 @@ Partial Public Class 出力03応答スペクトル
         DT結果Ud = CDataTable応答スペクトル用("DT応答スペクトル_結果Ud", ケース名配列, 周期T, 周波数f, 結果Ud, 1)
         DTs = {DT結果Ua, DT結果Uv, DT結果Ud}
     End Sub
+
+    ''' <summary>
+    ''' 1ケース（層・E+F/E）の応答スペクトル：方向ごとに層の加速度波形を求め、減衰ごと・周期ごとに1質点系の最大応答を格納する
+    ''' </summary>
+    Private Sub 応答スペクトル計算_減衰ケース(caseIndex As Integer, loopState As ParallelLoopState, fProgress As ProgressForm, 計算総数 As Integer, DirectionSetting As Integer,
+                                    cE()()() As Complex, cF()()() As Complex, c入力波Ca_EF_基準層()() As Complex, df As Double,
+                                    zeros_real As Double, poles_real As Double, poles_real２ As Double, zeros_real２ As Double,
+                                    ky As Integer, wy As Integer, ky２ As Integer, wy２ As Integer, NN As Integer, N_Steps As Integer, 入力波STEP数_考慮範囲 As Integer,
+                                    Ta As Double, ω() As Double, dT As Double,
+                                    結果Ua(,,)() As Double, 結果Uv(,,)() As Double, 結果Ud(,,)() As Double, ByRef 計算済数 As Integer)
+        If 減衰ケース(caseIndex) Is Nothing Then Return
+        Dim layer As Integer = 層ケース(1)(caseIndex) - 1                 '層ケース(1)は1始まりの層番号
+        For ia As Integer = 1 To DirectionSetting
+            ' 層の加速度（1:E+F、2:E）×入力波Ca_EF をバンドパスし、時刻歴に戻す（時刻歴画面と同じ手順）
+            Dim acc(wy２) As Complex
+            For k As Integer = ky To wy２
+                acc(k) = If(層ケース(0)(caseIndex) = 1, cE(ia)(layer)(k) + cF(ia)(layer)(k), cE(ia)(layer)(k)) * c入力波Ca_EF_基準層(ia)(k)
+            Next
+            acc = バンドパスフィルターComplex(acc, df, zeros_real, poles_real, poles_real２, zeros_real２, ky, wy, ky２, wy２)
+            Dim 加速度波形() As Double = CtoX(後半反転共益(acc, NN, ky, wy２)).Take(入力波STEP数_考慮範囲).Select(Function(c) c.Real).ToArray()
+
+            For k As Integer = 0 To UBound(減衰ケース(caseIndex))
+                If 減衰ケース(caseIndex)(k) <= 0 Then Continue For          '計算総数と同じく h>0 のみ計算
+                If fProgress.CancelRequested Then
+                    loopState.Stop()
+                    Return
+                End If
+                Dim h As Double = 減衰ケース(caseIndex)(k) / 100            '減衰ケースは%
+                For hh As Integer = 0 To N_Steps - 1
+                    Dim r = 一質点系最大応答(加速度波形, dT, h, ω(hh))
+                    結果Ua(ia, caseIndex, k)(hh) = r.Ua
+                    結果Uv(ia, caseIndex, k)(hh) = r.Uv
+                    結果Ud(ia, caseIndex, k)(hh) = r.Ud
+                Next
+
+                Dim currentCount As Integer = Threading.Interlocked.Increment(計算済数)
+                fProgress.BeginInvoke(Sub()
+                                          If Not fProgress.IsDisposed Then
+                                              fProgress.lblCount.Text = $"解析ケース： {currentCount} / {計算総数}"
+                                              fProgress.lblError.Text = $"計算中... ({CSng(currentCount) / 計算総数:P0})"
+                                          End If
+                                      End Sub)
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' 1質点系の最大応答（絶対加速度・相対速度・相対変位）。Nigam-Jennings法（地動加速度 Yg を区分線形とする厳密解、
+    ''' 帳票「応答スペクトル_計算式」の式）。ω=∞（T=0）は地動そのもの。
+    ''' </summary>
+    Friend Shared Function 一質点系最大応答(Yg() As Double, dt As Double, h As Double, ω As Double) As (Ua As Double, Uv As Double, Ud As Double)
+        If Double.IsPositiveInfinity(ω) Then Return (Yg.Max(Function(a) Math.Abs(a)), 0, 0)
+        Dim ωd As Double = ω * Math.Sqrt(1 - h * h)
+        Dim e As Double = Math.Exp(-h * ω * dt), c As Double = Math.Cos(ωd * dt), s As Double = Math.Sin(ωd * dt)
+        Dim ω2 As Double = ω * ω, ω3 As Double = ω2 * ω
+        Dim A11 As Double = e * (c + h * ω / ωd * s)
+        Dim A12 As Double = e / ωd * s
+        Dim A21 As Double = -e * ω2 / ωd * s
+        Dim A22 As Double = e * (c - h * ω / ωd * s)
+        Dim B11 As Double = e * ((1 / ω2 + 2 * h / (ω3 * dt)) * c + (h / (ω * ωd) - (1 - 2 * h * h) / (ω2 * ωd * dt)) * s) - 2 * h / (ω3 * dt)
+        Dim B12 As Double = e * (-2 * h / (ω3 * dt) * c + (1 - 2 * h * h) / (ω2 * ωd * dt) * s) - 1 / ω2 + 2 * h / (ω3 * dt)
+        Dim B21 As Double = e * (-1 / (ω2 * dt) * c - (h / (ω * ωd * dt) + 1 / ωd) * s) + 1 / (ω2 * dt)
+        Dim B22 As Double = e * (1 / (ω2 * dt) * c + h / (ω * ωd * dt) * s) - 1 / (ω2 * dt)
+
+        ' 初期値：X0=0、X'0=-Yg0∙dt、(X''+Yg)0=2hω∙Yg0∙dt
+        Dim x As Double = 0, v As Double = -Yg(0) * dt
+        Dim Ua As Double = Math.Abs(2 * h * ω * Yg(0) * dt), Uv As Double = Math.Abs(v), Ud As Double = 0
+        For i As Integer = 0 To Yg.Length - 2
+            Dim x1 As Double = A11 * x + A12 * v + B11 * Yg(i) + B12 * Yg(i + 1)
+            v = A21 * x + A22 * v + B21 * Yg(i) + B22 * Yg(i + 1)
+            x = x1
+            Ud = Math.Max(Ud, Math.Abs(x))
+            Uv = Math.Max(Uv, Math.Abs(v))
+            Ua = Math.Max(Ua, Math.Abs(2 * h * ω * v + ω2 * x))
+        Next
+        Return (Ua, Uv, Ud)
+    End Function
 
 #Region "グラフ - 制御イベント・表示制御"
 
@@ -452,7 +527,7 @@ Partial Public Class 出力03応答スペクトル
             Await Task.Delay(100)
 
             Dim DS1 = My.Forms.TOP画面.DS1
-            Dim isSuccess As Boolean = Await RunAsync(Me, Sub(fProgress As ProgressForm) 応答スペクトル作図計算(fProgress, DS1), "エラー", "作図処理中にエラーが発生しました。")
+            Dim isSuccess As Boolean = Await RunAsync(Me, Sub(fProgress As ProgressForm) 解析実行(fProgress, DS1), "エラー", "作図処理中にエラーが発生しました。")
             If Not isSuccess Then Return
 
             グラフ作図Uavd()

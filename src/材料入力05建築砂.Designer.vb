@@ -1,0 +1,311 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class 材料入力05建築砂
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
+    'Windows フォーム デザイナを使用して変更できます。  
+    'コード エディタを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim ChartArea1 As System.Windows.Forms.DataVisualization.Charting.ChartArea = New System.Windows.Forms.DataVisualization.Charting.ChartArea()
+        Dim Legend1 As System.Windows.Forms.DataVisualization.Charting.Legend = New System.Windows.Forms.DataVisualization.Charting.Legend()
+        Dim Series1 As System.Windows.Forms.DataVisualization.Charting.Series = New System.Windows.Forms.DataVisualization.Charting.Series()
+        Me.Label設定項目はありません = New System.Windows.Forms.Label()
+        Me.更新ボタン = New System.Windows.Forms.Button()
+        Me.戻るボタン = New System.Windows.Forms.Button()
+        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
+        Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
+        Me.CB_hmin = New System.Windows.Forms.CheckBox()
+        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.層No = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.hmin = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.SplitContainer2 = New System.Windows.Forms.SplitContainer()
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.Chart1 = New System.Windows.Forms.DataVisualization.Charting.Chart()
+        Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.TSM_Item_切り取り = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TSM_Item_コピー = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TSM_Item_貼り付け = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TSM_Item_削除 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.StatusStrip1.SuspendLayout()
+        CType(Me.SplitContainer1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SplitContainer1.Panel1.SuspendLayout()
+        Me.SplitContainer1.Panel2.SuspendLayout()
+        Me.SplitContainer1.SuspendLayout()
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SplitContainer2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SplitContainer2.Panel1.SuspendLayout()
+        Me.SplitContainer2.Panel2.SuspendLayout()
+        Me.SplitContainer2.SuspendLayout()
+        CType(Me.Chart1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ContextMenuStrip1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Label設定項目はありません
+        '
+        Me.Label設定項目はありません.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.Label設定項目はありません.AutoSize = True
+        Me.Label設定項目はありません.Location = New System.Drawing.Point(68, 221)
+        Me.Label設定項目はありません.Name = "Label設定項目はありません"
+        Me.Label設定項目はありません.Size = New System.Drawing.Size(118, 12)
+        Me.Label設定項目はありません.TabIndex = 15
+        Me.Label設定項目はありません.Text = "設定項目はありません。"
+        '
+        '更新ボタン
+        '
+        Me.更新ボタン.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.更新ボタン.Location = New System.Drawing.Point(148, 490)
+        Me.更新ボタン.Name = "更新ボタン"
+        Me.更新ボタン.Size = New System.Drawing.Size(95, 36)
+        Me.更新ボタン.TabIndex = 40
+        Me.更新ボタン.Text = "更新"
+        Me.更新ボタン.UseVisualStyleBackColor = True
+        '
+        '戻るボタン
+        '
+        Me.戻るボタン.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.戻るボタン.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.戻るボタン.Location = New System.Drawing.Point(47, 490)
+        Me.戻るボタン.Name = "戻るボタン"
+        Me.戻るボタン.Size = New System.Drawing.Size(95, 36)
+        Me.戻るボタン.TabIndex = 30
+        Me.戻るボタン.Text = "戻る"
+        Me.戻るボタン.UseVisualStyleBackColor = True
+        '
+        'StatusStrip1
+        '
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1})
+        Me.StatusStrip1.Location = New System.Drawing.Point(0, 529)
+        Me.StatusStrip1.Name = "StatusStrip1"
+        Me.StatusStrip1.Size = New System.Drawing.Size(542, 22)
+        Me.StatusStrip1.TabIndex = 70
+        Me.StatusStrip1.Text = "StatusStrip1"
+        '
+        'ToolStripStatusLabel1
+        '
+        Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"
+        Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(119, 17)
+        Me.ToolStripStatusLabel1.Text = "ToolStripStatusLabel1"
+        '
+        'SplitContainer1
+        '
+        Me.SplitContainer1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.SplitContainer1.Location = New System.Drawing.Point(0, 0)
+        Me.SplitContainer1.Name = "SplitContainer1"
+        '
+        'SplitContainer1.Panel1
+        '
+        Me.SplitContainer1.Panel1.Controls.Add(Me.CB_hmin)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.Label設定項目はありません)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.DataGridView1)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.戻るボタン)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.更新ボタン)
+        '
+        'SplitContainer1.Panel2
+        '
+        Me.SplitContainer1.Panel2.Controls.Add(Me.SplitContainer2)
+        Me.SplitContainer1.Size = New System.Drawing.Size(542, 529)
+        Me.SplitContainer1.SplitterDistance = 249
+        Me.SplitContainer1.TabIndex = 41
+        Me.SplitContainer1.TabStop = False
+        '
+        'CB_hmin
+        '
+        Me.CB_hmin.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.CB_hmin.AutoSize = True
+        Me.CB_hmin.Location = New System.Drawing.Point(12, 468)
+        Me.CB_hmin.Name = "CB_hmin"
+        Me.CB_hmin.Size = New System.Drawing.Size(202, 16)
+        Me.CB_hmin.TabIndex = 20
+        Me.CB_hmin.Text = "減衰定数の最低値hminを設定する。"
+        Me.CB_hmin.UseVisualStyleBackColor = True
+        '
+        'DataGridView1
+        '
+        Me.DataGridView1.AllowUserToAddRows = False
+        Me.DataGridView1.AllowUserToDeleteRows = False
+        Me.DataGridView1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.層No, Me.hmin})
+        Me.DataGridView1.Location = New System.Drawing.Point(12, 3)
+        Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.RowTemplate.Height = 21
+        Me.DataGridView1.Size = New System.Drawing.Size(231, 459)
+        Me.DataGridView1.TabIndex = 10
+        '
+        '層No
+        '
+        Me.層No.HeaderText = "層No"
+        Me.層No.Name = "層No"
+        Me.層No.ReadOnly = True
+        Me.層No.Width = 30
+        '
+        'hmin
+        '
+        Me.hmin.HeaderText = "最小減衰定数 hmin (%)"
+        Me.hmin.Name = "hmin"
+        Me.hmin.Width = 70
+        '
+        'SplitContainer2
+        '
+        Me.SplitContainer2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.SplitContainer2.Location = New System.Drawing.Point(0, 0)
+        Me.SplitContainer2.Name = "SplitContainer2"
+        Me.SplitContainer2.Orientation = System.Windows.Forms.Orientation.Horizontal
+        '
+        'SplitContainer2.Panel1
+        '
+        Me.SplitContainer2.Panel1.Controls.Add(Me.TextBox1)
+        '
+        'SplitContainer2.Panel2
+        '
+        Me.SplitContainer2.Panel2.Controls.Add(Me.Chart1)
+        Me.SplitContainer2.Size = New System.Drawing.Size(289, 529)
+        Me.SplitContainer2.SplitterDistance = 236
+        Me.SplitContainer2.TabIndex = 51
+        Me.SplitContainer2.TabStop = False
+        '
+        'TextBox1
+        '
+        Me.TextBox1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TextBox1.BackColor = System.Drawing.SystemColors.Control
+        Me.TextBox1.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TextBox1.Location = New System.Drawing.Point(3, 3)
+        Me.TextBox1.Multiline = True
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.ReadOnly = True
+        Me.TextBox1.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.TextBox1.Size = New System.Drawing.Size(283, 230)
+        Me.TextBox1.TabIndex = 50
+        Me.TextBox1.TabStop = False
+        Me.TextBox1.Text = "γ     ：せん断ひずみ( )" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "G/Gmax：せん断剛性比( )" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "h     ：減衰定数(%)  h ≧ hmin" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "hmin  ：最小減衰定数(%)" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "G/Gmax–γ、h–γ は建築基準法モデルの既定値" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(γ = 1.0E-05～1.0E-01 の37点)"
+        Me.TextBox1.WordWrap = False
+        '
+        'Chart1
+        '
+        Me.Chart1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Chart1.BackColor = System.Drawing.SystemColors.Control
+        ChartArea1.BackColor = System.Drawing.SystemColors.Control
+        ChartArea1.Name = "ChartArea1"
+        Me.Chart1.ChartAreas.Add(ChartArea1)
+        Legend1.BackColor = System.Drawing.SystemColors.Control
+        Legend1.BorderColor = System.Drawing.SystemColors.Control
+        Legend1.Name = "Legend1"
+        Me.Chart1.Legends.Add(Legend1)
+        Me.Chart1.Location = New System.Drawing.Point(3, 3)
+        Me.Chart1.Name = "Chart1"
+        Series1.ChartArea = "ChartArea1"
+        Series1.ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Line
+        Series1.Legend = "Legend1"
+        Series1.Name = "Series1"
+        Me.Chart1.Series.Add(Series1)
+        Me.Chart1.Size = New System.Drawing.Size(283, 283)
+        Me.Chart1.TabIndex = 60
+        Me.Chart1.TabStop = False
+        Me.Chart1.Text = "Chart1"
+        '
+        'ContextMenuStrip1
+        '
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TSM_Item_切り取り, Me.TSM_Item_コピー, Me.TSM_Item_貼り付け, Me.TSM_Item_削除})
+        Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
+        Me.ContextMenuStrip1.Size = New System.Drawing.Size(156, 92)
+        '
+        'TSM_Item_切り取り
+        '
+        Me.TSM_Item_切り取り.Name = "TSM_Item_切り取り"
+        Me.TSM_Item_切り取り.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
+        Me.TSM_Item_切り取り.Size = New System.Drawing.Size(155, 22)
+        Me.TSM_Item_切り取り.Text = "切り取り"
+        '
+        'TSM_Item_コピー
+        '
+        Me.TSM_Item_コピー.Name = "TSM_Item_コピー"
+        Me.TSM_Item_コピー.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
+        Me.TSM_Item_コピー.Size = New System.Drawing.Size(155, 22)
+        Me.TSM_Item_コピー.Text = "コピー"
+        '
+        'TSM_Item_貼り付け
+        '
+        Me.TSM_Item_貼り付け.Name = "TSM_Item_貼り付け"
+        Me.TSM_Item_貼り付け.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
+        Me.TSM_Item_貼り付け.Size = New System.Drawing.Size(155, 22)
+        Me.TSM_Item_貼り付け.Text = "貼り付け"
+        '
+        'TSM_Item_削除
+        '
+        Me.TSM_Item_削除.Name = "TSM_Item_削除"
+        Me.TSM_Item_削除.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D), System.Windows.Forms.Keys)
+        Me.TSM_Item_削除.Size = New System.Drawing.Size(155, 22)
+        Me.TSM_Item_削除.Text = "削除"
+        '
+        '材料入力05建築砂
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(542, 551)
+        Me.Controls.Add(Me.SplitContainer1)
+        Me.Controls.Add(Me.StatusStrip1)
+        Me.Name = "材料入力05建築砂"
+        Me.Text = "材料入力　建築基準法モデル（砂）"
+        Me.StatusStrip1.ResumeLayout(False)
+        Me.StatusStrip1.PerformLayout()
+        Me.SplitContainer1.Panel1.ResumeLayout(False)
+        Me.SplitContainer1.Panel1.PerformLayout()
+        Me.SplitContainer1.Panel2.ResumeLayout(False)
+        CType(Me.SplitContainer1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SplitContainer1.ResumeLayout(False)
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SplitContainer2.Panel1.ResumeLayout(False)
+        Me.SplitContainer2.Panel1.PerformLayout()
+        Me.SplitContainer2.Panel2.ResumeLayout(False)
+        CType(Me.SplitContainer2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SplitContainer2.ResumeLayout(False)
+        CType(Me.Chart1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ContextMenuStrip1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label設定項目はありません As Label
+    Friend WithEvents 更新ボタン As Button
+    Friend WithEvents 戻るボタン As Button
+    Friend WithEvents StatusStrip1 As StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As ToolStripStatusLabel
+    Friend WithEvents SplitContainer1 As SplitContainer
+    Friend WithEvents SplitContainer2 As SplitContainer
+    Friend WithEvents DataGridView1 As DataGridView
+    Friend WithEvents Chart1 As DataVisualization.Charting.Chart
+    Friend WithEvents TextBox1 As TextBox
+    Friend WithEvents 層No As DataGridViewTextBoxColumn
+    Friend WithEvents hmin As DataGridViewTextBoxColumn
+    Friend WithEvents CB_hmin As CheckBox
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents TSM_Item_切り取り As ToolStripMenuItem
+    Friend WithEvents TSM_Item_コピー As ToolStripMenuItem
+    Friend WithEvents TSM_Item_貼り付け As ToolStripMenuItem
+    Friend WithEvents TSM_Item_削除 As ToolStripMenuItem
+End Class
