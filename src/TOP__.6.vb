@@ -210,10 +210,12 @@ Partial Public Class TOP画面
             Dim 収束率 As Double
             ' The ratio is the relative change of the layer whose absolute change was largest, not
             ' the largest relative change over all layers. Example: 0.0012 now and 0.0010 before
-            ' gives 16.7%. A zero current value counts as 100%, so that pass never counts as
-            ' converged.
+            ' gives 16.7%. A pass with no change at all (an elastic model) counts as 0%; a zero current
+            ' value otherwise counts as 100%, so that pass never counts as converged.
             If rmax誤差最大値_rmax <> 0 Then
                 収束率 = Math.Abs((rmax誤差最大値_rmax - rmax誤差最大値_rmax_before) / rmax誤差最大値_rmax)
+            ElseIf rmax誤差最大値 = 0 Then
+                収束率 = 0
             Else
                 収束率 = 1
             End If

@@ -473,7 +473,7 @@ Public Class 報告書
                 If sheets IsNot Nothing Then
                     ' Release goes from child to parent: sheets, workbook, workbooks, then
                     ' application.
-                    Runtime.InteropServices.Marshal.FinalReleaseComObject(sheets) : sheets = Nothing
+                    FinalReleaseComObject(sheets) : sheets = Nothing
                 End If
                 If book IsNot Nothing Then
                     Try
@@ -483,16 +483,16 @@ Public Class 報告書
                         CType(book, Microsoft.Office.Interop.Excel._Workbook).Close(False)
                     Catch
                     End Try
-                    Runtime.InteropServices.Marshal.FinalReleaseComObject(book) : book = Nothing
+                    FinalReleaseComObject(book) : book = Nothing
                 End If
                 If books IsNot Nothing Then
-                    Runtime.InteropServices.Marshal.FinalReleaseComObject(books) : books = Nothing
+                    FinalReleaseComObject(books) : books = Nothing
                 End If
                 If app IsNot Nothing Then
                     ' Quit is wrapped so that a failure still lets the application object be
                     ' released.
                     Try : app.Quit() : Catch : End Try
-                    Runtime.InteropServices.Marshal.FinalReleaseComObject(app) : app = Nothing
+                    FinalReleaseComObject(app) : app = Nothing
                 End If
                 ' Two collect-and-wait passes finalize wrappers that were not released explicitly,
                 ' such as firstSheet and the objects returned by book.Sheets, so the Excel process
@@ -524,7 +524,7 @@ Public Class 報告書
                     If xlSheet Is Nothing Then Continue For
                     xlSheet.Delete()
                 Finally
-                    If xlSheet IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlSheet)
+                    If xlSheet IsNot Nothing Then ReleaseComObject(xlSheet)
 
                 End Try
             Next
@@ -543,7 +543,7 @@ Public Class 報告書
             If xlSheet Is Nothing Then Exit Sub
             xlSheet.Delete()
         Finally
-            If xlSheet IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlSheet)
+            If xlSheet IsNot Nothing Then ReleaseComObject(xlSheet)
             xlApp.DisplayAlerts = True
 
         End Try
@@ -563,7 +563,7 @@ Public Class 報告書
             If xlSheet Is Nothing Then Exit Sub
             xlSheet.Delete()
         Finally
-            If xlSheet IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlSheet)
+            If xlSheet IsNot Nothing Then ReleaseComObject(xlSheet)
             xlApp.DisplayAlerts = True
 
         End Try
@@ -656,8 +656,8 @@ Public Class 報告書
             SetRangeNumberFormat(xlTargetSheet, 3, 6, 3 + rows - 1, 6, "0.000")
 
         Finally
-            If xlTargetSheet IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlTargetSheet)
-            If xlPreActiveSheet IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlPreActiveSheet)
+            If xlTargetSheet IsNot Nothing Then ReleaseComObject(xlTargetSheet)
+            If xlPreActiveSheet IsNot Nothing Then ReleaseComObject(xlPreActiveSheet)
         End Try
 
     End Sub
@@ -760,8 +760,8 @@ Public Class 報告書
             SetRangeNumberFormat(xlTargetSheet, startRowIdx, 1, startRowIdx + TableArray.GetLength(0) - 1, 1, "0.000")
 
         Finally
-            If xlTargetSheet IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlTargetSheet)
-            If xlPreActiveSheet IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlPreActiveSheet)
+            If xlTargetSheet IsNot Nothing Then ReleaseComObject(xlTargetSheet)
+            If xlPreActiveSheet IsNot Nothing Then ReleaseComObject(xlPreActiveSheet)
         End Try
 
     End Sub
@@ -871,8 +871,8 @@ Public Class 報告書
 
 
         Finally
-            If xlTargetSheet IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlTargetSheet)
-            If xlPreActiveSheet IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlPreActiveSheet)
+            If xlTargetSheet IsNot Nothing Then ReleaseComObject(xlTargetSheet)
+            If xlPreActiveSheet IsNot Nothing Then ReleaseComObject(xlPreActiveSheet)
         End Try
 
     End Sub
@@ -1006,8 +1006,8 @@ Public Class 報告書
             SetRangeNumberFormat(xlTargetSheet, startRowIdx, 1, startRowIdx + TableArray2.GetLength(0) - 1, 1, "0.000")
 
         Finally
-            If xlTargetSheet IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlTargetSheet)
-            If xlPreActiveSheet IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlPreActiveSheet)
+            If xlTargetSheet IsNot Nothing Then ReleaseComObject(xlTargetSheet)
+            If xlPreActiveSheet IsNot Nothing Then ReleaseComObject(xlPreActiveSheet)
         End Try
 
     End Sub
@@ -1074,8 +1074,8 @@ Public Class 報告書
             SetRangeNumberFormat(xlTargetSheet, startRowIdx, 1, startRowIdx + TableArray2.GetLength(0) - 1, 1, "0.000")
 
         Finally
-            If xlTargetSheet IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlTargetSheet)
-            If xlPreActiveSheet IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlPreActiveSheet)
+            If xlTargetSheet IsNot Nothing Then ReleaseComObject(xlTargetSheet)
+            If xlPreActiveSheet IsNot Nothing Then ReleaseComObject(xlPreActiveSheet)
         End Try
 
     End Sub
@@ -1110,10 +1110,10 @@ Public Class 報告書
             colIdx = colIdx + data.GetLength(1)
 
         Finally
-            If xlTargetRange IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlTargetRange)
-            If xlEndCell IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlEndCell)
-            If xlStartCell IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlStartCell)
-            If xlAllCells IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlAllCells)
+            If xlTargetRange IsNot Nothing Then ReleaseComObject(xlTargetRange)
+            If xlEndCell IsNot Nothing Then ReleaseComObject(xlEndCell)
+            If xlStartCell IsNot Nothing Then ReleaseComObject(xlStartCell)
+            If xlAllCells IsNot Nothing Then ReleaseComObject(xlAllCells)
         End Try
 
     End Sub
@@ -1132,8 +1132,8 @@ Public Class 報告書
             xlTargetCell.Value = text
 
         Finally
-            If xlTargetCell IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlTargetCell)
-            If xlAllCells IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlAllCells)
+            If xlTargetCell IsNot Nothing Then ReleaseComObject(xlTargetCell)
+            If xlAllCells IsNot Nothing Then ReleaseComObject(xlAllCells)
 
         End Try
     End Sub
@@ -1158,12 +1158,20 @@ Public Class 報告書
             ' NumberFormatLocal reads the code in the format syntax of Excel's current locale.
             xlTargetRange.NumberFormatLocal = formatString
         Finally
-            If xlTargetRange IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlTargetRange)
-            If xlEndCell IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlEndCell)
-            If xlStartCell IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlStartCell)
-            If xlAllCells IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlAllCells)
+            If xlTargetRange IsNot Nothing Then ReleaseComObject(xlTargetRange)
+            If xlEndCell IsNot Nothing Then ReleaseComObject(xlEndCell)
+            If xlStartCell IsNot Nothing Then ReleaseComObject(xlStartCell)
+            If xlAllCells IsNot Nothing Then ReleaseComObject(xlAllCells)
         End Try
 
+    End Sub
+
+    ' The workbook objects are released only where they are COM objects; the Excel stand-in's are not.
+    Private Shared Sub ReleaseComObject(ByVal o As Object)
+        If Runtime.InteropServices.Marshal.IsComObject(o) Then Runtime.InteropServices.Marshal.ReleaseComObject(o)
+    End Sub
+    Private Shared Sub FinalReleaseComObject(ByVal o As Object)
+        If Runtime.InteropServices.Marshal.IsComObject(o) Then Runtime.InteropServices.Marshal.FinalReleaseComObject(o)
     End Sub
 #End Region
 

@@ -993,9 +993,13 @@ Public Class 解析考慮周波数範囲の設定
                 ' The flag is cleared through BeginInvoke, that is, after the messages already
                 ' queued. Layout and resize events caused by SetBounds therefore return early
                 ' instead of recursing.
-                Me.BeginInvoke(Sub()
-                                   isUpdatingSliderPosition = False
-                               End Sub)
+                If Me.IsHandleCreated Then
+                    Me.BeginInvoke(Sub()
+                                       isUpdatingSliderPosition = False
+                                   End Sub)
+                Else
+                    isUpdatingSliderPosition = False
+                End If
             End Try
         End If
     End Sub

@@ -122,7 +122,7 @@ Namespace Microsoft.Reporting.WinForms
         Private ReadOnly 前ボタン As New ToolStripButton("前のページ")
         Private ReadOnly 頁表示 As New ToolStripLabel
         Private ReadOnly 次ボタン As New ToolStripButton("次のページ")
-        Private ReadOnly 内容 As New TextBox With {.Multiline = True, .ReadOnly = True, .WordWrap = False,
+        Private ReadOnly 内容 As New TextBox With {.Multiline = True, .ReadOnly = True, .WordWrap = False, .TabStop = False,
                                                    .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill}
         Private _LocalReport As New LocalReport
         Private 表示モード As DisplayMode
