@@ -22,6 +22,8 @@ Module Mod_基線補正
         ' === 配列の長さと最大振幅の取得 ===
         Dim NN As Integer = Xa.Length
         Dim Xamax As Double = ABSMAX(Xa)
+        ' A wave at rest needs no correction (its peak would be the divisor below).
+        If Xamax = 0 Then Return Xa
 
         ' === 時刻歴波形２回積分 ===
         Dim Ya As Double(,) = 積分_時間領域(Xa, dt)
@@ -68,7 +70,7 @@ Module Mod_基線補正
         ' === 振幅の割合を求める
         Dim cXa(0 To NN - 1) As Double
         ' Rescaling makes the output peak equal the input peak, e.g. Xamax 2.0 and max|Za| 2.5
-        ' give rate 0.8. Za must not be all zero, as its peak is the divisor.
+        ' give rate 0.8.
         Dim rate As Double = Xamax / ABSMAX(Za)
 
         ' === 最後に補正波と元の波の振幅を合わせる

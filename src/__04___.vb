@@ -966,7 +966,7 @@ Public Class 出力04増幅比
     ''' グラフ数値データクリック時
     ''' </summary>
     Private Sub TSMI_数値データ_Click(sender As Object, e As EventArgs) Handles TSMI_数値データ.Click
-        Dim ケース表示名() As String = ケース表示名fromDT(DT_CB表示層アイテム, "", 1, -1)
+        Dim ケース表示名() As String = ケース表示名fromDT(DT_CB表示層アイテム, "リスト名", 1, -1)
 
         Using p1 As New 数値取得
             p1.StartPosition = FormStartPosition.CenterParent

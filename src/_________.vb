@@ -76,6 +76,8 @@ Public Class グラフマーカー表示
         If DataGridView1.IsCurrentCellInEditMode Then
             DataGridView1.EndEdit()
         End If
+        ' The row stays in edit after its cell edit ends; committed here, a copy of _DT holds the typed value.
+        Me.BindingContext(_DT).EndCurrentEdit()
         Tとf整合()
         RaiseEvent DataChanged(Me, _DT)
     End Sub
@@ -83,6 +85,8 @@ Public Class グラフマーカー表示
         If DataGridView1.IsCurrentCellInEditMode Then
             DataGridView1.EndEdit()
         End If
+        ' The row stays in edit after its cell edit ends; committed here, a copy of _DT holds the typed value.
+        Me.BindingContext(_DT).EndCurrentEdit()
         Tとf整合()
         RaiseEvent DataChanged(Me, _DT)
         ' Close only after raising the event, so handlers run before the table is disposed.

@@ -27,6 +27,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
                      ControlStyles.UserPaint Or ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
             BackColor = Color.White
+            Series.Owner = Me
+            ChartAreas.Owner = Me
         End Sub
 
         Public ReadOnly Property ChartAreas As New ChartAreaCollection()

@@ -47,6 +47,13 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         LabelsAngleStep30 = 8
     End Enum
 
+    Friend Module ChartRepaint
+        ''' <summary>Repaints the chart after a change of its data or axes, as the real chart does.</summary>
+        Friend Sub Repaint(owner As Control)
+            If owner IsNot Nothing AndAlso owner.IsHandleCreated AndAlso Not owner.InvokeRequired Then owner.Invalidate()
+        End Sub
+    End Module
+
     Public MustInherit Class ChartNamedElement
         Public Property Name As String = ""
     End Class
@@ -81,6 +88,16 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Class ChartAreaCollection
         Inherits ChartNamedElementCollection(Of ChartArea)
+
+        ''' <summary>The chart holding these areas, repainted when an axis range is set.</summary>
+        Friend Owner As Control
+
+        Protected Overrides Sub InsertItem(index As Integer, item As ChartArea)
+            MyBase.InsertItem(index, item)
+            For Each axis As Axis In {item.AxisX, item.AxisY, item.AxisX2, item.AxisY2}
+                axis.Owner = Owner
+            Next
+        End Sub
     End Class
 
     Public Class LegendCollection
@@ -93,6 +110,14 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Class SeriesCollection
         Inherits ChartNamedElementCollection(Of Series)
+
+        ''' <summary>The chart holding these series, repainted when their points change.</summary>
+        Friend Owner As Control
+
+        Protected Overrides Sub InsertItem(index As Integer, item As Series)
+            MyBase.InsertItem(index, item)
+            item.Points.Owner = Owner
+        End Sub
 
         Public Overloads Function Add(name As String) As Series
             Dim s As New Series(name)
@@ -207,6 +232,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Friend Plot As RectangleF
         Friend Shown As Boolean
 
+        Friend Owner As Control
+
         Friend Sub New(horizontal As Boolean)
             IsHorizontal = horizontal
         End Sub
@@ -218,6 +245,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End Get
             Set(value As Double)
                 _minimum = value : AutoMinimum = Double.NaN
+                Repaint(Owner)
             End Set
         End Property
 
@@ -228,6 +256,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End Get
             Set(value As Double)
                 _maximum = value : AutoMaximum = Double.NaN
+                Repaint(Owner)
             End Set
         End Property
 
@@ -323,6 +352,28 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Class DataPointCollection
         Inherits Collection(Of DataPoint)
+
+        ''' <summary>The chart showing these points; like the real chart it repaints after a change.</summary>
+        Friend Owner As Control
+
+        Protected Overrides Sub InsertItem(index As Integer, item As DataPoint)
+            MyBase.InsertItem(index, item)
+            Changed()
+        End Sub
+
+        Protected Overrides Sub RemoveItem(index As Integer)
+            MyBase.RemoveItem(index)
+            Changed()
+        End Sub
+
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            Changed()
+        End Sub
+
+        Private Sub Changed()
+            Repaint(Owner)
+        End Sub
 
         Public Function AddXY(xValue As Double, yValue As Double) As Integer
             Add(New DataPoint(xValue, yValue))

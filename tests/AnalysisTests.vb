@@ -1,0 +1,51 @@
+Imports System.Numerics
+
+' The analysis (issue 8): TOP画面 一次元地盤応答解析, its convergence and the time-history window 出力01時刻歴.
+Public Class AnalysisTests
+
+    Private Const Clay As String = "非線形(土研式モデル,洪積粘土)"
+
+    <Fact>
+    Public Sub ElasticLayerAmplifiesTheSineAsTheClosedFormAndTheTimeHistoryWindowFindsTheSamePeaks()
+        Dim top = TestModel.Analysed()
+        Dim peak = top.DS1.DT解析結果_ピーク値
+        Assert.True(CBool(top.DS1.DTデータ済(0)("一次元地盤応答解析")))
+        ' Surface over base at the sine's frequency: 1/|cos(ωH/Vs*)|, Vs* = Vs√(1+2ih).
+        Dim ω = 2 * Math.PI * TestModel.SineHz
+        Dim closed = 1 / Complex.Abs(Complex.Cos(ω * TestModel.H / (TestModel.Vs * Complex.Sqrt(New Complex(1, 2 * TestModel.Damping)))))
+        Assert.InRange(CDbl(peak(0)("加速度")) / CDbl(peak(1)("加速度")), closed * 0.99, closed * 1.01)
+
+        ' Case 1 is layer 1 (Uavd E+F), case 3 its γτ: each maximum is TOP画面's peak of that layer.
+        Using w = TestModel.Opened(Of 出力01時刻歴)()
+            Dim uavd = CType(TestModel.Field(w, "DT時刻歴_最大値Uavd"), DataTable)(0)
+            Dim γτ = CType(TestModel.Field(w, "DT時刻歴_最大値γτ"), DataTable)(0)
+            For Each pair In {({"加速度", "Ua"}), ({"速度", "Uv"}), ({"変位", "Ud"}), ({"γmax", "γ"}), ({"τ", "τ"})}
+                Dim row = If(pair(1).Length > 1, uavd, γτ)
+                Dim windowMax = Math.Max(-CDbl(row(pair(1) & "_Min")), CDbl(row(pair(1) & "_Max")))
+                Assert.InRange(windowMax / Math.Abs(CDbl(peak(0)(pair(0)))), 0.999, 1.001)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConvergenceEndsWhenAPassChangesNothingAndStopsAtTheIterationLimit()
+        ' Elastic: the second pass changes nothing, which counts as 0 %.
+        TestModel.Analysed()
+        Assert.StartsWith("試行回数：2 / 20", TestModel.LastProgress)
+        ' A nonlinear layer with 収束最大回数 = 1: the progress window offers OK, not converged.
+        Dim top = TestModel.Analysed(Clay, iterations:=1)
+        Assert.EndsWith("最大回数に達しました（未収束） | OK", TestModel.LastProgress)
+        Assert.True(CBool(top.DS1.DTデータ済(0)("一次元地盤応答解析")))
+    End Sub
+
+    <Fact>
+    Public Sub TableModelGetsItsTableCodesAndRunsPastItsLastStrain()
+        Dim top = TestModel.Loaded(Clay)
+        ' 表_対数設定 対数 → 1, 表_超過時 接線連続 → 1 (the defaults).
+        Assert.Equal({1.0, 1.0}, CType(TestModel.Invoke(top, "MAT_Parameter格納", Clay, 0), Double()))
+        top = TestModel.Analysed(Clay)
+        Assert.True(CBool(top.DS1.DTデータ済(0)("一次元地盤応答解析")))
+        Assert.True(CDbl(top.DS1.DT解析結果_ピーク値(0)("γmax")) > 0.0001)
+    End Sub
+
+End Class
