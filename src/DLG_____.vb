@@ -815,7 +815,9 @@ Public Class 入力波選択
             Dim Value As Object = DGV登録入力波一覧.Rows(e.RowIndex).Cells("ファイル名").Value
             選択入力波ファイル名 = Mod_func.GetSafeString(Value, True)
 
-            If DGV登録入力波一覧.CurrentCell IsNot Nothing Then
+            ' Mono raises CellClick before it selects the clicked cell; taking the ID only from a
+            ' selected cell leaves SelectionChanged to load the newly clicked wave.
+            If DGV登録入力波一覧.CurrentCell IsNot Nothing AndAlso DGV登録入力波一覧.CurrentCell.Selected Then
                 選択入力波ID = DGV登録入力波一覧.CurrentCell.RowIndex
             End If
 

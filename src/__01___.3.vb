@@ -35,11 +35,11 @@ Partial Public Class 出力01時刻歴
 
                     Dim ケース表示名 As String() = Nothing
                     Select Case Chartx.Name
-                        Case Chart時刻歴Ua?.Name : ケース表示名 = ケース表示名fromDT(DT_CB表示層アイテム_Uavd, "", 1, -1)
-                        Case Chart時刻歴Uv?.Name : ケース表示名 = ケース表示名fromDT(DT_CB表示層アイテム_Uavd, "", 1, -1)
-                        Case Chart時刻歴Ud?.Name : ケース表示名 = ケース表示名fromDT(DT_CB表示層アイテム_Uavd, "", 1, -1)
-                        Case Chart時刻歴γ?.Name : ケース表示名 = ケース表示名fromDT(DT_CB表示層アイテム_γτ, "", 1, -1)
-                        Case Chart時刻歴τ?.Name : ケース表示名 = ケース表示名fromDT(DT_CB表示層アイテム_γτ, "", 1, -1)
+                        Case Chart時刻歴Ua?.Name : ケース表示名 = ケース表示名fromDT(DT_CB表示層アイテム_Uavd, "リスト名", 1, -1)
+                        Case Chart時刻歴Uv?.Name : ケース表示名 = ケース表示名fromDT(DT_CB表示層アイテム_Uavd, "リスト名", 1, -1)
+                        Case Chart時刻歴Ud?.Name : ケース表示名 = ケース表示名fromDT(DT_CB表示層アイテム_Uavd, "リスト名", 1, -1)
+                        Case Chart時刻歴γ?.Name : ケース表示名 = ケース表示名fromDT(DT_CB表示層アイテム_γτ, "リスト名", 1, -1)
+                        Case Chart時刻歴τ?.Name : ケース表示名 = ケース表示名fromDT(DT_CB表示層アイテム_γτ, "リスト名", 1, -1)
                         Case Chart_τ_γ1?.Name : ケース表示名 = {"応力（kN/m2）"}
                         Case Chart_τ_γ2?.Name : ケース表示名 = {"応力（kN/m2）"}
                         Case Chart_τ_γ3?.Name : ケース表示名 = {"応力（kN/m2）"}

@@ -240,7 +240,7 @@ Partial Public Class 出力02スペクトル
                 DT結果 = DT結果τ
                 DT_CB表示層アイテム = DT_CB表示層アイテム_γτ
         End Select
-        ケース表示名 = ケース表示名fromDT(DT_CB表示層アイテム, "", 1, -1)
+        ケース表示名 = ケース表示名fromDT(DT_CB表示層アイテム, "リスト名", 1, -1)
 
 
         If DT結果 Is Nothing OrElse DT結果.Columns.Count = 0 Then Exit Sub

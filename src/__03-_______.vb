@@ -302,7 +302,7 @@ Partial Public Class 出力03応答スペクトル
                 DTx = DT結果Ud
         End Select
 
-        ケース表示名 = ケース表示名fromDT(DT_CB表示層アイテム_Uavd, "", 1, -1)
+        ケース表示名 = ケース表示名fromDT(DT_CB表示層アイテム_Uavd, "リスト名", 1, -1)
 
         If DTx Is Nothing OrElse DTx.Columns.Count = 0 Then Exit Sub
 

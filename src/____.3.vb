@@ -93,6 +93,24 @@ Jump_Create_SetBTN:
 
     End Sub
 
+    ''' <summary>
+    ''' Mono's DataGridView.Sort(column, direction) raises no SortCompare and compares the depths as
+    ''' text when a blank row is present, so the rows are sorted through DGV地盤データ_SortCompare here.
+    ''' </summary>
+    Private Class 深度比較
+        Implements IComparer
+        Private ReadOnly f As 地盤入力
+        Public Sub New(f As 地盤入力)
+            Me.f = f
+        End Sub
+        Public Function Compare(x As Object, y As Object) As Integer Implements IComparer.Compare
+            Dim r1 = DirectCast(x, DataGridViewRow), r2 = DirectCast(y, DataGridViewRow)
+            Dim e As New DataGridViewSortCompareEventArgs(f.DGV地盤データ.Columns(1), r1.Cells(1).Value, r2.Cells(1).Value, r1.Index, r2.Index)
+            f.DGV地盤データ_SortCompare(f.DGV地盤データ, e)
+            Return e.SortResult
+        End Function
+    End Class
+
     ' ------------------------------------------------------------------ メソッド
     Private Sub 層Noリナンバー()
 

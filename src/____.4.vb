@@ -147,7 +147,7 @@ Partial Public Class 地盤入力
                     ' so later sorts by the user keep the default comparison.
                     AddHandler DGV地盤データ.SortCompare, AddressOf DGV地盤データ_SortCompare
                     Try
-                        DGV地盤データ.Sort(DGV地盤データ.Columns(1), ListSortDirection.Ascending)
+                        DGV地盤データ.Sort(New 深度比較(Me))
                     Finally
                         RemoveHandler DGV地盤データ.SortCompare, AddressOf DGV地盤データ_SortCompare
                     End Try

@@ -215,7 +215,7 @@ Partial Public Class 地盤入力
             AddHandler DGV地盤データ.SortCompare, AddressOf DGV地盤データ_SortCompare
             ' Sorts on the grid's column index 1, ascending, using DGV地盤データ_SortCompare for the
             ' comparison.
-            DGV地盤データ.Sort(DGV地盤データ.Columns(1), ListSortDirection.Ascending)
+            DGV地盤データ.Sort(New 深度比較(Me))
             DGV地盤データ.Refresh()
 
             'DTにRead

@@ -73,6 +73,8 @@ Public Class 材料入力10直接表指定
                 ' Starts on the first data column rather than the read-only label column.
                 DataGridView1.CurrentCell = DataGridView1(1, 0)
             End If
+            ' Drawn here because Mono raises no CellEnter when the grid takes the focus on showing.
+            グラフ作図()
         Catch ex As Exception
             MessageBox.Show("初期化処理中にエラーが発生しました。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.BeginInvoke(New Action(AddressOf Me.Close))

@@ -1081,7 +1081,8 @@ Public Class 解析考慮周波数範囲の設定
         Dim axisMin As Double = chartArea.AxisX.Minimum
         Dim axisMax As Double = chartArea.AxisX.Maximum
         Dim axisRange As Double = axisMax - axisMin
-        If axisRange <= 0.0001 Then Exit Sub
+        ' Not (> ) also leaves on NaN, the range of an axis that has no points yet (first paint).
+        If Not axisRange > 0.0001 Then Exit Sub
 
         Dim sliderRange As Double = RangeSlider1.Maximum - RangeSlider1.Minimum
         If sliderRange <= 0.0001 Then Exit Sub
@@ -1891,6 +1892,8 @@ Public Class 解析考慮周波数範囲の設定
         Chartフーリエa.DataSource = DT_renew
         Chartフーリエa.Series(0).YValueMembers = "調整前"
         Chartフーリエa.Series(1).YValueMembers = "調整後"
+        Chartフーリエa.Series(0).XValueMember = X軸TorF表示
+        Chartフーリエa.Series(1).XValueMember = X軸TorF表示
 
         Dim SeriesNames As String() = {"調整前", "調整後"}
         Using HYOUJI As New 数値取得
@@ -1948,6 +1951,9 @@ Public Class 解析考慮周波数範囲の設定
             If Chart時刻歴a.Series.Count > 0 Then Chart時刻歴a.Series(0).YValueMembers = "調整前"
             If Chart時刻歴a.Series.Count > 1 Then Chart時刻歴a.Series(1).YValueMembers = "調整後"
         End If
+        For Each s In Chart時刻歴a.Series
+            s.XValueMember = "Time"
+        Next
 
         Using HYOUJI As New 数値取得
             HYOUJI.StartPosition = FormStartPosition.CenterParent

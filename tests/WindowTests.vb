@@ -1,34 +1,116 @@
 Imports System.Numerics
+Imports System.Reflection
 
-' The windows no issue names, opened after TestModel's analysis or on its model: 出力04増幅比, 地盤入力 and
-' its material forms, 入力波選択, the detailed settings, the frequency range and the chart dialogs.
+' The windows no issue names, on TestModel's model: 出力04増幅比 with its marker window グラフマーカー表示,
+' 地盤入力 (its sort and its direct-table form 材料入力10直接表指定), 入力波選択 and 解析考慮周波数範囲の設定.
 Public Class WindowTests
 
     Private Shared ReadOnly ω As Double = 2 * Math.PI * TestModel.SineHz
+    ' Surface over base at the sine's frequency: 1/|cos(ωH/Vs*)|, Vs* = Vs√(1+2ih).
+    Private Shared ReadOnly Closed As Double = 1 / Complex.Abs(Complex.Cos(ω * TestModel.H / (TestModel.Vs * Complex.Sqrt(New Complex(1, 2 * TestModel.Damping)))))
+
+    ''' <summary>TestModel's analysis with one amplification case, layer 1 over layer 2 (both E+F).</summary>
+    Private Shared Function Amplification() As 出力04増幅比
+        TestModel.Analysed().DS1.DT増幅比_ケース.Rows.Add(1, "複合波E+F", 2, "複合波E+F")
+        Return TestModel.Opened(Of 出力04増幅比)()
+    End Function
 
     <Fact>
     Public Sub AmplificationOfTheElasticLayerAtTheSineIsTheClosedForm()
-        Dim top = TestModel.Analysed()
-        top.DS1.DT増幅比_ケース.Rows.Add(1, "複合波E+F", 2, "複合波E+F")
-        Using w = TestModel.Opened(Of 出力04増幅比)()
+        Using w = Amplification()
             Dim result = CType(TestModel.Field(w, "DT結果"), DataTable)
             Dim row = result.AsEnumerable().OrderBy(Function(r) Math.Abs(CDbl(r("f")) - TestModel.SineHz)).First()
-            Dim closed = 1 / Complex.Abs(Complex.Cos(ω * TestModel.H / (TestModel.Vs * Complex.Sqrt(New Complex(1, 2 * TestModel.Damping)))))
-            Assert.InRange(CDbl(row("ケース1")), closed * 0.99, closed * 1.01)
-            Dim marker = CType(TestModel.Field(w, "DTグラフマーカー"), DataTable)
-            Console.WriteLine("DBG marker rows=" & marker.Rows.Count & " cols=" & String.Join(",", marker.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)))
-            TestModel.Invoke(w, "DTグラフマーカー生成", w.CB_表示ケース1)
-            marker = CType(TestModel.Field(w, "DTグラフマーカー"), DataTable).Copy()
-            marker.Rows(0)("f") = 2.0 : marker.Rows(0)("T") = 0.5
-            Using d As New グラフマーカー表示(marker, {True, False, True}, {"a", "b", "c"})
-                AddHandler d.DataChanged, Sub(snd, t) Console.WriteLine("DBG changed f=" & t.Rows(0)("f").ToString & " T=" & t.Rows(0)("T").ToString & " copyf=" & t.Copy().Rows(0)("f").ToString & " state=" & t.Rows(0).RowState.ToString & " prop=" & t.Rows(0).HasVersion(DataRowVersion.Proposed))
+            Assert.InRange(CDbl(row("ケース1")), Closed * 0.99, Closed * 1.01)
+            Assert.Equal(result.Rows.Count, w.Chart増幅比.Series(0).Points.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MarkerTypedInTheMarkerWindowIsDrawnOnTheAmplificationCurve()
+        Using w = Amplification()
+            TestModel.Invoke(w, "DTグラフマーカー生成", w.CB_表示ケース1)   ' as 出力>>> builds it
+            Using d As New グラフマーカー表示(CType(TestModel.Field(w, "DTグラフマーカー"), DataTable), {True, False, True}, {"ケース名", "周期", "周波数"})
+                AddHandler d.DataChanged, Sub(s, t) TestModel.Invoke(w, "グラフマーカー表示FormDataChanged", s, t)
                 d.Show() : TestModel.Pump(Function() True)
-                Dim g = CType(TestModel.Field(d, "_DataGridView1"), DataGridView)
-                g.CurrentCell = g(2, 0) : g.BeginEdit(True) : g.EditingControl.Text = "2.5" : g.NotifyCurrentCellDirty(True)
-                TestModel.Invoke(d, "BT適用_Click", d, EventArgs.Empty)
+                ' The user types the frequency and clicks 適用.
+                Dim g = d.DataGridView1
+                g.CurrentCell = g(2, 0) : g.BeginEdit(True)
+                g.EditingControl.Text = TestModel.SineHz.ToString("R") : g.NotifyCurrentCellDirty(True)
+                TestModel.Invoke(d, "BT適用_Click", d.BT適用, EventArgs.Empty)
+                Dim marker = w.Chart増幅比.Series(3).Points.Single()
+                Assert.Equal(TestModel.SineHz, marker.XValue, 9)
+                Assert.InRange(marker.YValues(0), Closed * 0.99, Closed * 1.01)
             End Using
-            Dim s3 = w.Chart増幅比.Series(3)
-            Console.WriteLine("DBG rows=" & marker.Rows.Count & " name=" & marker.Rows(0)(0).ToString & " pts=" & s3.Points.Count & " " & If(s3.Points.Count > 0, s3.Points(0).XValue & "," & s3.Points(0).YValues(0), "") & " sel=" & w.CB_表示ケース1.SelectedIndex & " kn=" & CType(TestModel.Field(w, "DTケース名"), DataTable).Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DirectTableFormDrawsTheLayersTableWhenItOpens()
+        Dim top = TestModel.Loaded("非線形(土研式モデル,洪積粘土)")
+        top.DS1.DTGrand(0)("モデル") = "非線形(直接表指定)" : top.DS1.DTGrand(0)("モデルID") = 10
+        Using g As New 地盤入力()
+            TestModel.Invoke(g, "地盤入力_Load", g, EventArgs.Empty)   ' Shown would ask for a licence
+            g.DGV地盤データ.CurrentCell = g.DGV地盤データ("モデル設定", 0)
+            Using f As New 材料入力10直接表指定() With {.Owner = g}
+                f.Show() : TestModel.Pump(Function() True)
+                Dim pts = f.Chart1.Series("G/Gmax").Points
+                Assert.Equal({0.000001, 0.00001, 0.00003, 0.0001}, pts.Select(Function(p) p.XValue).ToArray())
+                Assert.Equal(1 / (1 + 0.0001 / 0.0005), pts(3).YValues(0), 3)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SortButtonOrdersTheLayersByDepthWithBlankRowsLast()
+        TestModel.Loaded().DS1.DTGrand設定(0)("RB_Vs") = 4   ' Vs entered directly
+        Using g As New 地盤入力()
+            TestModel.Invoke(g, "地盤入力_Load", g, EventArgs.Empty)
+            Dim d = g.DGV地盤データ
+            d("深度", 0).Value = 20.0 : d("深度", 1).Value = "5"   ' typed text, as a new cell holds it
+            g.GetType().GetField("isEventabled", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(g, True)   ' set by Shown
+            TestModel.Invoke(g, "BT_ソート_Click", g, EventArgs.Empty)
+            Assert.Equal({5.0, 20.0}, {CDbl(d("深度", 0).Value), CDbl(d("深度", 1).Value)})
+            Assert.Equal(500.0, CDbl(d("Vs", 0).Value))   ' the row moved with its depth
+            Assert.True(IsDBNull(d("深度", 2).Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClickingARegisteredWaveLoadsIt()
+        Dim top = TestModel.Loaded()
+        Dim path = IO.Path.Combine(top.WavePath, "WindowTests.trw")
+        IO.Directory.CreateDirectory(top.WavePath)
+        IO.File.WriteAllLines(path, {"trw-file", "clicked", "複合波（E+F）", "0.01", "3", "0.5", "", "0.1", "-0.5", "0.2"}, Text.Encoding.GetEncoding("Shift_JIS"))
+        Try
+            Using f As New 入力波選択()
+                f.Show() : TestModel.Pump(Function() True)
+                Dim d = f.DGV登録入力波一覧
+                Dim row = d.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("ファイル名").Value) = "WindowTests.trw").Index
+                Dim cell = d.GetCellDisplayRectangle(d.Columns("登録名").Index, row, False)
+                ' The user's click, through the grid's own mouse handling.
+                GetType(DataGridView).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).
+                    Invoke(d, {New MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0)})
+                Assert.Equal("加速度MAX:0.500(m/s2)", f.Label加速度MAX.Text)
+                Assert.Equal({0.1, -0.5, 0.2}, CType(TestModel.Field(f, "DT使用入力波"), DataTable).AsEnumerable().Select(Function(r) CDbl(r("加速度"))).ToArray())
+            End Using
+        Finally
+            IO.File.Delete(path)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FrequencyRangeWindowOpensOnTheWaveAndFindsTheSine()
+        ' As in a file saved once the band was set; the first paint then comes before Shown has given
+        ' the charts their data.
+        TestModel.Loaded().DS1.DTVarious(0)("入力波変更") = False
+        Using f As New 解析考慮周波数範囲の設定()
+            f.Show()
+            TestModel.Pump(Function() Not CBool(TestModel.Field(f, "isResizing")))
+            Dim spectrum = CType(TestModel.Field(f, "Ca_ORG平滑化"), Double())
+            Dim f軸 = CType(TestModel.Field(f, "列f"), Double())
+            Dim peak = Array.IndexOf(spectrum, spectrum.Max())
+            Assert.InRange(f軸(peak), TestModel.SineHz - 0.1, TestModel.SineHz + 0.1)
+            Assert.True(f.Chartフーリエa.Series(0).Points.Count > 1)
         End Using
     End Sub
 
