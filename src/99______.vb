@@ -1043,4 +1043,14 @@ Module Mod_ツール制御
         Return False
     End Function
 
+    ''' <summary>
+    ''' One progress step on the progress form: cases done out of all, as 出力01時刻歴 and 出力04増幅比
+    ''' write it inline.
+    ''' </summary>
+    Public Sub SetProgressValue(fProgress As ProgressForm, 現在 As Integer, 全数 As Integer)
+        If fProgress.IsDisposed Then Return
+        fProgress.lblCount.Text = $"解析ケース： {現在} / {全数}"
+        fProgress.lblError.Text = $"計算中... ({現在 / 全数:P0})"
+    End Sub
+
 End Module

@@ -400,16 +400,6 @@ Partial Public Class 出力02スペクトル
     End Sub '----- Public Sub SpectrumCalculation
 
     ''' <summary>
-    ''' One progress step on the progress form: cases done out of all, as 出力01時刻歴 and 出力04増幅比
-    ''' write it inline.
-    ''' </summary>
-    Friend Shared Sub SetProgressValue(fProgress As ProgressForm, 現在 As Integer, 全数 As Integer)
-        If fProgress.IsDisposed Then Return
-        fProgress.lblCount.Text = $"解析ケース： {現在} / {全数}"
-        fProgress.lblError.Text = $"計算中... ({現在 / 全数:P0})"
-    End Sub
-
-    ''' <summary>
     ''' Smooths only the cases picked in the three Uavd combos, where item 0 means none, so
     ''' SelectedIndex - 1 is the case index. A pick equal to an earlier combo is skipped, and a case
     ''' whose layer exceeds 層数 cannot be picked. A case with no spectrum gets an empty array.

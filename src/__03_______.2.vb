@@ -207,12 +207,7 @@ Partial Public Class 出力03応答スペクトル
                 Next
 
                 Dim currentCount As Integer = Threading.Interlocked.Increment(計算済数)
-                fProgress.BeginInvoke(Sub()
-                                          If Not fProgress.IsDisposed Then
-                                              fProgress.lblCount.Text = $"解析ケース： {currentCount} / {計算総数}"
-                                              fProgress.lblError.Text = $"計算中... ({CSng(currentCount) / 計算総数:P0})"
-                                          End If
-                                      End Sub)
+                fProgress.BeginInvoke(Sub() SetProgressValue(fProgress, currentCount, 計算総数))
             Next
         Next
     End Sub
