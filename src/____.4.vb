@@ -143,14 +143,7 @@ Partial Public Class 地盤入力
                 Dim e As Boolean = isEventabled
                 isEventabled = False
                 Try
-                    ' The custom comparer is attached only for this sort and removed in Finally,
-                    ' so later sorts by the user keep the default comparison.
-                    AddHandler DGV地盤データ.SortCompare, AddressOf DGV地盤データ_SortCompare
-                    Try
-                        DGV地盤データ.Sort(New 深度比較(Me))
-                    Finally
-                        RemoveHandler DGV地盤データ.SortCompare, AddressOf DGV地盤データ_SortCompare
-                    End Try
+                    DGV地盤データ.Sort(New 深度比較(Me))
 
                     ' The grid has been reordered, so it is repainted and the layer numbers are
                     ' renumbered before the check reports success.

@@ -212,7 +212,6 @@ Partial Public Class 地盤入力
         isEventabled = False
         Try
             'データソート
-            AddHandler DGV地盤データ.SortCompare, AddressOf DGV地盤データ_SortCompare
             ' Sorts on the grid's column index 1, ascending, using DGV地盤データ_SortCompare for the
             ' comparison.
             DGV地盤データ.Sort(New 深度比較(Me))
