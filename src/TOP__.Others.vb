@@ -32,23 +32,6 @@ Partial Public Class TOP画面
 
         Select Case 選択モデル
             Case "弾性"
-            Case "非線形(土研式モデル,砂質土)"
-                If Not 条件成立(Me.DS1.DTMat土研砂質土, MatIndex) Then Exit Select
-
-                ' Percent inputs are divided by 100 here and below, so an hmax of 20 is stored as
-                ' 0.2.
-                ReDim 値(2) ' hmax(フラグが0の時に使用), Ko, CC値[%]
-                値(0) = Dbl0(Me.DS1.DTMat土研砂質土.Rows(MatIndex)("hmax")) / 100
-                値(1) = Dbl0(Me.DS1.DTMat土研砂質土.Rows(MatIndex)("Ko"))
-                値(2) = Dbl0(Me.DS1.DTMat土研砂質土.Rows(MatIndex)("単位変換"))
-
-            Case "非線形(土研式モデル,沖積粘土)"
-                If Not 条件成立(Me.DS1.DTMat土研沖積粘土, MatIndex) Then Exit Select
-
-                ReDim 値(1)
-                値(0) = Dbl0(Me.DS1.DTMat土研沖積粘土.Rows(MatIndex)("Ko"))
-                値(1) = Dbl0(Me.DS1.DTMat土研沖積粘土.Rows(MatIndex)("単位変換"))
-
             Case "非線形(双曲線モデル)"
                 If Not 条件成立(Me.DS1.DTMat双曲線モデル, MatIndex) Then Exit Select
 
@@ -78,7 +61,7 @@ Partial Public Class TOP画面
                 値(2) = Dbl0(Me.DS1.DTMatROモデル.Rows(MatIndex)("β"))
                 値(3) = Dbl0(Me.DS1.DTMatROモデル.Rows(MatIndex)("hmin")) / 100
 
-            Case "非線形(直接表指定)", "非線形(土研式モデル,洪積粘土)", "非線形(建築基準法モデル,砂)", "非線形(建築基準法モデル,粘土)"
+            Case "非線形(直接表指定)", "非線形(土研式モデル,砂質土)", "非線形(土研式モデル,沖積粘土)", "非線形(土研式モデル,洪積粘土)", "非線形(建築基準法モデル,砂)", "非線形(建築基準法モデル,粘土)"
 
                 ' Without a basic-settings row the default one-element array is returned, not two
                 ' codes.

@@ -192,11 +192,11 @@ Jump_Create_SetBTN:
                         Dim 算定N値 As Double = Convert.ToDouble(N値)
 
                         Select Case 土質
-                            Case "沖積砂質土", "沖積粘性土"
+                            Case "沖積砂質土", "洪積砂質土"
                                 算定N値 = Math.Max(1, Math.Min(50, 算定N値))
                                 Me.DGV地盤データ("Vs", 層i).Value = 80 * (算定N値 ^ (1 / 3))
 
-                            Case "洪積砂質土", "洪積粘性土"
+                            Case "沖積粘性土", "洪積粘性土"
                                 算定N値 = Math.Max(1, Math.Min(25, 算定N値))
                                 Me.DGV地盤データ("Vs", 層i).Value = 100 * (算定N値 ^ (1 / 3))
 

@@ -43,6 +43,11 @@ Public Class AnalysisTests
         Dim top = TestModel.Loaded(Clay)
         ' 表_対数設定 対数 → 1, 表_超過時 接線連続 → 1 (the defaults).
         Assert.Equal({1.0, 1.0}, CType(TestModel.Invoke(top, "MAT_Parameter格納", Clay, 0), Double()))
+        ' 土研式 砂質土 and 沖積粘土 are tables too: 自然 → 2, 完全塑性 → 2.
+        top.DS1.DT詳細設定_基本設定(0)("表_対数設定") = "自然" : top.DS1.DT詳細設定_基本設定(0)("表_超過時") = "完全塑性"
+        For Each model In {"非線形(土研式モデル,砂質土)", "非線形(土研式モデル,沖積粘土)"}
+            Assert.Equal({2.0, 2.0}, CType(TestModel.Invoke(top, "MAT_Parameter格納", model, 0), Double()))
+        Next
         top = TestModel.Analysed(Clay)
         Assert.True(CBool(top.DS1.DTデータ済(0)("一次元地盤応答解析")))
         Assert.True(CDbl(top.DS1.DT解析結果_ピーク値(0)("γmax")) > 0.0001)

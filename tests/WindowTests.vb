@@ -76,6 +76,22 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub VsFromNBy道示FollowsClayOrSand()
+        TestModel.Loaded()   ' RB_Vs 1: 道示
+        Using g As New 地盤入力()
+            TestModel.Invoke(g, "地盤入力_Load", g, EventArgs.Empty)
+            Assert.True(g.RB_Vs_道示.Checked)
+            g.GetType().GetField("isEventabled", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(g, True)   ' set by Shown
+            Dim d = g.DGV地盤データ
+            d("N値", 0).Value = 8.0 : d("土質", 0).Value = "沖積粘性土"
+            d("N値", 1).Value = 8.0 : d("土質", 1).Value = "洪積砂質土"
+            ' 粘性土 100·N^(1/3), 砂質土 80·N^(1/3).
+            Assert.Equal(200.0, CDbl(d("Vs", 0).Value), 6)
+            Assert.Equal(160.0, CDbl(d("Vs", 1).Value), 6)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ClickingARegisteredWaveLoadsIt()
         Dim top = TestModel.Loaded()
         Dim path = IO.Path.Combine(top.WavePath, "WindowTests.trw")
