@@ -872,6 +872,8 @@ Public Class 解析考慮周波数範囲の設定
             X軸範囲セット_指定maxmin(Chartフーリエa, 1, DT_ChartSetting, CeilingMath5(frequencyRange.Item1, 0.5), 0,
                                     frequencyRange.Item1, frequencyRange.Item2)
             スライダー描画位置再設定()
+            スライダー最大最小設定()
+            スライダー範囲セット(CDbl(NUD開始.Value), CDbl(NUD終了.Value))
 
             時刻歴a調整後生成()
             If Xa_ORG Is Nothing OrElse Xa_CUT Is Nothing OrElse 列Time Is Nothing Then

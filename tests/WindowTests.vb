@@ -114,4 +114,19 @@ Public Class WindowTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub FrequencyRangeSliderShowsTheBandAfterTheTimeHistoryIsRecalculated()
+        TestModel.Loaded()
+        Using f = TestModel.Opened(Of 解析考慮周波数範囲の設定)()
+            f.NUD開始.Value = 5 : f.NUD終了.Value = 15
+            TestModel.Invoke(f, "BT時刻歴計算_Click", f, EventArgs.Empty)
+            TestModel.Pump(Function() f.BT時刻歴計算.Enabled)
+            ' The log axis re-set from the points: a thumb's place along the track is its place on the axis.
+            Dim s = f.RangeSlider1, x = f.Chartフーリエa.ChartAreas(0).AxisX
+            Dim at = Function(v As Single) LOGfromRATIO((v - s.Minimum) / (s.Maximum - s.Minimum), x.Maximum, x.Minimum)
+            Assert.InRange(at(s.StartValue), CDbl(f.NUD開始.Value) - 0.05, CDbl(f.NUD開始.Value) + 0.05)
+            Assert.InRange(at(s.EndValue), CDbl(f.NUD終了.Value) - 0.05, CDbl(f.NUD終了.Value) + 0.05)
+        End Using
+    End Sub
+
 End Class
