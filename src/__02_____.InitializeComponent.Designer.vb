@@ -139,14 +139,14 @@ Partial Class 出力02スペクトル
         Me.γτ.HeaderText = "γτ" : Me.γτ.Name = "γτ" : Me.γτ.Width = 80
 
         '表の見出し (表の列見出しの上に重ねる)
-        Me.PictureBox2.BorderStyle = BorderStyle.FixedSingle : Me.PictureBox2.Bounds = New Rectangle(44, 13, 160, 20)
-        Me.PictureBox3.BorderStyle = BorderStyle.FixedSingle : Me.PictureBox3.Bounds = New Rectangle(44, 33, 80, 20)
-        Me.PictureBox4.BorderStyle = BorderStyle.FixedSingle : Me.PictureBox4.Bounds = New Rectangle(124, 33, 80, 20)
-        Me.PictureBox1.BorderStyle = BorderStyle.FixedSingle : Me.PictureBox1.Bounds = New Rectangle(204, 13, 80, 40)
-        Me.Label7.AutoSize = True : Me.Label7.Location = New Point(73, 16) : Me.Label7.Text = "加速度・速度・変位"
-        Me.Label9.AutoSize = True : Me.Label9.Location = New Point(54, 36) : Me.Label9.Text = "複合波E+F"
-        Me.Label10.AutoSize = True : Me.Label10.Location = New Point(138, 37) : Me.Label10.Text = "入射波E"
-        Me.Label8.AutoSize = True : Me.Label8.Location = New Point(210, 21) : Me.Label8.Text = "せん断ひずみ" & vbCrLf & "せん断応力"
+        Me.PictureBox2.BorderStyle = BorderStyle.FixedSingle : Me.PictureBox2.Bounds = New Rectangle(44, 13, 160, 20) : Me.PictureBox2.Name = "PictureBox2"
+        Me.PictureBox3.BorderStyle = BorderStyle.FixedSingle : Me.PictureBox3.Bounds = New Rectangle(44, 33, 80, 20) : Me.PictureBox3.Name = "PictureBox3"
+        Me.PictureBox4.BorderStyle = BorderStyle.FixedSingle : Me.PictureBox4.Bounds = New Rectangle(124, 33, 80, 20) : Me.PictureBox4.Name = "PictureBox4"
+        Me.PictureBox1.BorderStyle = BorderStyle.FixedSingle : Me.PictureBox1.Bounds = New Rectangle(204, 13, 80, 40) : Me.PictureBox1.Name = "PictureBox1"
+        Me.Label7.AutoSize = True : Me.Label7.Location = New Point(73, 16) : Me.Label7.Name = "Label7" : Me.Label7.Text = "加速度・速度・変位"
+        Me.Label9.AutoSize = True : Me.Label9.Location = New Point(54, 36) : Me.Label9.Name = "Label9" : Me.Label9.Text = "複合波E+F"
+        Me.Label10.AutoSize = True : Me.Label10.Location = New Point(138, 37) : Me.Label10.Name = "Label10" : Me.Label10.Text = "入射波E"
+        Me.Label8.AutoSize = True : Me.Label8.Location = New Point(210, 21) : Me.Label8.Name = "Label8" : Me.Label8.Text = "せん断ひずみ" & vbCrLf & "せん断応力"
 
         Me.StatusStrip1.Items.Add(Me.ToolStripStatusLabel1)
         Me.StatusStrip1.Name = "StatusStrip1"
@@ -154,10 +154,29 @@ Partial Class 出力02スペクトル
 
         Me.ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Me.TSM_Item_切り取り, Me.TSM_Item_コピー, Me.TSM_Item_貼り付け, Me.TSM_Item_削除, Me.ToolStripSeparator1, Me.TSM_Item_選択範囲全てをON, Me.TSM_Item_選択範囲全てをOFF})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
+        Me.TSM_Item_切り取り.Name = "TSM_Item_切り取り"
+        Me.TSM_Item_コピー.Name = "TSM_Item_コピー"
+        Me.TSM_Item_貼り付け.Name = "TSM_Item_貼り付け"
+        Me.TSM_Item_削除.Name = "TSM_Item_削除"
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.TSM_Item_選択範囲全てをON.Name = "TSM_Item_選択範囲全てをON"
+        Me.TSM_Item_選択範囲全てをOFF.Name = "TSM_Item_選択範囲全てをOFF"
         Me.ContextMenuStrip2.Items.AddRange(New ToolStripItem() {Me.TSMI_数値データ, Me.TSMI_グラフの設定, Me.ToolStripSeparator2, Me.TSMI_Y軸範囲自動, Me.TSMI_X軸範囲自動, Me.ToolStripSeparator3, Me.Y軸対数目盛ToolStripMenuItem, Me.X軸対数目盛ToolStripMenuItem, Me.ToolStripSeparator4, Me.周波数f表示ToolStripMenuItem, Me.周期T表示ToolStripMenuItem})
         Me.ContextMenuStrip2.Name = "ContextMenuStrip2"
+        Me.TSMI_数値データ.Name = "TSMI_数値データ"
+        Me.TSMI_グラフの設定.Name = "TSMI_グラフの設定"
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        Me.TSMI_Y軸範囲自動.Name = "TSMI_Y軸範囲自動"
+        Me.TSMI_X軸範囲自動.Name = "TSMI_X軸範囲自動"
+        Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
+        Me.Y軸対数目盛ToolStripMenuItem.Name = "Y軸対数目盛ToolStripMenuItem"
+        Me.X軸対数目盛ToolStripMenuItem.Name = "X軸対数目盛ToolStripMenuItem"
+        Me.ToolStripSeparator4.Name = "ToolStripSeparator4"
+        Me.周波数f表示ToolStripMenuItem.Name = "周波数f表示ToolStripMenuItem"
+        Me.周期T表示ToolStripMenuItem.Name = "周期T表示ToolStripMenuItem"
         Me.ContextMenuStrip3.Items.Add(Me.TSM_DGV最大値表_コピー)
         Me.ContextMenuStrip3.Name = "ContextMenuStrip3"
+        Me.TSM_DGV最大値表_コピー.Name = "TSM_DGV最大値表_コピー"
 
         'タブ
         Me.TabControl1.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
@@ -169,8 +188,10 @@ Partial Class 出力02スペクトル
         Me.TabControl1.TabIndex = 30
         Me.TabPage1.Padding = New Padding(3)
         Me.TabPage1.Controls.Add(Me.SplitContainer1)
+        Me.TabPage1.Name = "TabPage1"
         Me.TabPage2.Padding = New Padding(3)
         Me.TabPage2.Controls.Add(Me.SplitContainer7)
+        Me.TabPage2.Name = "TabPage2"
 
         ' Each tab: a fixed top bar (layer combos, smoothing, marker and setting buttons) over rows of
         ' chart | peak table; the rows of one tab share their splitter position.
@@ -178,6 +199,8 @@ Partial Class 出力02スペクトル
             sc.Dock = DockStyle.Fill
             sc.Orientation = Orientation.Horizontal
         Next
+        Me.SplitContainer1.Name = "SplitContainer1" : Me.SplitContainer2.Name = "SplitContainer2" : Me.SplitContainer3.Name = "SplitContainer3"
+        Me.SplitContainer7.Name = "SplitContainer7" : Me.SplitContainer8.Name = "SplitContainer8" : Me.SplitContainer9.Name = "SplitContainer9"
         Me.SplitContainer1.FixedPanel = FixedPanel.Panel1
         Me.SplitContainer7.FixedPanel = FixedPanel.Panel1
         Me.SplitContainer7.IsSplitterFixed = True
@@ -225,6 +248,11 @@ Partial Class 出力02スペクトル
         Me.ChartスペクトルUd.Name = "ChartスペクトルUd" : Me.DataGridViewスペクトルUd.Name = "DataGridViewスペクトルUd"
         Me.Chartスペクトルγ.Name = "Chartスペクトルγ" : Me.DataGridViewスペクトルγ.Name = "DataGridViewスペクトルγ"
         Me.Chartスペクトルτ.Name = "Chartスペクトルτ" : Me.DataGridViewスペクトルτ.Name = "DataGridViewスペクトルτ"
+        Me.SplitContainerUa.Name = "SplitContainerUa" : Me.ケース.Name = "ケース" : Me.最大値.Name = "最大値" : Me.Torf.Name = "Torf"
+        Me.SplitContainerUv.Name = "SplitContainerUv" : Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4" : Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5" : Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
+        Me.SplitContainerUd.Name = "SplitContainerUd" : Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7" : Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8" : Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
+        Me.SplitContainerγ.Name = "SplitContainerγ" : Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10" : Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11" : Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
+        Me.SplitContainerτ.Name = "SplitContainerτ" : Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1" : Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2" : Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
 
         '上段の操作欄 (加速度・速度・変位 / せん断ひずみ・せん断応力)
         Dim 上段s = {(Me.SplitContainer1, Me.Label1, Me.Label2, Me.Label3, Me.CB_Uavd_表示層1, Me.CB_Uavd_表示層2, Me.CB_Uavd_表示層3, Me.Labelスムージングavd, Me.TrackBarスムージングavd, Me.NUDスムージングavd, Me.Label単位avd, Me.BTマーカー表示Uavd, Me.BT設定1),
@@ -256,19 +284,33 @@ Partial Class 出力02スペクトル
         Me.SplitContainer3.Size = New Size(893, 365) : Me.SplitContainer3.SplitterDistance = 180
         Me.SplitContainer8.Size = New Size(893, 549) : Me.SplitContainer8.SplitterDistance = 270
         Me.CB_Uavd_表示層1.Name = "CB_Uavd_表示層1" : Me.CB_γτ_表示層1.Name = "CB_γτ_表示層1"
+        Me.CB_Uavd_表示層2.Name = "CB_Uavd_表示層2" : Me.CB_γτ_表示層2.Name = "CB_γτ_表示層2"
+        Me.CB_Uavd_表示層3.Name = "CB_Uavd_表示層3" : Me.CB_γτ_表示層3.Name = "CB_γτ_表示層3"
+        Me.Label1.Name = "Label1" : Me.Label4.Name = "Label4"
+        Me.Label2.Name = "Label2" : Me.Label5.Name = "Label5"
+        Me.Label3.Name = "Label3" : Me.Label6.Name = "Label6"
+        Me.Labelスムージングavd.Name = "Labelスムージングavd" : Me.Labelスムージングγτ.Name = "Labelスムージングγτ"
+        Me.TrackBarスムージングavd.Name = "TrackBarスムージングavd" : Me.TrackBarスムージングγτ.Name = "TrackBarスムージングγτ"
+        Me.NUDスムージングavd.Name = "NUDスムージングavd" : Me.NUDスムージングγτ.Name = "NUDスムージングγτ"
+        Me.Label単位avd.Name = "Label単位avd" : Me.Label単位γτ.Name = "Label単位γτ"
+        Me.BTマーカー表示Uavd.Name = "BTマーカー表示Uavd" : Me.BTマーカー表示γτ.Name = "BTマーカー表示γτ"
+        Me.BT設定1.Name = "BT設定1" : Me.BT設定2.Name = "BT設定2"
 
         '解析・戻る・更新
         Me.BT解析.Bounds = New Rectangle(309, 150, 58, 230)
+        Me.BT解析.Name = "BT解析"
         Me.BT解析.TabIndex = 20
         Me.BT解析.Text = "出力>>>"
         Me.BT解析.UseVisualStyleBackColor = True
         Me.戻るボタン.Anchor = AnchorStyles.Bottom Or AnchorStyles.Left
         Me.戻るボタン.DialogResult = DialogResult.Cancel
         Me.戻るボタン.Bounds = New Rectangle(88, 596, 95, 36)
+        Me.戻るボタン.Name = "戻るボタン"
         Me.戻るボタン.Text = "戻る"
         Me.戻るボタン.UseVisualStyleBackColor = True
         Me.更新ボタン.Anchor = AnchorStyles.Bottom Or AnchorStyles.Left
         Me.更新ボタン.Bounds = New Rectangle(189, 596, 95, 36)
+        Me.更新ボタン.Name = "更新ボタン"
         Me.更新ボタン.Text = "更新"
         Me.更新ボタン.UseVisualStyleBackColor = True
 

@@ -28,6 +28,7 @@ Public Class SpectrumTests
         Using w = TestModel.Opened(Of 出力02スペクトル)()
             ' Smoothed at DTSetting's 1 Hz; the user sets 3 Hz on each tab.
             Dim before = {CDbl(Table(w, "DTスペクトル_最大値Uavd")(0)("Ua_Max")), CDbl(Table(w, "DTスペクトル_最大値γτ")(0)("γ_Max"))}
+            Assert.Same(w.NUDスムージングavd, Assert.Single(w.Controls.Find("NUDスムージングavd", True)))
             w.NUDスムージングavd.Value = 3
             w.TabControl1.SelectedIndex = 1
             TestModel.Pump(Function() True)
