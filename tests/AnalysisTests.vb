@@ -48,4 +48,17 @@ Public Class AnalysisTests
         Assert.True(CDbl(top.DS1.DT解析結果_ピーク値(0)("γmax")) > 0.0001)
     End Sub
 
+    <Fact>
+    Public Sub PeakGAndHAreTakenAtTheIterationsSHAKEαTimesTheirStrain()
+        ' The layer keeps α 0.65 while 有効ひずみ算定設定's SHAKE_α, which the iteration uses, is 0.5.
+        Dim top = TestModel.Loaded(Clay)
+        top.DS1.DTGrand(0)("α") = 0.65 : top.DS1.DT詳細設定_有効ひずみ算定設定(0)("SHAKE_α") = 0.5
+        TestModel.Invoke(top, "一次元地盤応答解析_Click", top, EventArgs.Empty)
+        TestModel.Pump(Function() top.Enabled)
+        ' Sorokin: the converged G* = G(1 + 2ih), from the strain one pass earlier (hence 1 %).
+        Dim g = top.cG(1)(0)(0), peak = top.DS1.DT解析結果_ピーク値(0)
+        Assert.InRange(CDbl(peak("G_γmax時")) / g.Real, 0.99, 1.01)
+        Assert.InRange(CDbl(peak("h_γmax時")) / 100 / (g.Imaginary / 2 / g.Real), 0.99, 1.01)
+    End Sub
+
 End Class
