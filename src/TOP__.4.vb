@@ -490,6 +490,7 @@ Partial Public Class TOP画面
             End If
         Next
         表示更新()
+        入力波情報更新()
         Call PictureBox1_Init()
 
         '入力層設定項目CB

@@ -523,6 +523,7 @@ Partial Public Class TOP画面
 
     End Sub
     Private Sub 解析考慮範囲_スライダーセット(ByVal Time1 As Double, ByVal Time2 As Double)
+        RangeSlider1.ResetToOuterBounds()
         RangeSlider1.StartValue = CSng(Time1)
         RangeSlider1.EndValue = CSng(Time2)
         RangeSlider1.Invalidate()

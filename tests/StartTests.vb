@@ -33,4 +33,30 @@ Public Class StartTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub StartTypedAtTheRangesEndMovesBothSliderThumbs()
+        ' Issue 14.1: the wave drawn 0–20.47 s, the range typed 1–4 s, then a start of 4.5 s.
+        Dim top = TestModel.Loaded()
+        TestModel.Invoke(top, "グラフ描画_入力波")
+        TestModel.Invoke(top, "X軸範囲自動", top.Chart入力波)
+        TestModel.Invoke(top, "解析考慮範囲_MaxMin設定", top.Chart入力波.ChartAreas(0).AxisX.Minimum, top.Chart入力波.ChartAreas(0).AxisX.Maximum)
+        top.NUD開始時刻.Value = 1D : top.NUD終了時刻.Value = 4D
+        top.NUD開始時刻.Value = 4.5D
+        ' The end follows at start + dT, 4.51 s; the slider holds tenths 0.1 apart.
+        Assert.Equal(4.51D, top.NUD終了時刻.Value)
+        Assert.Equal(4.5F, top.RangeSlider1.StartValue)
+        Assert.Equal(4.6F, top.RangeSlider1.EndValue)
+    End Sub
+
+    <Fact>
+    Public Sub NewProjectShowsNoWaveOverTheWaveChart()
+        ' Issue 14.3: a model with its wave drawn and saved (no unsaved changes, so no question).
+        Dim top = TestModel.Loaded()
+        TestModel.Invoke(top, "グラフ描画_入力波")
+        top.DS1.AcceptChanges()
+        TestModel.Invoke(top, "新規作成_Click", top, EventArgs.Empty)
+        TestModel.Pump(Function() True)
+        Assert.Equal({"加速度MAX: -", "データ間隔: -", "継続時間: -"}, {top.Label加速度MAX.Text, top.Labelデータ間隔.Text, top.Label継続時間.Text})
+    End Sub
+
 End Class
