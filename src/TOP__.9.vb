@@ -314,7 +314,9 @@ Partial Public Class TOP画面
                 i速度相対絶対 = 1
         End Select
 
-        応答ピーク値検出(ピーク値, ピーク時刻, c波動場, 層数, LayerThick, Enumerable.Repeat(GetSafeDTtoDouble(Me.DS1.DT詳細設定_有効ひずみ算定設定, If(i解析手法 = 3, "FDEL_α", "SHAKE_α"), 0, 0.65), 層数).ToArray(), iModelID, iLinearCount, dGmax, dGAMA, dG_Gmax, dH, σv, MatParam,
+        ' The peak G and h are taken at the α that the iteration used (FDEL_α for FDEL, else SHAKE_α).
+        Dim 算定α = Enumerable.Repeat(GetSafeDTtoDouble(Me.DS1.DT詳細設定_有効ひずみ算定設定, If(i解析手法 = 3, "FDEL_α", "SHAKE_α"), 0, 0.65), 層数).ToArray()
+        応答ピーク値検出(ピーク値, ピーク時刻, c波動場, 層数, LayerThick, 算定α, iModelID, iLinearCount, dGmax, dGAMA, dG_Gmax, dH, σv, MatParam,
                   cE計算, cF計算, cK計算, cG計算, c入力波Cd_EF, iω配列, negω2配列, Nstep, DT, 入力波数, sせん断応力の算出方法, i速度相対絶対)
 
         ' Assigned only after every step has succeeded, so a failed or cancelled run leaves
