@@ -35,6 +35,8 @@ Partial Public Class TOP画面
             Case "非線形(双曲線モデル)"
                 If Not 条件成立(Me.DS1.DTMat双曲線モデル, MatIndex) Then Exit Select
 
+                ' Percent inputs are divided by 100 here and below, so an hmin of 2 is stored as
+                ' 0.02.
                 ReDim 値(3) ' 基準ひずみ γr, hmin[%], c, φ
                 値(0) = Dbl0(Me.DS1.DTMat双曲線モデル.Rows(MatIndex)("基準ひずみ"))
                 値(1) = Dbl0(Me.DS1.DTMat双曲線モデル.Rows(MatIndex)("hmin")) / 100
