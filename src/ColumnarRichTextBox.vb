@@ -214,6 +214,7 @@ Public Class ColumnarRichTextBox
                 currentCol += 1
                 currentOffset += stepPixels
             End While
+            pen.Dispose()
         End Using
     End Sub
 End Class
