@@ -11,6 +11,8 @@ Public Class 入力波選択
     Dim 選択入力波ファイル名 As String = ""
     Dim GridInterval() As Double
     Dim DGV登録入力波一覧イベント発生 As Boolean = True
+    Dim 入力波読込エラー As Boolean = False
+    Dim 書換エラー As Boolean = False
 
     Private 編集TextBox As TextBox = Nothing
     Private 数値のみ入力 As Boolean = False
@@ -174,7 +176,7 @@ Public Class 入力波選択
 
                 Else
 
-                    CH_MaxV = 1 * Unit
+                    CH_MaxV = Index * Unit
                     CH_MinV = 1 * Unit
 
                 End If
@@ -291,9 +293,17 @@ Public Class 入力波選択
             ' The preview may show a different wave from the adopted one, so the series is rebuilt
             ' from the adopted row before it is saved.
             Call 使用入力波作成(採用中入力波ID)
+            If 入力波読込エラー Then
+                MessageBox.Show("入力波ファイルを読み込めませんでした。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                Exit Sub
+            End If
             ' This must run before データ登録, which overwrites TOP画面.DS0's list with this copy. After
             ' that, the cell comparison would find no differences and no file would be rewritten.
             Call TRWファイル書換()                      '登録データの内容を書き換える
+            If 書換エラー Then
+                MessageBox.Show("入力波ファイルを書き換えできませんでした。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                Exit Sub
+            End If
             Call データ登録(採用中入力波ID)
 
         End If
@@ -488,6 +498,7 @@ Public Class 入力波選択
         If 選択入力波ID <> SelectedRow Then     '最終選択位置が違う場合のみ実行
 
             選択入力波ID = SelectedRow
+            選択入力波ファイル名 = Mod_func.GetSafeString(DGV登録入力波一覧.Rows(SelectedRow).Cells("ファイル名").Value, True)
 
             Call 使用入力波作成(選択入力波ID)
             Call グラフ描画(選択入力波ID)
@@ -513,9 +524,10 @@ Public Class 入力波選択
 
         If 入力波ID >= 0 AndAlso DGV登録入力波一覧.Rows.Count > 入力波ID Then
             Dim TRW入力波 As String = Mod_func.GetSafeString(DGV登録入力波一覧.Item("ファイル名", 入力波ID).Value, True)                      '選択された入力波ファイル名
-            Dim TRW入力波フルパス As String = Path.Combine(TOP画面.WavePath, TRW入力波)
+            Dim TRW入力波フルパス As String = Mod_FileReaWrite.TRWファイルパス(TOP画面.WavePath, TRW入力波)
 
             Try
+                入力波読込エラー = False
                 If File.Exists(TRW入力波フルパス) Then
                     Using r As New StreamReader(TRW入力波フルパス, System.Text.Encoding.GetEncoding("Shift_JIS"))
                         'ヘッダ行の読み込み
@@ -555,9 +567,11 @@ Public Class 入力波選択
                 End If
 
             Catch ex As Exception
-                ' Read errors are only written to the console; the dialog carries on with whatever
-                ' was loaded before the failure.
+                ' Read errors are written to the console; the partly loaded series is cleared and
+                ' OK does not save it.
                 Console.WriteLine(ex.Message)
+                入力波読込エラー = True
+                DT使用入力波?.Rows.Clear()
             End Try
 
         Else
@@ -585,8 +599,8 @@ Public Class 入力波選択
 
         '登録されている入力波A
         If Directory.Exists(TOP画面.WavePath) = True Then                         'TOP製品ディレクトリの登録の有無をチェック
-            ' Subfolders are searched as well, but only the bare file name is kept. Lookups and
-            ' paths elsewhere use that name joined to WavePath.
+            ' Subfolders are searched as well, but only the bare file name is kept. Loading and
+            ' rewriting find the file again through Mod_FileReaWrite.TRWファイルパス.
             Dim FList As String() = Directory.GetFiles(TOP画面.WavePath, "*.trw", SearchOption.AllDirectories)
 
             If TOP画面.DS0?.DT登録入力波一覧 IsNot Nothing Then
@@ -630,6 +644,7 @@ Public Class 入力波選択
 
     Private Sub TRWファイル書換()
         '登録情報編集
+        書換エラー = False
 
         If DT登録入力波一覧 IsNot Nothing Then
             If TOP画面.DS0?.DT登録入力波一覧 IsNot Nothing Then
@@ -645,7 +660,7 @@ Public Class 入力波選択
                                 'trwファイル書換
 
                                 Dim Fname As String = Mod_func.GetSafeDRtoString(DT登録入力波一覧.Rows(Row), "ファイル名", "")
-                                Dim ReadPath As String = Path.Combine(TOP画面.WavePath, Fname)
+                                Dim ReadPath As String = Mod_FileReaWrite.TRWファイルパス(TOP画面.WavePath, Fname)
                                 Dim str As String = ""
 
                                 Try
@@ -678,7 +693,7 @@ Public Class 入力波選択
                                     End If
 
                                 Catch ex As Exception
-
+                                    書換エラー = True
                                 End Try
 
                             End If

@@ -79,6 +79,16 @@ Module Mod_FileReaWrite
         End If
     End Sub
 
+    ''' <summary>
+    ''' The wave lists take .trw files from the subfolders of パス too but keep only the file name,
+    ''' so a name that is not in パス itself is looked for in its subfolders.
+    ''' </summary>
+    Public Function TRWファイルパス(パス As String, ファイル名 As String) As String
+        Dim file_path As String = System.IO.Path.Combine(パス, ファイル名)
+        If System.IO.File.Exists(file_path) OrElse Not System.IO.Directory.Exists(パス) Then Return file_path
+        Return If(System.IO.Directory.GetFiles(パス, ファイル名, System.IO.SearchOption.AllDirectories).FirstOrDefault(), file_path)
+    End Function
+
     Public Sub FileChange(登録名 As String, パス As String, lineNumber As Integer, newText As String)
         Dim file_path As String = System.IO.Path.Combine(パス, $"{登録名}.trw")
         Dim encoding As System.Text.Encoding = System.Text.Encoding.GetEncoding("Shift_JIS")
