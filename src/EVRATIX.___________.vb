@@ -51,21 +51,22 @@ Partial Public Class 出力01時刻歴
 
             ' 改行/列数の計算を「選択セル数」ではなく「選択する全DataRowに含まれる要素数」を行数・列数として計算しないと、クリップボードに入れた後「空セル数」分だけずれる
             Dim minRow As Integer = CInt(drSorted(0)("row"))
-            ' This assumes every selected row holds the same number of cells. For example, 6 cells
-            ' over rows 2 to 3 give RowCount 2 and colsPerRow 3.
+            ' Rows and columns span the whole range of the selection. A position inside that range
+            ' that is not selected is left empty.
             Dim maxRow As Integer = CInt(drSorted(cbvalue.Count - 1)("row"))
             Dim RowCount As Integer = maxRow - minRow + 1
-            Dim colsPerRow As Integer = If(RowCount > 0, CInt(drSorted.Length / RowCount), 0)
+            Dim minCol As Integer = CInt(dtCBvalue.Compute("MIN(col)", ""))
+            Dim colsPerRow As Integer = CInt(dtCBvalue.Compute("MAX(col)", "")) - minCol + 1
 
-            Dim index As Integer = -1
+            Dim index As Integer = 0
             ' Cells are separated by tabs and rows by CRLF, with no line break after the last row.
             ' That is the form the paste routine splits on.
             For r As Integer = minRow To maxRow
                 For c As Integer = 1 To colsPerRow
-                    index += 1
-                    If index < drSorted.Length Then
+                    If index < drSorted.Length AndAlso CInt(drSorted(index)("row")) = r AndAlso CInt(drSorted(index)("col")) = minCol + c - 1 Then
                         Dim vSorted As Object = drSorted(index)("val")
                         sb.Append(If(vSorted, "").ToString())
+                        index += 1
                     End If
                     If c < colsPerRow Then
                         sb.Append(ControlChars.Tab)
