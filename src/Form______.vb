@@ -24,6 +24,7 @@ Public Class グラフ設定
 
     Private Sub グラフ設定_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         '少数桁とクリック増分の設定
+        isUpdating = True
         Me.NUD_Ymin.DecimalPlaces = Me.少数桁Y
         Me.NUD_Ymin.Increment = Me.クリック増分Y
         Me.NUD_Ymin.Minimum = Me.Yminimum
@@ -55,6 +56,7 @@ Public Class グラフ設定
         Me.NUD_Xmax.Maximum = Me.Xmaximum
         Me.NUD_Xmax.Value = Math.Min(Math.Max(CDbl(Me.NUD_Xmax.Minimum), Me.Xmax), CDbl(Me.NUD_Xmax.Maximum))
         Me.Xmax = Me.NUD_Xmax.Value
+        isUpdating = False
 
         'カスタムカラーの設定
         If Not My.Forms.TOP画面.DS1 Is Nothing AndAlso Not My.Forms.TOP画面.DS1.DTカスタムカラー Is Nothing Then '第11世代以降
