@@ -537,6 +537,8 @@ Module Mod_02ReponseAnalysis
         Dim γkk() As Double = Mod_ConvertUx_FtoT.Convert_cCxtoXx("ひずみ", cfγ, kStart, kEnd, NN)
         Dim γmax = 0.0, fp = 0.0
         Mod_LeastSquaresCoefficient.ゼロクロス最大値(γkk, WAV_DataN, dt, γmax, fp)
+        If fp <= 0 Then fp = 0.00001
+        If γmax <= 0 Then γmax = 0.000000000000000000000000000001
 
         Dim 最小二乗A As Double
 
@@ -652,7 +654,7 @@ Module Mod_02ReponseAnalysis
                 For kk = 0 To kk_UBound
                     Dim Gckk As Double = If(Gc_UBound = 0, Go(0), Go(Math.Min(kk, Gc_UBound)))
                     Dim hckk As Double = If(hc_UBound = 0, ho(0), ho(Math.Min(kk, hc_UBound)))
-                    Dim cSqrt As Double = Math.Max(0, 1 - 4 * hckk)
+                    Dim cSqrt As Double = Math.Max(0, 1 - 4 * hckk * hckk)
                     c複素剛性(kk) = Gckk * (Math.Sqrt(cSqrt) + 2 * cI * hckk)
                 Next kk
         End Select
@@ -720,9 +722,6 @@ Module Mod_02ReponseAnalysis
         Next 層
 
         Dim kStart1 As Integer = Math.Max(1, kStart)
-        ' The flag is taken from layer 0 only. When layer 0 has a single stiffness, only element 0
-        ' of every layer's cG is read.
-        Dim Gs_is_Scalar = (cG(0).GetUpperBound(0) = 0)
 
         For 層 = 1 To 階数 - 1   ' 層:層インデックス
             ' Index 0 is set to 1 for each layer. Indices from 1 up to kStart - 1 stay zero in
@@ -746,8 +745,8 @@ Module Mod_02ReponseAnalysis
             For kk = kStart1 To kEnd
                 Dim pK1 = cK1(Math.Min(kk, K1_UBound))
                 Dim pK2 = cK2(Math.Min(kk, K2_UBound))
-                Dim pG1 = If(Gs_is_Scalar, cG1(0), cG1(Math.Min(kk, G1_UBound)))
-                Dim pK2G2 = If(Gs_is_Scalar, cG2(0), cG2(Math.Min(kk, G2_UBound))) * pK2
+                Dim pG1 = cG1(Math.Min(kk, G1_UBound))
+                Dim pK2G2 = cG2(Math.Min(kk, G2_UBound)) * pK2
 
                 ' This replaces a zero G·k product by 1E-30, so the ratio stays finite.
                 If Numerics.Complex.Abs(pK2G2) < 1E-30 Then pK2G2 = New Numerics.Complex(1.0E-30, 0)
