@@ -17,7 +17,7 @@ Module Mod_GhFromeStrain
         ' The curves depend only on the size of the strain, so the sign of re1 is dropped.
         Dim reH As Double = System.Math.Abs(re1)    ' 絶対値に変換
 
-        ' Strains under 1e-12 count as zero. G is Gmax and h is the small-strain floor each model
+        ' Strains under 1e-12 count as zero. G is Gmax (types 4 to 9 give zero) and h is the small-strain floor each model
         ' clamps to below. This also keeps reH out of the divisions and Log10 calls further down.
         If reH < 1E-12 Then
             Select Case MAT_TYPE
@@ -25,6 +25,7 @@ Module Mod_GhFromeStrain
                 Case 1 : h = Parameter(2) '1:Hardin & Drnevich
                 Case 2 : h = Parameter(1) '2:R.Kondner & J.Zelasko
                 Case 3 : h = Parameter(3) '3:豊浦標準砂
+                Case 4 To 9 : G = 0 : h = 0 : Exit Sub
                 Case Else : h = 表h(0)
             End Select
             G = Gmax
