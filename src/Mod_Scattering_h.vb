@@ -13,7 +13,7 @@ Module Mod_Scattering_h
                 Dim γ_a As Double = MAT_ScatParameter(2)
                 Dim γ_b As Double = MAT_ScatParameter(3)
                 If absω > γ_b Then
-                    Scattering_h_Calc = Math.Max(MAT_ScatParameter(2) * Math.Pow(absω, MAT_ScatParameter(1)), MAT_ScatParameter(7))
+                    Scattering_h_Calc = Math.Max(MAT_ScatParameter(0) * Math.Pow(absω, MAT_ScatParameter(1)), MAT_ScatParameter(7))
                 ElseIf absω <= γ_a Then
                     Scattering_h_Calc = MAT_ScatParameter(5)
                 Else
