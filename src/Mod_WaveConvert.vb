@@ -239,7 +239,7 @@ Module Mod_WaveConvert
         Dim S As Double
         S = (System.Math.PI * (NN - 1) * ALL_SUM) / (NN * 2) '中心を通る軸から見た全領域面積
         For k = 1 To NN \ 2 - 1
-            S = S - (-dcC(k).Imaginary / k)
+            S = S - (dcC(k).Imaginary / k)
         Next
 
         変形後(0) = New System.Numerics.Complex(2.0# * S, 0.0)
