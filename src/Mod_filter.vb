@@ -92,9 +92,9 @@ Module Mod_filter
         Dim cF() As Numerics.Complex = フーリエ変換complex(cE, 1)
 
         ReDim 調整波(入力波.Length - 1)
-        ' The read start is shifted by st samples against the delay of the centred taps. st +
+        ' The read start skips the (N-1)/2-sample delay of the centred taps. st +
         ' length - 1 stays inside the padded array.
-        Dim st As Integer = (N - 1) \ 2 - 1
+        Dim st As Integer = (N - 1) \ 2
         For i As Integer = 0 To 入力波.Length - 1
             調整波(i) = cF(st + i).Real
         Next
