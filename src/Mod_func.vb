@@ -321,8 +321,8 @@ Module Mod_func
             ' A repeated f value leaves the table without a primary key instead of throwing.
             Dim f_Set As New HashSet(Of Double)
             For Each row As DataRow In CDataTableフーリエスペクトル用.Rows
-                Dim fVal As Double = Convert.ToDouble(row("f"))
-                If Not f_Set.Add(fVal) Then
+                Dim fVal As Object = row("f")
+                If IsDBNull(fVal) OrElse Not f_Set.Add(Convert.ToDouble(fVal)) Then
                     重複あり = True
                     Exit For
                 End If
