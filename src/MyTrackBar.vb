@@ -154,7 +154,7 @@ Public Class MyTrackBar
         End Using
 
         ' 値に対する割合
-        Dim ratio = (Value - Minimum) / (Maximum - Minimum)
+        Dim ratio = If(Maximum <> Minimum, (Value - Minimum) / (Maximum - Minimum), 0.0)
         ratio = Math.Max(0, Math.Min(1, ratio))
 
         ' 塗りつぶし幅
