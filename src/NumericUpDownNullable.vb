@@ -21,8 +21,11 @@ Public Class NumericUpDownNullable
                 ' 値をミニマムバリューからマキシマムバリューの範囲に収める
                 Dim v As Decimal = Math.Max(Minimum, Math.Min(Maximum, newValue.Value))
                 If (Me._isNull OrElse MyBase.Value <> v) Then
+                    Dim raiseByHand As Boolean = Me._isNull AndAlso MyBase.Value = v
                     Me._isNull = False
                     MyBase.Value = v
+                    ' The base value did not move, so ValueChanged is raised here by hand.
+                    If raiseByHand Then OnValueChanged(EventArgs.Empty)
                 End If
                 ' This runs even when nothing changed, so leftover edit text is rewritten to the
                 ' value.
