@@ -208,7 +208,7 @@ Partial Module ReportBuild
                         ' This entry uses a font scale of 0.8 instead of fontsize.
                         Str_Text &= Xml_TextboxMath("\oG\dm\d\u*\u ：複素剛性\o\o(kN/m\u2\u)  G\dm\d\u*\u ＝ \o\cG\dm\d\c\m1 - 2∙i∙h\dm\d\m\o ＝ G\dm\d\o\c1 + 2∙i∙h\dm\d\c\m1 + 4∙h\dm\d\u2\u\m\o (Maxwellモデル)\o", "ＭＳ 明朝", 10.0F, 0.8)
                     Case "YAS"
-                        Str_Text &= Xml_TextboxMath("\oG\dm\d\u*\u ：複素剛性\o\o(kN/m\u2\u)  G\dm\d\u*\u ＝ G\dm\d{√(1 - 4∙h\dm\d\u2\u) - 2∙i∙h\dm\d} (YASモデル)\o", "ＭＳ 明朝", 10.0F, fontsize)
+                        Str_Text &= Xml_TextboxMath("\oG\dm\d\u*\u ：複素剛性\o\o(kN/m\u2\u)  G\dm\d\u*\u ＝ G\dm\d{√(1 - 4∙h\dm\d\u2\u) + 2∙i∙h\dm\d} (YASモデル)\o", "ＭＳ 明朝", 10.0F, fontsize)
                     ' Any other or empty model name prints the Sorokin formula.
                     Case Else
                         Str_Text &= Xml_TextboxMath("\oG\dm\d\u*\u ：複素剛性\o\o(kN/m\u2\u)  G\dm\d\u*\u ＝ G\dm\d(1 + 2∙i∙h\dm\d) (Sorokinモデル)\o", "ＭＳ 明朝", 10.0F, fontsize)
