@@ -101,16 +101,16 @@ Partial Module ReportBuild
 
         str &= vbNewLine & Xml_TextboxMath("\oR\d  \d：増幅倍率( )\o", "ＭＳ 明朝", 10, 1)
         ' A symbol line is listed only when a case uses that layer and wave type.
-        If ケース有無_基準層_EF Then
+        If ケース有無_基準層_EF OrElse ケース有無_基準層_EE Then
             str &= vbNewLine & Xml_TextboxMath("\oE\dm1\d：基準層の入射波振幅\o", "ＭＳ 明朝", 10, lineYG)
         End If
-        If ケース有無_基準層_EE Then
+        If ケース有無_基準層_EF Then
             str &= vbNewLine & Xml_TextboxMath("\oF\dm1\d：基準層の反射波振幅\o", "ＭＳ 明朝", 10, lineYG)
         End If
-        If ケース有無_対象層_EF Then
+        If ケース有無_対象層_EF OrElse ケース有無_対象層_EE Then
             str &= vbNewLine & Xml_TextboxMath("\oE\dm2\d：対象層の入射波振幅\o", "ＭＳ 明朝", 10, lineYG)
         End If
-        If ケース有無_対象層_EE Then
+        If ケース有無_対象層_EF Then
             str &= vbNewLine & Xml_TextboxMath("\oF\dm2\d：対象層の反射波振幅\o", "ＭＳ 明朝", 10, lineYG)
         End If
 
