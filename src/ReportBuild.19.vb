@@ -462,7 +462,7 @@ Partial Module ReportBuild
             ' wider of numerator and denominator, plus w at each end.
             If 行制御(i) = "m" AndAlso i Then
                 l1 = Math.Min(文字X(i)(0), 文字X(i - 1)(0)) - w
-                L = l1 + Math.Max(行幅(i), 行幅(i - 1)) + w
+                L = l1 + Math.Max(行幅(i), 行幅(i - 1)) + w * 2
                 socode00 &= vbCrLf & Xml_Line(l1, L, baseHH / 2 + mrg, baseHH / 2 + mrg, "Black")
             End If
 
