@@ -262,7 +262,7 @@ Partial Module ReportBuild
             応答スペクトル_計算式 += Xml_TextboxMath("\of \d \d：固有周波数(Hz)\u \u\o", "ＭＳ 明朝", 10, lineSpace)
             応答スペクトル_計算式 += Xml_TextboxMath("\oω\d \d：固有円振動数(rad/s)　ω ＝ 2π∙f\u \u\o", "ＭＳ 明朝", 10, lineSpace)
         End If
-        応答スペクトル_計算式 += Xml_TextboxMath("\oω\dd\d：(rad/s)　ω\dd\d ＝ ω√(1 - 2h²)\o", "ＭＳ 明朝", 10, lineSpace)
+        応答スペクトル_計算式 += Xml_TextboxMath("\oω\dd\d：(rad/s)　ω\dd\d ＝ ω√(1 - h²)\o", "ＭＳ 明朝", 10, lineSpace)
         応答スペクトル_計算式 += Xml_TextboxMath("\oh \d \d：減衰定数( )\u \u\o", "ＭＳ 明朝", 10, lineSpace)
         応答スペクトル_計算式 += Xml_TextboxMath("\odt\d \d：時間間隔(s)\u \u\o", "ＭＳ 明朝", 10, lineSpace)
 
