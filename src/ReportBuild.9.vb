@@ -126,7 +126,7 @@ Partial Module ReportBuild
 
             'せん断応力  τ_m = m層のせん断応力時刻歴 (無限せん断梁モデル)
             If せん断応力の算出方法 = "せん断弾性係数" Then
-                ostr = ostr & vbCrLf & Xml_TextboxMath("\oC\dτ_m\d ＝ G∙γmax\o", "ＭＳ 明朝", 10, num)
+                ostr = ostr & vbCrLf & Xml_TextboxMath("\oC\dτ_m\d ＝ G∙C\dγ_m\d\o", "ＭＳ 明朝", 10, num)
             Else
                 ostr = ostr & vbCrLf & Xml_TextboxMath("\oC\dτ_m\d ＝ G\dm\d\u*\u∙C\dγ_m\d\o", "ＭＳ 明朝", 10, num)
             End If
