@@ -14,6 +14,7 @@ Partial Public Class TOP画面
     ' DataVisualization.Charting.Chart コントロール宣言
 
     Private Sub LoadDataFile(ByVal targetFilePath As String, Optional ByVal updateLastFolder As Boolean = True)
+        Dim dsReplaced As Boolean = False
         Try
             ' DS1の構造を複製（読み込み先）
             Dim tempDS As DS1 = CType(DS1.Clone, DS1)
@@ -38,6 +39,7 @@ Partial Public Class TOP画面
 
             ' DS1を更新
             DS1 = CType(tempDS.Copy(), DS1)
+            dsReplaced = True
             ' Setup below writes into DS1, for example the analysis flag and the range values. A
             ' second AcceptChanges at the end clears those edits, so ConfirmAndSaveIfChanged sees
             ' no changes right after opening.
@@ -84,12 +86,12 @@ Partial Public Class TOP画面
             DS1.AcceptChanges() ' 読み込み自体では変更フラグを立てない
         Catch ex As Exception
             ' ファイルストリームが開かれていればクローズ
-            CloseCurrentFileStream()
+            If dsReplaced Then CloseCurrentFileStream()
             ' 読み込み失敗時の処理
             MessageBox.Show("ファイルを開く際にエラーが発生しました。", "ファイルオープンエラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
             ' This runs in the catch. If the failure came after DS1 was replaced, it also discards
             ' the edits made during setup.
-            DS1?.RejectChanges() ' 読み込み中の未確定変更を破棄
+            If dsReplaced Then DS1?.RejectChanges() ' 読み込み中の未確定変更を破棄
         End Try
     End Sub
 
@@ -574,12 +576,9 @@ Partial Public Class TOP画面
 
     Private Sub Save(ByVal filePath As String)
 
-        ' The complex arrays are copied into their tables before serialising. The AcceptChanges
-        ' that follows clears HasChanges even if the file write later fails.
+        ' The complex arrays are copied into their tables before serialising. AcceptChanges
+        ' clears HasChanges only after the file write has succeeded.
         Call 中間変数DT登録()
-
-        ' データセットの変更を受け入れて最終化
-        DS1.AcceptChanges()
 
         ' XMLデータを取得
         Dim xmlData As String = DS1.GetXml()
@@ -643,6 +642,9 @@ Partial Public Class TOP画面
             OpenExclusiveStream(filePath) ' 例外発生時、ストリームの状態を復元
             Throw ' エラーを呼び出し元に通知
         End Try
+
+        ' データセットの変更を受け入れて最終化
+        DS1.AcceptChanges()
 
         ' 保存完了後にファイルストリームを再度開く
         OpenExclusiveStream(filePath) ' 保存後、ストリームを復元
