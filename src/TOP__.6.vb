@@ -146,7 +146,7 @@ Partial Public Class TOP画面
                         Dim dMin As Double = 0
                         Dim lMin As Integer = 0
                         Call Mod_func.MaxSearch(aGammaXt, dMax, lMax, 0, 0, dMin, lMin)
-                        rmax(i収束)(i) = dMax
+                        rmax(i収束)(i) = Math.Abs(dMax)
                         rmaxID(i収束)(i) = lMax
                     Next
 
