@@ -38,6 +38,10 @@ Partial Public Class TOP画面
                DS1.DTVarious.Rows.Count = 0 Then
 
             ClearPeakCharts(各Chart)
+            For Each ch As Chart In 各Chart
+                If ch Is Nothing Then Continue For
+                ch.ResumeLayout(True)
+            Next
             速度グラフX軸タイトルセット()
             Exit Sub
         End If
@@ -546,7 +550,7 @@ Partial Public Class TOP画面
         ' Charts are matched by Name, so each chart needs a distinct name.
         If CHARTn.Name = Chart入力波.Name Then
             行インデックス = 0
-            NEW_maxY = CeilingMath5(GetSafeDouble(DS1.DTVarious(0)("最大加速度")), 1)
+            NEW_maxY = CeilingMath5(GetSafeDTtoDouble(DS1.DTVarious, "最大加速度", 0, 0), 1)
             NEW_minY = -NEW_maxY
             If NEW_maxY <= 0 Then
                 NEW_maxY = 1
