@@ -139,9 +139,9 @@ Partial Public Class TOP画面
                 Call 計算結果消去_二次結果()
             End If
         Else         '有効な場合
+            Me.DS1.DTGrand.Rows(iSelect - 1)("地震波入力層") = True  '行を指定してみる
             If iLayerWave <> iSelect Then
                 Me.DS1.DTVarious.Rows(0)("地震波入力層") = iSelect
-                Me.DS1.DTGrand.Rows(iSelect - 1)("地震波入力層") = True  '行を指定してみる
                 Call 計算結果消去_一次結果()
                 Call 計算結果消去_二次結果()
             End If
