@@ -189,7 +189,7 @@ Partial Public Class 出力02スペクトル
         For j As Integer = 0 To chartsAll.Length - 1
             ' Charts beyond the number of setting rows reuse the last row. An empty DTChartSetting
             ' gives -1, and that chart is then skipped entirely.
-            Dim iDT_ChartSetting As Integer = Math.Min(j, DTChartSetting.Rows.Count - 1)
+            Dim iDT_ChartSetting As Integer = If(DTChartSetting Is Nothing, -1, Math.Min(j, DTChartSetting.Rows.Count - 1))
 
             If iDT_ChartSetting >= 0 Then
                 With chartsAll(j)
