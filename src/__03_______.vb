@@ -381,7 +381,7 @@ Partial Public Class 出力03応答スペクトル
 		ケース作成()
 		' Clearing the results here leaves the charts empty rather than showing the previous run's
 		' curves.
-		If 層ケース Is Nothing OrElse IsNothing(層ケース(1)) Then
+		If 層ケース Is Nothing OrElse IsNothing(層ケース(1)) OrElse 層ケース(1).Length = 0 Then
 			DT結果Ua.Rows.Clear()
 			DT結果Uv.Rows.Clear()
 			DT結果Ud.Rows.Clear()
@@ -472,13 +472,14 @@ Partial Public Class 出力03応答スペクトル
 
 				' チャートのX軸範囲 (Min/Max) を取得
 				Dim chartArea As DataVisualization.Charting.ChartArea = CHARTs(j_Chart).ChartAreas(0)
-				' Only points whose T lies inside the chart's current X-axis range are counted, so
-				' the table follows the visible range.
+				' Only points whose shown X (T or f) lies inside the chart's current X-axis range are counted,
+				' so the table follows the visible range. The period is what is stored.
 				Dim minX As Double = chartArea.AxisX.Minimum
 				Dim maxX As Double = chartArea.AxisX.Maximum
 
 				' DataTable の列インデックスを取得
 				Dim periodColIndex As Integer = DT.Columns("T").Ordinal
+				Dim xColIndex As Integer = DT.Columns(If(X軸TorF表示 = "T", "T", "f")).Ordinal
 				Dim valueColIndex As Integer = DT.Columns(columnName).Ordinal
 
 				' --- 有効なデータ点を探して最大/最小値を特定 ---
@@ -499,8 +500,9 @@ Partial Public Class 出力03応答スペクトル
 					Dim row As DataRow = DT.Rows(k)
 					Dim currentT As Double = If(row.IsNull(periodColIndex), Double.NaN, Convert.ToDouble(row(periodColIndex)))
 
-					' NaN/Infinity や範囲外のT値をスキップ
-					If Double.IsNaN(currentT) OrElse Double.IsInfinity(currentT) OrElse currentT < minX OrElse currentT > maxX Then Continue For
+					' NaN/Infinity や範囲外のX値をスキップ
+					Dim currentX As Double = If(row.IsNull(xColIndex), Double.NaN, Convert.ToDouble(row(xColIndex)))
+					If Double.IsNaN(currentT) OrElse Double.IsInfinity(currentT) OrElse Double.IsNaN(currentX) OrElse currentX < minX OrElse currentX > maxX Then Continue For
 
 					Dim currentValue As Double = If(row.IsNull(valueColIndex), Double.NaN, Convert.ToDouble(row(valueColIndex)))
 
