@@ -460,6 +460,7 @@ Public Class 報告書
                     app.Calculation = Microsoft.Office.Interop.Excel.XlCalculation.xlCalculationAutomatic
 
                     ' 保存
+                    app.DisplayAlerts = False
                     book.SaveAs(fullPath)
 
                     MessageBox.Show("Excelファイルの作成が完了しました。", "完了", MessageBoxButtons.OK, MessageBoxIcon.Information)
