@@ -102,7 +102,7 @@ Public Class 入力波Import
                 ImportError = True
             Else
 
-                DataEndAll = 入力波DataLine.Length
+                DataEndAll = 入力波DataLine.Length - 1
 
                 ファイル種類検出(インポートファイルPath)
 
@@ -290,7 +290,7 @@ Public Class 入力波Import
 
             End Select
 
-            ' This is the index of the last line. Load replaces it with the line count.
+            ' This is the index of the last line. Load sets it again from the returned lines.
             DataEndAll = DataLine.Count - 1
 
             ' An empty file returns Nothing, and so does any exception, because the Catch has no
@@ -426,7 +426,7 @@ Public Class 入力波Import
                         wDT.Rows.Add(newRow)
                         サンプリング周期 = Mod_func.GetSafeDTtoDouble(wDT, "Value", 0, 0)
                         サンプリング間隔_行 = Line
-                        サンプリング間隔_列 = サンプリング周期.ToString.IndexOf(matches.Item(0).Value)
+                        サンプリング間隔_列 = matches.Item(0).Index
                         If サンプリング間隔_列 < 0 Then
                             サンプリング間隔_列 = 入力波DataLine(Line).IndexOf(matches.Item(0).Value)
                         End If
