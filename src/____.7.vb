@@ -163,7 +163,9 @@ Public Class 数値取得
                         If i = idx Then
                             '表示の数値Formatは数値FormatXとする
                             .DefaultCellStyle.Format = 数値FormatX
-                            .HeaderText = Me.CHARTx.ChartAreas(0).AxisX.Title
+                            If Me.CHARTx.ChartAreas.Count > 0 AndAlso Me.CHARTx.ChartAreas(0).AxisX IsNot Nothing Then
+                                .HeaderText = Me.CHARTx.ChartAreas(0).AxisX.Title
+                            End If
                         Else
                             '表示の数値FormatはY軸の数値FormatYとする
                             .DefaultCellStyle.Format = 数値FormatY
