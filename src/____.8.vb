@@ -135,7 +135,7 @@ Public Class 数値取得_最大値
                 DGVピーク値データ.AutoGenerateColumns = False
 
                 '参照構造をセット
-                DGVピーク値データ.DataSource = DTWave
+                DGVピーク値データ.DataSource = DTWave.Copy()
 
                 'それぞれ名称でバインド
                 If DGVピーク値データ.Columns.Contains("加速度") Then
