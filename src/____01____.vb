@@ -103,6 +103,7 @@ Public Class 詳細設定01基本設定
             UpdateExcessG_TangentHyperbola()
         ElseIf RB_材料超過_完全塑性.Checked Then
             UpdateExcessG_PerfectPlasticity()
+            Chart材料剛性_応力.Visible = True
         ElseIf RB_材料超過_最終値スライド.Checked Then
             UpdateExcessG_FinalValueSlide()
         ElseIf RB_材料超過_双曲線延長.Checked Then
