@@ -909,9 +909,9 @@ Public Class 材料入力02土研砂質土
         If 親フォーム.DGV地盤データ("モデル", 層i).Value?.ToString = 選択モデル Then
             DataGridView1("σm", 層i).Value = 自動設定_σm(層i)
         Else
-            ' Clears every cell in the row, 層No included.
+            ' Clears every cell in the row except 層No.
             For Each cell As DataGridViewCell In DataGridView1.Rows(層i).Cells
-                cell.Value = DBNull.Value
+                If cell.OwningColumn.Name <> "層No" Then cell.Value = DBNull.Value
             Next
         End If
     End Sub
