@@ -596,10 +596,10 @@ Public Class 詳細設定02有効ひずみ算定設定
 
         'データ数などのセット---------
         Dim DATA_Num As Integer = 9 '周波数、γeの順序対の数
-        ' Here the step divides by DATA_Num, not DATA_Num + 1 as in the 標準 method, and the arrays
-        ' hold 13 points (0..12). Example with fe = 6, fp = 3, a = 2: at i = 2, f = 3.333, the
-        ' ratio is 1/9, and γe = 0.01 × (1 − 1/81) ≈ 0.00988.
-        Dim f_Step As Double = (DYNEQ_fe - DYNEQ_fp) / DATA_Num
+        ' As in the 標準 method the step divides by DATA_Num + 1, so index 11 lands on fe, and the arrays
+        ' hold 13 points (0..12). Example with fe = 6, fp = 3, a = 2: at i = 2, f = 3.3, the
+        ' ratio is 1/10, and γe = 0.01 × (1 − 1/100) = 0.0099.
+        Dim f_Step As Double = (DYNEQ_fe - DYNEQ_fp) / (DATA_Num + 1)
 
         Dim γeoべき = Convert.ToDouble(NUD_DYNEQ_べき.Value)
 
