@@ -390,7 +390,7 @@ Public Class 材料入力03土研沖積粘土
         ' 軸のサイズを設定
         CA.Position.X = 5.0F
         ' ChartArea positions are percentages of the chart control, not pixels.
-        CA.Position.Width = 100.0F  ' コントロールボックスが重ならない幅を設定
+        CA.Position.Width = 95.0F  ' コントロールボックスが重ならない幅を設定
         CA.Position.Y = 15.0F
         CA.Position.Height = 75.0F
 
@@ -925,13 +925,13 @@ Public Class 材料入力03土研沖積粘土
 
                 ' This relies on Matモデル_土研沖積粘土 having filled DTグラフ with at least 表指定リニア数 rows.
                 For j As Integer = 0 To 表指定リニア数 - 1 Step 1
-                    Chart1.Series("G/Gmax").Points.AddXY(DTグラフ(j)("γ"), DTグラフ(j)("G/Gmax"))
-                    Chart1.Series("h").Points.AddXY(DTグラフ(j)("γ"), DTグラフ(j)("h"))
+                    Chart1.Series("G/Gmax").Points.AddXY(DTグラフ.Rows(j)("γ"), DTグラフ.Rows(j)("G/Gmax"))
+                    Chart1.Series("h").Points.AddXY(DTグラフ.Rows(j)("γ"), DTグラフ.Rows(j)("h"))
                 Next j
 
                 ' This rounds the last h up to the next multiple of 10. For example, h = 17.3
                 ' gives an axis maximum of 20, and h = 20 stays 20.
-                Chart1.ChartAreas.Item(0).AxisY2.Maximum = Math.Ceiling(CDbl(DTグラフ(表指定リニア数 - 1)("h")) / 10) * 10
+                Chart1.ChartAreas.Item(0).AxisY2.Maximum = Math.Ceiling(CDbl(DTグラフ.Rows(表指定リニア数 - 1)("h")) / 10) * 10
 
             Catch ex As Exception
                 ' エラーが発生した場合でも、アプリケーションは終了しない
