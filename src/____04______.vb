@@ -717,10 +717,10 @@ Public Class 材料入力04土研洪積粘土
             Matモデル_土研洪積粘土(hmin, 表指定リニア数, DTグラフ)
             For i = 0 To 表指定リニア数 - 1
                 '-------------------- G/Gmax --------------------
-                Chart1.Series("G/Gmax").Points.AddXY(DTグラフ(i)("γ"), DTグラフ(i)("G/Gmax"))
+                Chart1.Series("G/Gmax").Points.AddXY(DTグラフ.Rows(i)("γ"), DTグラフ.Rows(i)("G/Gmax"))
 
                 '-------------------- 減衰定数 h --------------------
-                Chart1.Series("h").Points.AddXY(DTグラフ(i)("γ"), DTグラフ(i)("h"))
+                Chart1.Series("h").Points.AddXY(DTグラフ.Rows(i)("γ"), DTグラフ.Rows(i)("h"))
             Next
 
             ' The h axis is held at 30% whatever the curve values are.
