@@ -492,8 +492,8 @@ Public Class 材料入力10直接表指定
     ''' </summary>
     Private Sub エラーチェック_順序γ(ByRef エラー判定 As Boolean)
         Dim 判定値 As Double
-        If IsNumeric(DataGridView1.Item("1", 0).Value) Then
-            判定値 = CDbl(DataGridView1.Item("1", 0).Value)
+        If IsNumeric(DataGridView1(1, 0).Value) Then
+            判定値 = CDbl(DataGridView1(1, 0).Value)
         Else
             判定値 = 99999
         End If
@@ -536,8 +536,8 @@ Public Class 材料入力10直接表指定
     Private Sub エラーチェック_順序G_Gmax(ByRef エラー判定 As Boolean)
 
         Dim 判定値 As Double
-        If IsNumeric(DataGridView1.Item("1", 1).Value) Then
-            判定値 = CDbl(DataGridView1.Item("1", 1).Value)
+        If IsNumeric(DataGridView1(1, 1).Value) Then
+            判定値 = CDbl(DataGridView1(1, 1).Value)
         Else
             判定値 = -99999
         End If
@@ -577,8 +577,8 @@ Public Class 材料入力10直接表指定
     Private Sub エラーチェック_順序h(ByRef エラー判定 As Boolean)
         エラー判定 = False
         Dim 判定値 As Double
-        If IsNumeric(DataGridView1.Item("1", 2).Value) Then
-            判定値 = CDbl(DataGridView1.Item("1", 2).Value)
+        If IsNumeric(DataGridView1(1, 2).Value) Then
+            判定値 = CDbl(DataGridView1(1, 2).Value)
         Else
             判定値 = 99999
         End If
@@ -840,6 +840,7 @@ Public Class 材料入力10直接表指定
         Try
             isProgrammaticChange = True
             Dim selectedColumn As Integer = DataGridView1.SelectedCells.Item(0).ColumnIndex
+            If selectedColumn < 1 Then Return
             DataGridView1.Columns.RemoveAt(selectedColumn)
             ' Column 1 serves as the template, so the new column keeps its width, sort mode and
             ' row formats.
