@@ -23,6 +23,7 @@ Public Class グラフ設定TOP
     Private isUpdating As Boolean = False
 
     Private Sub グラフ設定_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        isUpdating = True
         NUD_Ymin.DecimalPlaces = 少数桁Y
         NUD_Ymin.Increment = CType(クリック増分Y, Decimal)
         NUD_Ymin.Minimum = CType(Yminimum, Decimal)
@@ -53,6 +54,7 @@ Public Class グラフ設定TOP
         NUD_Xmax.Maximum = CType(Xmaximum, Decimal)
         NUD_Xmax.Value = CType(Math.Min(Math.Max(CType(NUD_Xmax.Minimum, Double), Xmax), CType(NUD_Xmax.Maximum, Double)), Decimal)
         Xmax = CType(NUD_Xmax.Value, Double)
+        isUpdating = False
 
         If TOP画面.DS1 IsNot Nothing AndAlso TOP画面.DS1.DTカスタムカラー IsNot Nothing Then
             ' Edits go to this copy, so 戻る leaves the main screen palette unchanged until 更新.
