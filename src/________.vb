@@ -283,7 +283,7 @@ Partial Public Class 出力02スペクトル
         For iCol As Integer = 0 To 2
             If (iCol + 1) >= DataGridView1.ColumnCount Then Exit For
             For jRow As Integer = 0 To DataGridView1.RowCount - 1
-                If DTケース IsNot Nothing Then DTケース.Rows.Add()
+                If DTケース IsNot Nothing AndAlso iCol = 0 Then DTケース.Rows.Add()
                 Dim CellValue = DataGridView1(iCol + 1, jRow).Value
                 If CellValue IsNot Nothing AndAlso CellValue.ToString() = "○" Then
                     ケース数 += 1
