@@ -24,6 +24,7 @@ Public Class グラフ設定考慮範囲
     Public Xmaximum As Double
 
     Private Sub グラフ設定_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        isUpdating = True
         NUD_Ymin.DecimalPlaces = 3
         NUD_Ymin.Increment = 1
         NUD_Ymin.Minimum = Yminimum
@@ -53,6 +54,7 @@ Public Class グラフ設定考慮範囲
         NUD_Xmax.Maximum = Xmaximum
         NUD_Xmax.Value = Math.Min(Math.Max(NUD_Xmax.Minimum, Xmax), NUD_Xmax.Maximum)
         Xmax = NUD_Xmax.Value
+        isUpdating = False
     End Sub
 
     Private Sub 更新ボタン_Click(sender As Object, e As EventArgs) Handles 更新ボタン.Click
