@@ -101,7 +101,7 @@ Partial Class グラフマーカー表示
         貼り付けToolStripMenuItem.Name = "貼り付けToolStripMenuItem"
         貼り付けToolStripMenuItem.ShortcutKeys = CType(Keys.Control Or Keys.V, Keys)
         貼り付けToolStripMenuItem.Size = New Size(169, 22)
-        貼り付けToolStripMenuItem.Text = "貼り付け(&T)"
+        貼り付けToolStripMenuItem.Text = "貼り付け(&P)"
         ' 
         ' 削除ToolStripMenuItem
         ' 
