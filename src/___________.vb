@@ -212,7 +212,7 @@ Public Class 入力波データベース登録
                     ' isRising doubles as the dialog's update flag. While it is True it also
                     ' silences the grid, NUD and selection handlers during the rebuild below, and
                     ' it is cleared at the end. If the dialog is cancelled it stays False and
-                    ' nothing is refreshed.
+                    ' only the previous table is bound to the grid again.
                     isRising = frmImport.インポート更新flg
                 End If
             End Using
@@ -249,6 +249,8 @@ Public Class 入力波データベース登録
                 グラフ描画()
                 入力波情報更新()
                 isRising = False
+            Else
+                DGV入力波.DataSource = DT入力波
             End If
         End If
     End Sub
