@@ -1109,8 +1109,8 @@ Public Class 解析考慮周波数範囲の設定
         Dim filterCutEndToY As Integer
 
         If Not X軸対数表示 Then
-            filterCutStartToY = CInt(plotRectF.Width * Math.Max(cutStart_Axis / axisRange, 0))
-            filterCutEndToY = CInt(plotRectF.Width * Math.Min(cutEnd_Axis / axisRange, 1))
+            filterCutStartToY = CInt(plotRectF.Width * Math.Max((cutStart_Axis - axisMin) / axisRange, 0))
+            filterCutEndToY = CInt(plotRectF.Width * Math.Min((cutEnd_Axis - axisMin) / axisRange, 1))
         Else
             filterCutStartToY = CInt(plotRectF.Width * Math.Max(RATIOfromLOG(cutStart_Axis, axisMax, axisMin), 0))
             filterCutEndToY = CInt(plotRectF.Width * Math.Min(RATIOfromLOG(cutEnd_Axis, axisMax, axisMin), 1))
@@ -1990,14 +1990,17 @@ Public Class 解析考慮周波数範囲の設定
 
         If Chartフーリエa IsNot Nothing AndAlso Chartフーリエa.ChartAreas.Count > 0 Then
             Dim ca As DataVisualization.Charting.ChartArea = Chartフーリエa.ChartAreas(0)
-            If Not X軸対数表示 Then
+            If Not Y軸対数表示 Then
                 DT_ChartSetting(1).Item("Ymin線形軸用") = ca.AxisY.Minimum
                 DT_ChartSetting(1).Item("Ymax線形軸用") = ca.AxisY.Maximum
-                DT_ChartSetting(1).Item("Xmin線形軸用") = ca.AxisX.Minimum
-                DT_ChartSetting(1).Item("Xmax線形軸用") = ca.AxisX.Maximum
             Else
                 DT_ChartSetting(1).Item("Ymin対数軸用") = ca.AxisY.Minimum
                 DT_ChartSetting(1).Item("Ymax対数軸用") = ca.AxisY.Maximum
+            End If
+            If Not X軸対数表示 Then
+                DT_ChartSetting(1).Item("Xmin線形軸用") = ca.AxisX.Minimum
+                DT_ChartSetting(1).Item("Xmax線形軸用") = ca.AxisX.Maximum
+            Else
                 DT_ChartSetting(1).Item("Xmin対数軸用") = ca.AxisX.Minimum
                 DT_ChartSetting(1).Item("Xmax対数軸用") = ca.AxisX.Maximum
             End If
