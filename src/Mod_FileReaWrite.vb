@@ -37,7 +37,7 @@ Module Mod_FileReaWrite
         Dim dblY()() As Double = Nothing
         Try
             '入力波情報の取得
-            Using reader As New System.IO.StreamReader(System.IO.Path.Combine(パス, ファイル名), System.Text.Encoding.GetEncoding("Shift_JIS"))
+            Using reader As New System.IO.StreamReader(TRWファイルパス(パス, ファイル名), System.Text.Encoding.GetEncoding("Shift_JIS"))
                 ' A file without this header leaves both tables unchanged.
                 If reader.ReadLine() = "trw-file" Then
                     DT登録入力波一覧Now.Rows.Clear()

@@ -959,7 +959,7 @@ Public Class 入力波データベース登録
                     Exit Sub
                 End If
                 ' The path is built from the 登録名 column, not from ファイル名.
-                Dim filePath As String = Path.Combine(TOP画面.WavePath, 読込ファイル名 & ".trw")
+                Dim filePath As String = Mod_FileReaWrite.TRWファイルパス(TOP画面.WavePath, 読込ファイル名 & ".trw")
                 If File.Exists(filePath) Then
                     My.Computer.FileSystem.DeleteFile(filePath)
                 End If
@@ -983,7 +983,7 @@ Public Class 入力波データベース登録
             ' is then rebuilt and the pending copy name cleared.
             Dim 登録指定名 = 登録名生成(コピー登録名)
 
-            Dim コピー元ファイルPATH As String = Path.Combine(TOP画面.WavePath, コピー登録名 & ".trw")
+            Dim コピー元ファイルPATH As String = Mod_FileReaWrite.TRWファイルパス(TOP画面.WavePath, コピー登録名 & ".trw")
             Dim コピー先ファイルPATH As String = Path.Combine(TOP画面.WavePath, 登録指定名 & ".trw")
 
             If IO.File.Exists(コピー元ファイルPATH) Then
