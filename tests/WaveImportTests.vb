@@ -130,6 +130,20 @@ Public Class WaveImportTests
     End Sub
 
     <Fact>
+    Public Sub EndLineAtItsMaximumIsTheFilesLastLine()
+        ' Two values a line, the last line short; the user takes the end line to its maximum.
+        Dim file = WriteText("short.txt", {"Sampling Freq(Hz) 100Hz", "Scale Factor      200(gal)/100"}.Concat(Enumerable.Repeat("       1       1", 60)).Concat({"       1"}).ToArray())
+
+        Using form = Open(file)
+            form.NUD加速度値データ終了行.Value = form.NUD加速度値データ終了行.Maximum
+
+            Import(form)
+
+            Assert.Equal(Enumerable.Repeat(0.02, 121), form.入力波(0), New RoundedEquality())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EmptyFileIsAFailedRead()
         Dim failed As Boolean
         Using form = Open(WriteText("empty.txt"), failed)
