@@ -115,6 +115,31 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub WaveReachedWithTheKeysAndAppliedStaysAdoptedAfterASort()
+        Dim top = TestModel.Loaded()
+        IO.Directory.CreateDirectory(top.WavePath)
+        Dim paths = {"a", "b"}.Select(Function(n) IO.Path.Combine(top.WavePath, "WindowTests_" & n & ".trw")).ToArray()
+        For Each p In paths
+            IO.File.WriteAllLines(p, {"trw-file", IO.Path.GetFileNameWithoutExtension(p), "複合波（E+F）", "0.01", "1", "0.5", "", "0.5"}, Text.Encoding.GetEncoding("Shift_JIS"))
+        Next
+        Try
+            Using f As New 入力波選択()
+                f.Show() : TestModel.Pump(Function() True)
+                Dim d = f.DGV登録入力波一覧
+                Dim row = Function(n As String) d.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("ファイル名").Value) = "WindowTests_" & n & ".trw").Index
+                d.CurrentCell = d("登録名", row("a")) : d.CurrentCell = d("登録名", row("b"))   ' the arrow keys
+                f.適用ボタン.PerformClick()
+                d.Sort(d.Columns("登録名"), ComponentModel.ListSortDirection.Descending)
+                Assert.Equal(Drawing.Color.LightSkyBlue, d.Rows(row("b")).DefaultCellStyle.BackColor)
+            End Using
+        Finally
+            For Each p In paths
+                IO.File.Delete(p)
+            Next
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FrequencyRangeWindowOpensOnTheWaveAndFindsTheSine()
         ' As in a file saved once the band was set; the first paint then comes before Shown has given
         ' the charts their data.
