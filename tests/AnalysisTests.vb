@@ -66,4 +66,14 @@ Public Class AnalysisTests
         Assert.InRange(CDbl(peak("h_γmax時")) / 100 / (g.Imaginary / 2 / g.Real), 0.99, 1.01)
     End Sub
 
+    <Fact>
+    Public Sub YASStiffnessKeepsTheMagnitudeOfG()
+        ' G* = G(√(1 - 4h²) + 2ih), so |G*| = G.
+        Dim top = TestModel.Loaded()
+        top.DS1.DT詳細設定_基本設定(0)("複素剛性計算方法") = "YAS"
+        TestModel.Invoke(top, "一次元地盤応答解析_Click", top, EventArgs.Empty)
+        TestModel.Pump(Function() top.Enabled)
+        Assert.InRange(Complex.Abs(top.cG(1)(0)(0)) / TestModel.Gmax, 0.999, 1.001)
+    End Sub
+
 End Class
