@@ -200,7 +200,7 @@ Partial Module ReportBuild
             Case "Maxwell"
                 sentence &= Xml_TextboxMath("\oG\dm\d\u*\u ：m層の複素剛性\o\o(kN/m\u2\u)  G\dm\d\u*\u ＝ \o\cG\dm\d\c\m1 - 2∙i∙h\dm\d\m\o ＝ G\dm\d\o\c1 + 2∙i∙h\dm\d\c\m1 + 4∙h\dm\d\u2\u\m\o (Maxwellモデル)\o", "ＭＳ 明朝", 10.0, TxtSize)
             Case "YAS"
-                sentence &= Xml_TextboxMath("\oG\dm\d\u*\u ：m層の複素剛性\o\o(kN/m\u2\u)  G\dm\d\u*\u ＝ G\dm\d{√(1 - 4∙h\dm\d\u2\u) - 2∙i∙h\dm\d} (YASモデル)\o", "ＭＳ 明朝", 10.0, TxtSize)
+                sentence &= Xml_TextboxMath("\oG\dm\d\u*\u ：m層の複素剛性\o\o(kN/m\u2\u)  G\dm\d\u*\u ＝ G\dm\d{√(1 - 4∙h\dm\d\u2\u) + 2∙i∙h\dm\d} (YASモデル)\o", "ＭＳ 明朝", 10.0, TxtSize)
             Case Else
                 sentence &= Xml_TextboxMath("\oG\dm\d\u*\u ：m層の複素剛性\o\o(kN/m\u2\u)  G\dm\d\u*\u ＝ G\dm\d(1 + 2∙i∙h\dm\d) (Sorokinモデル)\o", "ＭＳ 明朝", 10.0, TxtSize)
         End Select
