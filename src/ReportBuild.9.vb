@@ -198,7 +198,7 @@ Partial Module ReportBuild
                     Case "Maxwell"
                         ostr = ostr & Xml_TextboxMath("\oG\dm\d\u*\u ：複素剛性\o\o(kN/m\u2\u)  G\dm\d\u*\u ＝ \o\cG\dm\d\c\m1 - 2∙i∙h\dm\d\m\o ＝ G\dm\d\o\c1 + 2∙i∙h\dm\d\c\m1 + 4∙h\dm\d\u2\u\m\o (Maxwellモデル)\o", "ＭＳ 明朝", 10, 0.8)
                     Case "YAS"
-                        ostr = ostr & Xml_TextboxMath("\oG\dm\d\u*\u ：複素剛性\o\o(kN/m\u2\u)  G\dm\d\u*\u ＝ G\dm\d{√(1 - 4∙h\dm\d\u2\u) - 2∙i∙h\dm\d} (YASモデル)\o", "ＭＳ 明朝", 10, num)
+                        ostr = ostr & Xml_TextboxMath("\oG\dm\d\u*\u ：複素剛性\o\o(kN/m\u2\u)  G\dm\d\u*\u ＝ G\dm\d{√(1 - 4∙h\dm\d\u2\u) + 2∙i∙h\dm\d} (YASモデル)\o", "ＭＳ 明朝", 10, num)
                     ' An unrecognised or empty method name prints the Sorokin text, so the report
                     ' never lacks a G* definition.
                     Case Else
