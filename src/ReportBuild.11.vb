@@ -122,7 +122,7 @@ Partial Module ReportBuild
             ' せん断応力
             If せん断応力の算出方法 = "せん断弾性係数" Then
 
-                Str_Text &= vbCrLf & Xml_TextboxMath("\of\dτ_m\d ＝ G∙γmax∙T\o", "ＭＳ 明朝", 10.0F, fontsize)
+                Str_Text &= vbCrLf & Xml_TextboxMath("\of\dτ_m\d ＝ G∙f\dγ_m\d\o", "ＭＳ 明朝", 10.0F, fontsize)
 
             Else
 
