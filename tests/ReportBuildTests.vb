@@ -58,4 +58,11 @@ Public Class ReportBuildTests
         Assert.True(CBool(items(1)("地盤条件")))
     End Sub
 
+    ' The YAS stiffness the analysis uses is G(√(1 - 4h²) + 2ih): positive damping, like the other models.
+    <Fact>
+    Public Sub FourierFormulaPrintsYasStiffnessWithPositiveDamping()
+        Dim text = CStr(GetType(ReportBuild).GetMethod("フーリエスペクトル_計算式", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, New Object() {"入射波（E）", "複素剛性", "YAS", "0.65", False, True, True}))
+        Assert.Contains(") + 2∙i∙h", text)
+    End Sub
+
 End Class
