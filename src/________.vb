@@ -396,17 +396,18 @@ Partial Public Class 出力02スペクトル
             Dim r1 As Integer = CType(SortedRow(SelectedCell.Count - 1)("row"), Integer)
             Dim rowCount As Integer = r1 - r0 + 1
             If rowCount <= 0 Then Exit Sub
-            ' Assumes a rectangular selection: 6 cells spanning rows 2 to 4 give 3 rows of 2.
-            ' Other shapes are spread by this count, and idx stops at the last cell.
-            Dim colsPerRow As Integer = CInt(SortedRow.Length / rowCount)
+            ' The text spans the selection's bounding rectangle; an unselected cell in it is left empty.
+            Dim c0 As Integer = CInt(DT.Compute("MIN(col)", ""))
+            Dim colsPerRow As Integer = CInt(DT.Compute("MAX(col)", "")) - c0 + 1
 
-            Dim idx As Integer = -1
+            Dim idx As Integer = 0
             For rr As Integer = r0 To r1
                 For cc As Integer = 1 To colsPerRow
-                    idx += 1
-                    If idx >= SortedRow.Length Then Exit For
-                    Dim v As String = If(SortedRow(idx)("val") IsNot Nothing, SortedRow(idx)("val").ToString, "")
-                    sb.Append(v)
+                    If idx < SortedRow.Length AndAlso CInt(SortedRow(idx)("row")) = rr AndAlso CInt(SortedRow(idx)("col")) = c0 + cc - 1 Then
+                        Dim v As String = If(SortedRow(idx)("val") IsNot Nothing, SortedRow(idx)("val").ToString, "")
+                        sb.Append(v)
+                        idx += 1
+                    End If
                     If cc < colsPerRow Then sb.Append(vbTab)
                 Next
                 ' Rows are joined by CR only, with no trailing break; the paste split accepts CR,
