@@ -29,7 +29,7 @@ Partial Public Class 出力03応答スペクトル
             DTコピー_列固定(DT応答スペクトル_最大値, My.Forms.TOP画面.DS1.DT応答スペクトル_最大値)
             DTコピー_列固定(DTChartSetting, My.Forms.TOP画面.DS1.DT応答スペクトル_ChartSetting)
             DTコピー_列固定(DTグラフマーカー, My.Forms.TOP画面.DS1.DT応答スペクトル_グラフマーカーUavd)
-            応答スペクトル済 = 層ケース IsNot Nothing AndAlso 層ケース.Length >= 2 AndAlso 層ケース(1) IsNot Nothing
+            応答スペクトル済 = 層ケース IsNot Nothing AndAlso 層ケース.Length >= 2 AndAlso 層ケース(1) IsNot Nothing AndAlso 層ケース(1).Length > 0
             If My.Forms.TOP画面.DS1.DTデータ済 IsNot Nothing AndAlso My.Forms.TOP画面.DS1.DTデータ済.Rows.Count > 0 Then
                 My.Forms.TOP画面.DS1.DTデータ済.Rows(0)("応答スペクトル") = 応答スペクトル済
             End If
