@@ -67,6 +67,17 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub AFailedSaveKeepsTheChangesUnsaved()
+        Dim top = TestModel.Loaded()
+        top.DS1.AcceptChanges()
+        top.DS1.DT詳細設定_基本設定(0)("収束最大回数") = 15
+        ' A folder that isn't there: the write fails.
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"), "Calc1.mrt")
+        Assert.ThrowsAny(Of Exception)(Sub() TestModel.Invoke(top, "Save", path))
+        Assert.True(top.DS1.HasChanges())
+    End Sub
+
+    <Fact>
     Public Sub OpenRejectsAnotherSoftwaresFileANonGzipFileAndAFileWithoutLayerCount()
         InTempFolder(
             Sub(folder)
