@@ -170,4 +170,15 @@ Public Class WindowTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub GraphSettingsOpenOnAPositiveRangeAndKeepTheTypedYmax()
+        TestModel.Loaded()
+        Using f As New グラフ設定 With {.Yminimum = 1, .Ymaximum = 1000, .Ymin = 5, .Ymax = 500, .Xmaximum = 100, .Xmax = 10}
+            TestModel.Invoke(f, "グラフ設定_Load", f, EventArgs.Empty)
+            f.NUD_Ymax.Value = 800
+            TestModel.Invoke(f, "更新ボタン_Click", f, EventArgs.Empty)
+            Assert.Equal({5.0, 800.0}, {f.Ymin, f.Ymax})
+        End Using
+    End Sub
+
 End Class
