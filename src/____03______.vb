@@ -998,7 +998,7 @@ Public Class 材料入力03土研沖積粘土
 
     ''' <summary>
     ''' 行i変更時に関連セルを自動更新するメソッド
-    ''' モデル選択行はσmを再計算し、それ以外の行は全セルを空にする
+    ''' モデル選択行はσmを再計算し、それ以外の行は層No以外のセルを空にする
     ''' </summary>
     ''' <param name="層i">変更された行インデックス</param>
     Private Sub 自動セル更新(層i As Integer)
@@ -1009,9 +1009,9 @@ Public Class 材料入力03土研沖積粘土
             'モデル選択行の場合
             DataGridView1.Item("σm", 層i).Value = 自動設定_σm(層i)
         Else
-            ' Every cell is cleared, 層No included, on rows that are not of this model.
+            ' Every cell but 層No is cleared on rows that are not of this model.
             For Each cell As DataGridViewCell In DataGridView1.Rows(層i).Cells
-                cell.Value = DBNull.Value
+                If cell.OwningColumn.Name <> "層No" Then cell.Value = DBNull.Value
             Next
         End If
     End Sub
