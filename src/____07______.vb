@@ -1266,9 +1266,9 @@ Public Class 材料入力07双曲線モデル
                 Me.DataGridView1("基準ひずみ", 層i).Value = 自動設定_基準ひずみ(層i)
             End If
         Else
-            ' Rows of other models have every cell cleared, 層No included.
+            ' Rows of other models have every cell but 層No cleared.
             For Each cell As DataGridViewCell In Me.DataGridView1.Rows(層i).Cells
-                cell.Value = DBNull.Value
+                If cell.OwningColumn.Name <> "層No" Then cell.Value = DBNull.Value
             Next
         End If
     End Sub
