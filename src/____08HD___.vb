@@ -1085,7 +1085,7 @@ Public Class 材料入力08HDモデル
 
     ''' <summary>
     ''' Unlike データ自動修正, this overwrites existing values with derived ones according to the current
-    ''' switches. For a layer of another model it clears every cell in the row, 層No included.
+    ''' switches. For a layer of another model it clears every cell in the row but 層No.
     ''' </summary>
     Private Sub 自動セル更新(層i As Integer)
         If 親フォーム.DGV地盤データ("モデル", 層i).Value.ToString() = 選択モデル Then
@@ -1101,7 +1101,7 @@ Public Class 材料入力08HDモデル
             End If
         Else
             For Each cell As DataGridViewCell In DataGridView1.Rows(層i).Cells
-                cell.Value = DBNull.Value
+                If cell.OwningColumn.Name <> "層No" Then cell.Value = DBNull.Value
             Next
         End If
     End Sub
