@@ -1105,9 +1105,9 @@ Public Class 材料入力09ROモデル
                 DataGridView1("基準ひずみ", 層i).Value = 自動設定_基準ひずみ(層i)
             End If
         Else
-            ' Clears every cell of the row, including 層No.
+            ' Clears every cell of the row but 層No.
             For Each dgvCell As DataGridViewCell In DataGridView1.Rows(層i).Cells
-                dgvCell.Value = DBNull.Value
+                If dgvCell.OwningColumn.Name <> "層No" Then dgvCell.Value = DBNull.Value
             Next
         End If
 
