@@ -358,7 +358,7 @@ Public Class 材料入力02土研砂質土
 
             ' ChartArea の選択ポイント設定
             .Position.X = 5.0F
-            .Position.Width = 100.0F
+            .Position.Width = 95.0F
             .Position.Y = 15.0F
             .Position.Height = 75.0F
 
