@@ -457,7 +457,7 @@ Public Class 材料入力07双曲線モデル
             .AxisY2.LabelStyle.Format = "0.0"
 
             .Position.X = 5.0
-            .Position.Width = 100.0
+            .Position.Width = 95.0
             .Position.Y = 15.0
             .Position.Height = 75.0
 
