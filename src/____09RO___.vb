@@ -394,7 +394,7 @@ Public Class 材料入力09ROモデル
 
             'チャートエリアとLegend の位置設定
             .Position.X = 5
-            .Position.Width = 100
+            .Position.Width = 95
             .Position.Y = 15
             .Position.Height = 75
 
