@@ -200,7 +200,7 @@ Public Class 材料入力10直接表指定
             .AxisY.LabelStyle.Format = "0.0"
             .AxisY2.LabelStyle.Format = "0.0"
             .Position.X = 5
-            .Position.Width = 100
+            .Position.Width = 95
             .Position.Y = 15
             .Position.Height = 75
             .AxisX.LabelStyle.Font = chartFont
