@@ -189,7 +189,7 @@ Public Class 材料入力05建築砂
             .AxisY2.LabelStyle.Format = "0.0"
 
             .Position.X = 5
-            .Position.Width = 100
+            .Position.Width = 95
             .Position.Y = 15
             .Position.Height = 75
 
