@@ -7,7 +7,7 @@ Public Class MaterialFormTests
     ' 地盤入力 loaded from the shared model with layers 1 and 2 given these models, each with its own
     ' material row and hmin; the material form is shown over it as 地盤入力 opens it, but not modally.
     ' 地盤入力 itself is only loaded: its Shown asks for a licence in a MessageBox.
-    Private Shared Sub WithMaterialForm(form As 材料入力05建築砂, layers As (モデル As String, hmin As Object)(), check As Action)
+    Private Shared Sub WithMaterialForm(form As Form, layers As (モデル As String, hmin As Object)(), check As Action)
         Dim top = TestModel.Loaded()
         For i = 0 To layers.Length - 1
             top.DS1.DTGrand(i)("モデル") = layers(i).モデル
@@ -67,6 +67,18 @@ Public Class MaterialFormTests
                 Assert.True(form.Label設定項目はありません.Visible)
                 Assert.Equal(1, form.DataGridView1.CurrentCell.RowIndex)
                 AssertCurve(form, True, 0)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SandySoilFormKeepsTheLayerNumberOfAnotherModelsRowOnDelete()
+        Dim form As New 材料入力02土研砂質土()
+        WithMaterialForm(form, {("弾性", DBNull.Value), ("非線形(土研式モデル,砂質土)", DBNull.Value)},
+            Sub()
+                form.DataGridView1.ClearSelection()
+                form.DataGridView1("Ko", 0).Selected = True
+                TestModel.Invoke(form, "セル内削除")
+                Assert.Equal(1, form.DataGridView1("層No", 0).Value)
             End Sub)
     End Sub
 
