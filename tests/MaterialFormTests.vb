@@ -82,4 +82,16 @@ Public Class MaterialFormTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TableFormKeepsItsLabelColumnWhenItsHeaderAsksToDeleteTheColumn()
+        Dim form As New 材料入力10直接表指定()
+        WithMaterialForm(form, {("非線形(直接表指定)", DBNull.Value)},
+            Sub()
+                Dim click As New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0)
+                TestModel.Invoke(form, "DataGridView1_CellMouseDown", form.DataGridView1, New DataGridViewCellMouseEventArgs(0, -1, 0, 0, click))
+                TestModel.Invoke(form, "ToolStripMenuItem列を削除_Click", form, EventArgs.Empty)
+                Assert.Equal("", form.DataGridView1.Columns(0).Name)
+            End Sub)
+    End Sub
+
 End Class
