@@ -1,6 +1,6 @@
 Imports System.Numerics
 
-' The analysis (issue 8): TOP画面 一次元地盤応答解析, its convergence and the time-history window 出力01時刻歴.
+' The analysis: TOP画面 一次元地盤応答解析, its convergence and the time-history window 出力01時刻歴.
 Public Class AnalysisTests
 
     Private Const Clay As String = "非線形(土研式モデル,洪積粘土)"

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-' DS1, the typed DataSet that every job reads and writes (issue 3).
+' DS1, the typed DataSet that every job reads and writes.
 Public Class DataSetTests
 
     Private Shared Function TableProperties() As PropertyInfo()

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.IO.Compression
 
-' File > New, Save As and Open of a .mrt file on TOP画面 (issue 3). The dialogs can't be clicked in a
+' File > New, Save As and Open of a .mrt file on TOP画面. The dialogs can't be clicked in a
 ' test, so the methods that the handlers run after them are called.
 Public Class FileTests
 

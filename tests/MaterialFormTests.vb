@@ -1,4 +1,4 @@
-' 地盤入力 > a layer with 建築砂 / 建築粘土 > 材料入力05建築砂 / 材料入力06建築粘土 (issue 7).
+' 地盤入力 > a layer with 建築砂 / 建築粘土 > 材料入力05建築砂 / 材料入力06建築粘土.
 Public Class MaterialFormTests
 
     Private Const 砂 As String = "非線形(建築基準法モデル,砂)"

@@ -1,6 +1,6 @@
 Imports System.Xml.Linq
 
-' The report definition that ReportBuild writes for 報告書 (issue 5).
+' The report definition that ReportBuild writes for 報告書.
 Public Class ReportBuildTests
 
     Friend Shared Sub AddRow(t As DataTable, ParamArray values() As Object)

@@ -6,7 +6,7 @@ Imports NPOI.SS.UserModel
 Imports NPOI.XSSF.UserModel
 Imports Excel = Microsoft.Office.Interop.Excel
 
-' 報告書: the report window (issue 5) and its numeric Excel export (issue 6).
+' 報告書: the report window and its numeric Excel export.
 Public Class ReportTests
 
     Private Shared Function Run(name As String, ParamArray args() As Object) As Object

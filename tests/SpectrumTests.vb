@@ -1,5 +1,5 @@
-' The Fourier-spectrum window 出力02スペクトル (issue 9) and the response-spectrum window 出力03応答スペクトル
-' (issue 10), opened after TestModel's analysis: case 1 is layer 1 (E+F), case 3 layer 1's γτ.
+' The Fourier-spectrum window 出力02スペクトル and the response-spectrum window 出力03応答スペクトル,
+' opened after TestModel's analysis: case 1 is layer 1 (E+F), case 3 layer 1's γτ.
 Public Class SpectrumTests
 
     Private Shared ReadOnly ω As Double = 2 * Math.PI * TestModel.SineHz

@@ -1,6 +1,6 @@
 Imports System.IO
 
-' The program's start (issue 2): the main form TOP画面 that My.Application shows after the splash.
+' The program's start: the main form TOP画面 that My.Application shows after the splash.
 Public Class StartTests
 
     <Fact>
@@ -35,7 +35,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartTypedAtTheRangesEndMovesBothSliderThumbs()
-        ' Issue 14.1: the wave drawn 0–20.47 s, the range typed 1–4 s, then a start of 4.5 s.
+        ' The wave drawn 0–20.47 s, the range typed 1–4 s, then a start of 4.5 s.
         Dim top = TestModel.Loaded()
         TestModel.Invoke(top, "グラフ描画_入力波")
         TestModel.Invoke(top, "X軸範囲自動", top.Chart入力波)
@@ -50,7 +50,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub NewProjectShowsNoWaveOverTheWaveChart()
-        ' Issue 14.3: a model with its wave drawn and saved (no unsaved changes, so no question).
+        ' A model with its wave drawn and saved (no unsaved changes, so no question).
         Dim top = TestModel.Loaded()
         TestModel.Invoke(top, "グラフ描画_入力波")
         top.DS1.AcceptChanges()

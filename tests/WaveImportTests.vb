@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Reflection
 Imports NPOI.XSSF.UserModel
 
-' 入力波データベース登録 > インポート: 入力波Import reads a wave file into 入力波 (issue 4).
+' 入力波データベース登録 > インポート: 入力波Import reads a wave file into 入力波.
 Public Class WaveImportTests
     Implements IDisposable
 

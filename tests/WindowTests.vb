@@ -1,7 +1,7 @@
 Imports System.Numerics
 Imports System.Reflection
 
-' The windows no issue names, on TestModel's model: 出力04増幅比 with its marker window グラフマーカー表示,
+' The other windows, on TestModel's model: 出力04増幅比 with its marker window グラフマーカー表示,
 ' 地盤入力 (its sort and its direct-table form 材料入力10直接表指定), 入力波選択 and 解析考慮周波数範囲の設定.
 Public Class WindowTests
 
