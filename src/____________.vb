@@ -1089,10 +1089,10 @@ Public Class 解析考慮周波数範囲の設定
         Dim sliderRange As Double = RangeSlider1.Maximum - RangeSlider1.Minimum
         If sliderRange <= 0.0001 Then Exit Sub
 
-        ' These "ToY" values are pixel offsets from the plot's left edge. Example: a 400 px plot,
+        ' These X values are pixel offsets from the plot's left edge. Example: a 400 px plot,
         ' slider 0..200 and a start of 10 give 20 px.
-        Dim handleStartToY As Integer = CInt(plotRectF.Width * (RangeSlider1.StartValue - RangeSlider1.Minimum) / sliderRange)
-        Dim handleEndToY As Integer = CInt(plotRectF.Width * (RangeSlider1.EndValue - RangeSlider1.Minimum) / sliderRange)
+        Dim handleStartX As Integer = CInt(plotRectF.Width * (RangeSlider1.StartValue - RangeSlider1.Minimum) / sliderRange)
+        Dim handleEndX As Integer = CInt(plotRectF.Width * (RangeSlider1.EndValue - RangeSlider1.Minimum) / sliderRange)
 
         Dim cutStart_Axis As Double
         Dim cutEnd_Axis As Double
@@ -1105,40 +1105,40 @@ Public Class 解析考慮周波数範囲の設定
             cutEnd_Axis = 終了T + 終了遷移幅T
         End If
 
-        Dim filterCutStartToY As Integer
-        Dim filterCutEndToY As Integer
+        Dim filterCutStartX As Integer
+        Dim filterCutEndX As Integer
 
         If Not X軸対数表示 Then
-            filterCutStartToY = CInt(plotRectF.Width * Math.Max((cutStart_Axis - axisMin) / axisRange, 0))
-            filterCutEndToY = CInt(plotRectF.Width * Math.Min((cutEnd_Axis - axisMin) / axisRange, 1))
+            filterCutStartX = CInt(plotRectF.Width * Math.Max((cutStart_Axis - axisMin) / axisRange, 0))
+            filterCutEndX = CInt(plotRectF.Width * Math.Min((cutEnd_Axis - axisMin) / axisRange, 1))
         Else
-            filterCutStartToY = CInt(plotRectF.Width * Math.Max(RATIOfromLOG(cutStart_Axis, axisMax, axisMin), 0))
-            filterCutEndToY = CInt(plotRectF.Width * Math.Min(RATIOfromLOG(cutEnd_Axis, axisMax, axisMin), 1))
+            filterCutStartX = CInt(plotRectF.Width * Math.Max(RATIOfromLOG(cutStart_Axis, axisMax, axisMin), 0))
+            filterCutEndX = CInt(plotRectF.Width * Math.Min(RATIOfromLOG(cutEnd_Axis, axisMax, axisMin), 1))
         End If
 
-        handleStartToY = Math.Max(0, Math.Min(handleStartToY, CInt(plotRectF.Width)))
-        handleEndToY = Math.Max(0, Math.Min(handleEndToY, CInt(plotRectF.Width)))
-        filterCutStartToY = Math.Max(0, Math.Min(filterCutStartToY, CInt(plotRectF.Width)))
-        filterCutEndToY = Math.Max(0, Math.Min(filterCutEndToY, CInt(plotRectF.Width)))
+        handleStartX = Math.Max(0, Math.Min(handleStartX, CInt(plotRectF.Width)))
+        handleEndX = Math.Max(0, Math.Min(handleEndX, CInt(plotRectF.Width)))
+        filterCutStartX = Math.Max(0, Math.Min(filterCutStartX, CInt(plotRectF.Width)))
+        filterCutEndX = Math.Max(0, Math.Min(filterCutEndX, CInt(plotRectF.Width)))
 
         Dim g As Graphics = e.ChartGraphics.Graphics
         ' The area outside the cut edges is shaded darker. The transition bands between a cut edge
         ' and a handle are shaded lighter below.
         Using fillBrush As New SolidBrush(Color.FromArgb(50, Color.Gray))
-            If filterCutStartToY > 0 Then
-                g.FillRectangle(fillBrush, plotRectF.X, plotRectF.Y, CSng(filterCutStartToY), plotRectF.Height)
+            If filterCutStartX > 0 Then
+                g.FillRectangle(fillBrush, plotRectF.X, plotRectF.Y, CSng(filterCutStartX), plotRectF.Height)
             End If
-            If plotRectF.Width - filterCutEndToY > 0 Then
-                g.FillRectangle(fillBrush, plotRectF.X + filterCutEndToY, plotRectF.Y, plotRectF.Width - filterCutEndToY, plotRectF.Height)
+            If plotRectF.Width - filterCutEndX > 0 Then
+                g.FillRectangle(fillBrush, plotRectF.X + filterCutEndX, plotRectF.Y, plotRectF.Width - filterCutEndX, plotRectF.Height)
             End If
         End Using
 
         Using transitionBrush As New SolidBrush(Color.FromArgb(50, Color.LightGray))
-            If handleStartToY - filterCutStartToY > 0 Then
-                g.FillRectangle(transitionBrush, plotRectF.X + filterCutStartToY, plotRectF.Y, CSng(handleStartToY - filterCutStartToY), plotRectF.Height)
+            If handleStartX - filterCutStartX > 0 Then
+                g.FillRectangle(transitionBrush, plotRectF.X + filterCutStartX, plotRectF.Y, CSng(handleStartX - filterCutStartX), plotRectF.Height)
             End If
-            If filterCutEndToY - handleEndToY > 0 Then
-                g.FillRectangle(transitionBrush, plotRectF.X + handleEndToY, plotRectF.Y, CSng(filterCutEndToY - handleEndToY), plotRectF.Height)
+            If filterCutEndX - handleEndX > 0 Then
+                g.FillRectangle(transitionBrush, plotRectF.X + handleEndX, plotRectF.Y, CSng(filterCutEndX - handleEndX), plotRectF.Height)
             End If
         End Using
     End Sub
