@@ -1125,16 +1125,16 @@ Public Class 入力波データベース登録
             Dim rowMax As Integer = rows(selectedCells.Count - 1)("row")
             Dim rowCnt As Integer = rowMax - rowMin + 1
             Dim colMin As Integer = dt.Compute("MIN(col)", "")
-            Dim colRnage As Integer = dt.Compute("MAX(col)", "") - colMin + 1
+            Dim colRange As Integer = dt.Compute("MAX(col)", "") - colMin + 1
 
             Dim idx As Integer = 0
             For r As Integer = rowMin To rowMax
-                For c As Integer = 1 To colRnage
+                For c As Integer = 1 To colRange
                     If idx <= rows.Length - 1 AndAlso rows(idx)("row") = r AndAlso rows(idx)("col") = colMin + c - 1 Then
                         sb.Append(If(rows(idx)("val")?.ToString(), ""))
                         idx += 1
                     End If
-                    If c < colRnage Then sb.Append(ChrW(Keys.Tab)) '指定列ないなら、セルを区切る(Tab)
+                    If c < colRange Then sb.Append(ChrW(Keys.Tab)) '指定列ないなら、セルを区切る(Tab)
                 Next
                 ' ChrW(Keys.Enter) is a lone CR, not CRLF. The paste routine also splits on CR, so
                 ' text copied here pastes back row for row.
