@@ -1099,9 +1099,8 @@ Public Class 入力波データベース登録
     End Sub
 
     ''' <summary>
-    ''' Builds tab-separated text from the selected cells in row-major order and assumes a
-    ''' rectangular selection. The column count is the cell count divided by the row span. Example:
-    ''' rows 3 to 7 in both columns give 10 cells over 5 rows, so 2 columns.
+    ''' Builds tab-separated text from the selected cells in row-major order. The text spans the
+    ''' selection's bounding rectangle; an unselected cell in it is left empty.
     ''' </summary>
     Private Sub クリップボードコピー()
         Dim dt As DataTable = New DataTable
@@ -1123,7 +1122,6 @@ Public Class 入力波データベース登録
             Dim sb = New System.Text.StringBuilder
             Dim rowMin As Integer = rows(0)("row")
             Dim rowMax As Integer = rows(selectedCells.Count - 1)("row")
-            Dim rowCnt As Integer = rowMax - rowMin + 1
             Dim colMin As Integer = dt.Compute("MIN(col)", "")
             Dim colRange As Integer = dt.Compute("MAX(col)", "") - colMin + 1
 
