@@ -17,7 +17,7 @@ Partial Public Class 出力01時刻歴
         ' Uavd charts come first, then γτ charts. Chart I_chart reads setting row I_chart, or the
         ' last row when there are fewer rows.
         Dim CHART_Us As Windows.Forms.DataVisualization.Charting.Chart() = CHART_Uavds.Concat(CHART_γτs).ToArray
-        Dim font_axsis As New Font("MS UI Gothic", 9)
+        Dim font_axis As New Font("MS UI Gothic", 9)
         Dim font_lab As New Font("MS UI Gothic", 8)
         Dim I_data As Integer
         For I_chart = 0 To CHART_Us.Length - 1
@@ -35,7 +35,7 @@ Partial Public Class 出力01時刻歴
 
                         ' One Font instance is assigned to every chart axis in both loops, so it
                         ' must outlive all of them.
-                        .AxisY.TitleFont = font_axsis : .AxisX.TitleFont = font_axsis
+                        .AxisY.TitleFont = font_axis : .AxisX.TitleFont = font_axis
 
                         .AxisY.MinorGrid.Enabled = False : .AxisX.MinorGrid.Enabled = False
                         .AxisY.MinorGrid.LineColor = Color.LightGray : .AxisX.MinorGrid.LineColor = Color.LightGray
@@ -110,7 +110,7 @@ Partial Public Class 出力01時刻歴
                         If .AxisY.TitleFont IsNot Nothing Then .AxisY.TitleFont.Dispose()
                         If .AxisX.TitleFont IsNot Nothing Then .AxisX.TitleFont.Dispose()
 
-                        .AxisY.TitleFont = font_axsis : .AxisX.TitleFont = font_axsis
+                        .AxisY.TitleFont = font_axis : .AxisX.TitleFont = font_axis
 
                         .AxisY.MinorGrid.Enabled = False : .AxisX.MinorGrid.Enabled = False
                         .AxisY.MinorGrid.LineColor = Color.LightGray : .AxisX.MinorGrid.LineColor = Color.LightGray
