@@ -31,7 +31,7 @@ Partial Public Class 出力01時刻歴
 
         'DT_Various
         Dim NN As Integer = CInt(DTVarious(0)("NN"))
-        Dim NHarf As Integer = CInt(NN / 2 + 1)
+        Dim NHalf As Integer = CInt(NN / 2 + 1)
         Dim dT As Double = CDbl(DTVarious(0)("dT"))
         Dim サンプリング周波数 As Double = 1.0 / dT
         Dim Hz間隔 As Double = サンプリング周波数 / NN
@@ -82,7 +82,7 @@ Partial Public Class 出力01時刻歴
         Next
         Dim 計算 As New bv With {.tx = fProgress, .ty = ケースNo, .tz = DirectionSetting, .ua = 層数, .ub = Fn5, .uc = Fn初期,
             .ud = cE, .ue = cF, .uf = c入力波Ca_EF_基準層, .ug = c入力波_基準層Ca, .uh = c入力波_基準層Vb_WA,
-            .ui = Hz間隔, .uj = f初期, .uk = f1, .ul = f4, .um = f5, .un = Fn1, .uo = Fn4, .up = NN, .us = NHarf,
+            .ui = Hz間隔, .uj = f初期, .uk = f1, .ul = f4, .um = f5, .un = Fn1, .uo = Fn4, .up = NN, .us = NHalf,
             .uq = q結果Uavdstep, .ut = q結果Uvstep, .uu = q結果Udstep, .uy = q結果γstep, .vc = q結果τstep,
             .ur = 速度相対絶対SW, .uz = せん断応力の算出方法, .uv = cK, .uw = c入力波Cd_EF_基準層, .ux = LAY_Hi, .va = LAY_G, .vb = cG, .ve = Me}
         Dim ParallelOut = Parallel.For(0, ケースNo, AddressOf 計算.vg)
@@ -299,28 +299,28 @@ Partial Public Class 出力01時刻歴
         Dim dts() As DataTable
         Dim charts() As DataVisualization.Charting.Chart
         Dim DT_mark As DataTable
-        Dim dt_Caseneme As DataTable
+        Dim dt_Casename As DataTable
         Dim column() As String
         If グループ = "Uavd" Then
             cbs = CB_Uavds
             dts = DT_Uavds
             charts = CHART_Uavds
             DT_mark = DTグラフマーカーUavd
-            dt_Caseneme = DTケース名Uavd
+            dt_Casename = DTケース名Uavd
             column = {"time_Ua", "time_Uv", "time_Ud"}
         Else
             cbs = CB_γτs
             dts = DT_γτs
             charts = CHART_γτs
             DT_mark = DTグラフマーカーγτ
-            dt_Caseneme = DTケース名γτ
+            dt_Casename = DTケース名γτ
             column = {"time_γ", "time_τ"}
         End If
         If cbs Is Nothing Then Exit Sub
         If dts Is Nothing Then Exit Sub
         If charts Is Nothing Then Exit Sub
         If DT_mark Is Nothing Then Exit Sub
-        If dt_Caseneme Is Nothing Then Exit Sub
+        If dt_Casename Is Nothing Then Exit Sub
 
         'マーカー描画前にマーカーをクリア
         グラフマーカー消去(charts)
@@ -328,8 +328,8 @@ Partial Public Class 出力01時刻歴
             If cbs(MarkNo) Is Nothing Then Continue For
             '選択層
             Dim RowNo As Integer = cbs(MarkNo).SelectedIndex - 1
-            If RowNo < 0 OrElse RowNo >= DT_mark.Rows.Count OrElse RowNo >= dt_Caseneme.Rows.Count Then Continue For
-            Dim NameDR As DataRow = dt_Caseneme.Rows(RowNo)
+            If RowNo < 0 OrElse RowNo >= DT_mark.Rows.Count OrElse RowNo >= dt_Casename.Rows.Count Then Continue For
+            Dim NameDR As DataRow = dt_Casename.Rows(RowNo)
             Dim MarkDR As DataRow = DT_mark.Rows(RowNo)
             Dim CaseName As String = GetSafeDRtoString(NameDR, "ケース名", "")
             'マーカー描画
