@@ -80,12 +80,12 @@ Partial Public Class 出力01時刻歴
                 c入力波_基準層Vb_WA(b)(Fn) = cE(b)(層数 - 1)(Fn) * c入力波Ca_EF_基準層(b)(Fn)
             Next
         Next
-        Dim 計算 As New bv With {.tx = fProgress, .ty = ケースNo, .tz = DirectionSetting, .ua = 層数, .ub = Fn5, .uc = Fn初期,
-            .ud = cE, .ue = cF, .uf = c入力波Ca_EF_基準層, .ug = c入力波_基準層Ca, .uh = c入力波_基準層Vb_WA,
-            .ui = Hz間隔, .uj = f初期, .uk = f1, .ul = f4, .um = f5, .un = Fn1, .uo = Fn4, .up = NN, .us = NHalf,
-            .uq = q結果Uavdstep, .ut = q結果Uvstep, .uu = q結果Udstep, .uy = q結果γstep, .vc = q結果τstep,
-            .ur = 速度相対絶対SW, .uz = せん断応力の算出方法, .uv = cK, .uw = c入力波Cd_EF_基準層, .ux = LAY_Hi, .va = LAY_G, .vb = cG, .ve = Me}
-        Dim ParallelOut = Parallel.For(0, ケースNo, AddressOf 計算.vg)
+        Dim 計算 As New ケース並列計算 With {.fProgress = fProgress, .ケース数 = ケースNo, .DirectionSetting = DirectionSetting, .層数 = 層数, .Fn5 = Fn5, .Fn初期 = Fn初期,
+            .cE = cE, .cF = cF, .c入力波Ca_EF_基準層 = c入力波Ca_EF_基準層, .c入力波_基準層Ca = c入力波_基準層Ca, .c入力波_基準層Vb_WA = c入力波_基準層Vb_WA,
+            .Hz間隔 = Hz間隔, .f初期 = f初期, .f1 = f1, .f4 = f4, .f5 = f5, .Fn1 = Fn1, .Fn4 = Fn4, .NN = NN, .NHalf = NHalf,
+            .q結果Uavdstep = q結果Uavdstep, .q結果Uvstep = q結果Uvstep, .q結果Udstep = q結果Udstep, .q結果γstep = q結果γstep, .q結果τstep = q結果τstep,
+            .速度相対絶対SW = 速度相対絶対SW, .せん断応力の算出方法 = せん断応力の算出方法, .cK = cK, .c入力波Cd_EF_基準層 = c入力波Cd_EF_基準層, .LAY_Hi = LAY_Hi, .LAY_G = LAY_G, .cG = cG, .親フォーム = Me}
+        Dim ParallelOut = Parallel.For(0, ケースNo, AddressOf 計算.ケース計算)
         If (fProgress IsNot Nothing AndAlso fProgress.CancelRequested) OrElse Not ParallelOut.IsCompleted Then
             Throw New OperationCanceledException("ユーザーにより中断されました。")
         End If

@@ -248,7 +248,7 @@ Partial Public Class 出力02スペクトル
 
                             Select Case 層ケースk
                                 Case 1, 2
-                                    ' The per-case formulas of the time history (出力01時刻歴.bv.vg):
+                                    ' The per-case formulas of the time history (出力01時刻歴.ケース並列計算.ケース計算):
                                     ' case 1 takes the layer's E and F terms, case 2 its E term alone,
                                     ' times the input wave; the relative motion is taken against
                                     ' the base layer's same sum (cCa0 or cCv0) before filtering.
