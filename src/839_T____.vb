@@ -307,7 +307,7 @@ Partial Public Class 出力01時刻歴
         If DS1.DTVarious IsNot Nothing Then
             ' The calculation gets a copy, so DS1.DTVarious itself is not changed by it.
             Dim DT本システム用種々変数 As DataTable = DS1.DTVarious.Copy
-            TimeHistryCalculation(fProgress, DT本システム用種々変数, 層数, 層厚, 初期Gmax, 解析方向数, 速度相対絶対, せん断応力の算出方法,
+            TimeHistoryCalculation(fProgress, DT本システム用種々変数, 層数, 層厚, 初期Gmax, 解析方向数, 速度相対絶対, せん断応力の算出方法,
                 top.cE, top.cF, top.cK, top.cG, top.c入力波Ca_EF_基準層, top.c入力波Cd_EF_基準層)
             ' Cancellation surfaces as an exception after the calculation returns, so 最大値抽出 is
             ' skipped and the caller has to handle it.

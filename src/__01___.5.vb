@@ -17,8 +17,8 @@ Partial Public Class 出力01時刻歴
 #End Region
 #Region "作図／表制御"
 
-#Region "pub     TimeHistryCalculation"
-    Public Sub TimeHistryCalculation(fProgress As ProgressForm,
+#Region "pub     TimeHistoryCalculation"
+    Public Sub TimeHistoryCalculation(fProgress As ProgressForm,
                                      DTVarious As DataTable,
                                      層数 As Integer, LAY_Hi() As Double, LAY_G() As Double,
                                      DirectionSetting As Integer,
