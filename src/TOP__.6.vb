@@ -26,7 +26,7 @@ Partial Public Class TOP画面
 
     Public Sub 収束計算(fProgress As ProgressForm, ByVal NN As Integer, ByVal kStart As Integer, ByVal kEnd As Integer, ByVal LAY_N As Integer, ByVal LAY_Hi() As Double, ByVal WAV_InputLAY As Integer, ByVal WAV_Type As Integer, ByVal 複素剛性タイプ As Integer,
                         ByVal GAMMA_f_Type As Integer, ByVal DirectionSetting As Integer, ByVal DirectionAverageType As Integer, ByVal dt As Double, ByVal ω() As Double, ByVal f() As Double,
-                        ByVal MAT_TYPE() As Integer, ByVal LAY_LinerN() As Integer, ByVal alpha_() As Double, ByVal LAY_Gamma_Table()() As Double, ByVal LAY_G_Gmax_Table()() As Double, ByVal LAY_h_Table()() As Double,
+                        ByVal MAT_TYPE() As Integer, ByVal LAY_LinearN() As Integer, ByVal alpha_() As Double, ByVal LAY_Gamma_Table()() As Double, ByVal LAY_G_Gmax_Table()() As Double, ByVal LAY_h_Table()() As Double,
                         ByVal MAT_Parameter()() As Double, ByVal LAY_Gmax() As Double, ByVal LAY_rho() As Double, ByVal LAY_hXw() As Double, ByVal LAY_h_w() As Double, ByVal LAY_hmin() As Double, ByVal LAY_SigmaVp() As Double,
                         ByVal c入力波Cd()() As System.Numerics.Complex, ByVal MAT_ScatType() As Integer, ByVal MAT_ScatParameter()() As Double,
                         ByRef rmax()() As Double, ByRef rmaxID()() As Integer, ByRef cE()()() As System.Numerics.Complex, ByRef cF()()() As System.Numerics.Complex, ByRef cK()()() As System.Numerics.Complex, ByRef cG()()() As System.Numerics.Complex, ByRef c入力波Cd_EF_基準層()() As System.Numerics.Complex, ByRef cCγ()()() As System.Numerics.Complex)
@@ -92,7 +92,7 @@ Partial Public Class TOP画面
                         Throw New OperationCanceledException()
                     End If
 
-                    Call EVRATIX.Mod_02ReponseAnalysis.GroundRespAnalysis(DS1, GAMMA_f_Type, 複素剛性タイプ, NN, kStart, kEnd, LAY_N, WAV_InputLAY, WAV_Type, dt, ω, f, MAT_TYPE, LAY_LinerN, alpha_, LAY_Gamma_Table, LAY_G_Gmax_Table, LAY_h_Table, MAT_Parameter, MAT_ScatType, MAT_ScatParameter, LAY_Hi, LAY_Gmax, LAY_rho, rmax(i収束), LAY_hXw, LAY_h_w, LAY_hmin, LAY_SigmaVp, c入力波Cd(i収束),
+                    Call EVRATIX.Mod_02ReponseAnalysis.GroundRespAnalysis(DS1, GAMMA_f_Type, 複素剛性タイプ, NN, kStart, kEnd, LAY_N, WAV_InputLAY, WAV_Type, dt, ω, f, MAT_TYPE, LAY_LinearN, alpha_, LAY_Gamma_Table, LAY_G_Gmax_Table, LAY_h_Table, MAT_Parameter, MAT_ScatType, MAT_ScatParameter, LAY_Hi, LAY_Gmax, LAY_rho, rmax(i収束), LAY_hXw, LAY_h_w, LAY_hmin, LAY_SigmaVp, c入力波Cd(i収束),
                                                                cE(i収束), cF(i収束), cK(i収束), cG(i収束), c入力波Cd_EF_基準層(i収束), cCγ(i収束))
                 Next
 
@@ -265,7 +265,7 @@ Partial Public Class TOP画面
     End Sub
 
     Private Sub 応答ピーク値検出(ByVal rmax()() As Double, ByVal rmaxID()() As Integer, ByVal cCa()()() As System.Numerics.Complex, ByVal LAY_N As Integer, ByVal LAY_Hi() As Double, ByVal alpha_() As Double,
-                          ByVal MAT_TYPE() As Integer, ByVal LAY_LinerN() As Integer, ByVal LAY_Gmax() As Double, ByVal LAY_Gamma_Table()() As Double, ByVal LAY_G_Gmax_Table()() As Double, ByVal LAY_h_Table()() As Double, ByVal LAY_SigmaVp() As Double, ByVal MAT_Parameter()() As Double,
+                          ByVal MAT_TYPE() As Integer, ByVal LAY_LinearN() As Integer, ByVal LAY_Gmax() As Double, ByVal LAY_Gamma_Table()() As Double, ByVal LAY_G_Gmax_Table()() As Double, ByVal LAY_h_Table()() As Double, ByVal LAY_SigmaVp() As Double, ByVal MAT_Parameter()() As Double,
                           ByVal cE()()() As System.Numerics.Complex, ByVal cF()()() As System.Numerics.Complex, ByVal cK()()() As System.Numerics.Complex, ByVal cG()()() As System.Numerics.Complex, ByVal c入力波Cd_EF_基準層()() As System.Numerics.Complex,
                           ByVal _iω() As System.Numerics.Complex, ByVal _negω2() As Double,
                           ByVal NN As Integer, ByVal dT As Double, ByVal DirectionSetting As Integer, ByVal せん断応力の算出方法 As String, ByVal AbsoluteSW As Integer)
@@ -317,7 +317,7 @@ Partial Public Class TOP画面
                     Dim c算定用ひずみ As Double = alpha_(i) * γmax_temp
                     Dim G_γmax時 As Double = 0
                     Dim h_γmax時 As Double = 0
-                    Call EVRATIX.Mod_GhFromeStrain.G_h計算(c算定用ひずみ, MAT_TYPE(i), LAY_LinerN(i), LAY_Gmax(i), LAY_Gamma_Table(i), LAY_G_Gmax_Table(i), LAY_h_Table(i), LAY_SigmaVp(i), MAT_Parameter(i), G_γmax時, h_γmax時)
+                    Call EVRATIX.Mod_GhFromeStrain.G_h計算(c算定用ひずみ, MAT_TYPE(i), LAY_LinearN(i), LAY_Gmax(i), LAY_Gamma_Table(i), LAY_G_Gmax_Table(i), LAY_h_Table(i), LAY_SigmaVp(i), MAT_Parameter(i), G_γmax時, h_γmax時)
 
                     Dim DTR As DataRow = DT_解析結果_ピーク値.Rows(i)
                     DTR("γmax") = γmax_temp
@@ -363,7 +363,7 @@ Partial Public Class TOP画面
                 Dim G_γmax時 As Double = 0
                 Dim h_γmax時 As Double = 0
 
-                Call EVRATIX.Mod_GhFromeStrain.G_h計算(c算定用ひずみ, MAT_TYPE(i), LAY_LinerN(i), LAY_Gmax(i), LAY_Gamma_Table(i), LAY_G_Gmax_Table(i), LAY_h_Table(i), LAY_SigmaVp(i), MAT_Parameter(i), G_γmax時, h_γmax時)
+                Call EVRATIX.Mod_GhFromeStrain.G_h計算(c算定用ひずみ, MAT_TYPE(i), LAY_LinearN(i), LAY_Gmax(i), LAY_Gamma_Table(i), LAY_G_Gmax_Table(i), LAY_h_Table(i), LAY_SigmaVp(i), MAT_Parameter(i), G_γmax時, h_γmax時)
 
                 Dim DTR As DataRow = DT_解析結果_ピーク値.Rows(i)
                 DTR("γmax") = γmax_temp
