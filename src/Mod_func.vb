@@ -1449,11 +1449,11 @@ Module Mod_func
             'データがある場合のみ軸を設定
             If Not CHARTx.Series.All(Function(s) s.Points.Count = 0) Then
                 '4. 描画モードの取得（軸設定の前に行う）
-                Dim IsLogaritmic As Boolean = CHARTx.ChartAreas(0).AxisY.IsLogarithmic
+                Dim IsLogarithmic As Boolean = CHARTx.ChartAreas(0).AxisY.IsLogarithmic
 
                 'Y軸初期目盛の範囲を設定
-                CHARTx.ChartAreas(0).AxisY.Maximum = CDbl(DT_ChartSetting(CHARTi).Item(If(IsLogaritmic, "Ymax対数軸用", "Ymax線形軸用")))
-                CHARTx.ChartAreas(0).AxisY.Minimum = CDbl(DT_ChartSetting(CHARTi).Item(If(IsLogaritmic, "Ymin対数軸用", "Ymin線形軸用")))
+                CHARTx.ChartAreas(0).AxisY.Maximum = CDbl(DT_ChartSetting(CHARTi).Item(If(IsLogarithmic, "Ymax対数軸用", "Ymax線形軸用")))
+                CHARTx.ChartAreas(0).AxisY.Minimum = CDbl(DT_ChartSetting(CHARTi).Item(If(IsLogarithmic, "Ymin対数軸用", "Ymin線形軸用")))
                 グラフ軸最適化セット(CHARTx, "Y")
             End If
         End If
@@ -1468,14 +1468,14 @@ Module Mod_func
     Public Sub Y軸範囲セット_既存maxmin(CHARTx As Chart, CHARTi As Integer,
                                  DT_ChartSetting As DataTable)
 
-        Dim IsLogaritmic As Boolean = CHARTx.ChartAreas(0).AxisY.IsLogarithmic
+        Dim IsLogarithmic As Boolean = CHARTx.ChartAreas(0).AxisY.IsLogarithmic
         ' Sheet読・軸設定
-        Dim MMX As String = If(IsLogaritmic, "対数軸用", "線形軸用")
+        Dim MMX As String = If(IsLogarithmic, "対数軸用", "線形軸用")
         Dim YmaxX As Double = CDbl(DT_ChartSetting(CHARTi).Item("Ymax" & MMX))
         Dim YminX As Double = CDbl(DT_ChartSetting(CHARTi).Item("Ymin" & MMX))
 
         '4. 対数軸の場合
-        If IsLogaritmic Then
+        If IsLogarithmic Then
             ' 0以下を回避し、対数軸用の範囲に調整
             補正MaxMin(YmaxX, YminX, True)
             ' 既存のMin, Maxをもとに2次調整する（丸めなし）
@@ -1520,11 +1520,11 @@ Module Mod_func
         'データがある場合のみ軸を設定
         If Not CHARTx.Series.All(Function(s) s.Points.Count = 0) Then
             '4. 描画モードの取得（軸設定の前に行う）
-            Dim IsLogaritmic As Boolean = CHARTx.ChartAreas(0).AxisX.IsLogarithmic
+            Dim IsLogarithmic As Boolean = CHARTx.ChartAreas(0).AxisX.IsLogarithmic
 
             'X軸初期目盛の範囲を設定
-            CHARTx.ChartAreas(0).AxisX.Maximum = CDbl(DT_ChartSetting(CHARTi).Item(If(IsLogaritmic, "Xmax対数軸用", "Xmax線形軸用")))
-            CHARTx.ChartAreas(0).AxisX.Minimum = CDbl(DT_ChartSetting(CHARTi).Item(If(IsLogaritmic, "Xmin対数軸用", "Xmin線形軸用")))
+            CHARTx.ChartAreas(0).AxisX.Maximum = CDbl(DT_ChartSetting(CHARTi).Item(If(IsLogarithmic, "Xmax対数軸用", "Xmax線形軸用")))
+            CHARTx.ChartAreas(0).AxisX.Minimum = CDbl(DT_ChartSetting(CHARTi).Item(If(IsLogarithmic, "Xmin対数軸用", "Xmin線形軸用")))
             グラフ軸最適化セット(CHARTx, "X")
         End If
 
@@ -1537,13 +1537,13 @@ Module Mod_func
     Public Sub X軸範囲セット_既存maxmin(CHARTx As Chart, CHARTi As Integer,
                                  DT_ChartSetting As DataTable)
         ' Sheet読・軸設定
-        Dim IsLogaritmic As Boolean = CHARTx.ChartAreas(0).AxisX.IsLogarithmic
-        Dim MMX As String = If(IsLogaritmic, "対数軸用", "線形軸用")
+        Dim IsLogarithmic As Boolean = CHARTx.ChartAreas(0).AxisX.IsLogarithmic
+        Dim MMX As String = If(IsLogarithmic, "対数軸用", "線形軸用")
         Dim XmaxX As Double = CDbl(DT_ChartSetting(CHARTi).Item("Xmax" & MMX))
         Dim XminX As Double = CDbl(DT_ChartSetting(CHARTi).Item("Xmin" & MMX))
 
         '4. 対数軸の場合
-        If IsLogaritmic Then
+        If IsLogarithmic Then
             ' 0以下を回避し、対数軸用の範囲に調整
             補正MaxMin(XmaxX, XminX, True)
             グラフ対数MaxMin調整(XminX, XmaxX, 0.1, 10, XminX, XmaxX, False)

@@ -94,7 +94,7 @@ Partial Public Class TOP画面
         With DS1
             ' Setting row 0 belongs to the input wave chart. Rows 1 to 5 belong to the depth
             ' charts.
-            Dim SerisYmax As Integer = .DTTOP画面_ChartSetting.Rows.Count
+            Dim SeriesYmax As Integer = .DTTOP画面_ChartSetting.Rows.Count
 
             ' The bound 4 is fixed to the five entries of DTChart.
             For DTindx = 0 To 4 '応答値5系列
@@ -113,10 +113,10 @@ Partial Public Class TOP画面
                             ' Chart DTindx takes row DTindx+1. With 3 rows, acceleration and
                             ' velocity take rows 1 and 2, and the other three charts fall back to
                             ' blue.
-                            Dim SerisY As Integer = DTindx + 1
-                            If SerisY < SerisYmax Then
-                                Dim col1 As Integer = DS1.DTTOP画面_ChartSetting(SerisY)("カラー")
-                                Dim tran1 As Byte = DS1.DTTOP画面_ChartSetting(SerisY)("カラー透過率")
+                            Dim SeriesY As Integer = DTindx + 1
+                            If SeriesY < SeriesYmax Then
+                                Dim col1 As Integer = DS1.DTTOP画面_ChartSetting(SeriesY)("カラー")
+                                Dim tran1 As Byte = DS1.DTTOP画面_ChartSetting(SeriesY)("カラー透過率")
                                 .Color = Color.FromArgb(tran1, ColorTranslator.FromWin32(col1))
                             Else
                                 .Color = Color.Blue
