@@ -373,18 +373,18 @@ Public Class 入力波選択
             For Index As Integer = 0 To DT登録入力波一覧.Rows.Count - 1
 
                 Dim NewRecord As DataRow = TOP画面.DS0.DT登録入力波一覧.NewRow
-                Dim Recode_A As DataRow = DT登録入力波一覧.Rows(Index)
+                Dim Record_A As DataRow = DT登録入力波一覧.Rows(Index)
 
-                NewRecord("ファイル名") = GetSafeDRtoString(Recode_A, "ファイル名", "")
-                NewRecord("登録名") = GetSafeDRtoString(Recode_A, "登録名", "")
+                NewRecord("ファイル名") = GetSafeDRtoString(Record_A, "ファイル名", "")
+                NewRecord("登録名") = GetSafeDRtoString(Record_A, "登録名", "")
 
-                NewRecord("ファイル名") = GetSafeDRtoString(Recode_A, "ファイル名", "")
-                NewRecord("登録名") = GetSafeDRtoString(Recode_A, "登録名", "")
-                NewRecord("波の種類") = GetSafeDRtoString(Recode_A, "波の種類", "")
-                NewRecord("データ間隔") = Recode_A("データ間隔")
-                NewRecord("データ数") = Recode_A("データ数")
-                NewRecord("最大加速度") = Recode_A("最大加速度")
-                NewRecord("ユーザーメモ") = GetSafeDRtoString(Recode_A, "ユーザーメモ", "")
+                NewRecord("ファイル名") = GetSafeDRtoString(Record_A, "ファイル名", "")
+                NewRecord("登録名") = GetSafeDRtoString(Record_A, "登録名", "")
+                NewRecord("波の種類") = GetSafeDRtoString(Record_A, "波の種類", "")
+                NewRecord("データ間隔") = Record_A("データ間隔")
+                NewRecord("データ数") = Record_A("データ数")
+                NewRecord("最大加速度") = Record_A("最大加速度")
+                NewRecord("ユーザーメモ") = GetSafeDRtoString(Record_A, "ユーザーメモ", "")
                 TOP画面.DS0.DT登録入力波一覧.Rows.Add(NewRecord)
             Next
 

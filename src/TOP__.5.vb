@@ -20,10 +20,10 @@ Partial Public Class TOP画面
             Dim tempDS As DS1 = CType(DS1.Clone, DS1)
 
             ' ファイルからデータを読み込む
-            Using ziped_FS As FileStream = New FileStream(targetFilePath, FileMode.Open, FileAccess.Read, FileShare.Read)
+            Using zipped_FS As FileStream = New FileStream(targetFilePath, FileMode.Open, FileAccess.Read, FileShare.Read)
                 ' The file is parsed into the clone, so a file that fails to parse or has a
                 ' different software name leaves DS1 unchanged.
-                STREAMtoDT_DataFile(ziped_FS, tempDS)
+                STREAMtoDT_DataFile(zipped_FS, tempDS)
             End Using
 
             ' 読み込み成功、一次データに関連する一次・二次の結果データを初期化

@@ -1572,10 +1572,10 @@ Public Class 解析考慮周波数範囲の設定
         Dim CaCUT As Numerics.Complex() = バンドパスフィルターComplex(cCa_ORG, df, k通過下限遷移f, k開始f, k終了f, k通過上限遷移f, kNumberOfHp, kNumberOfLp, kNumberOfSbHp, kNumberOfSbLp)
         ' The band-passed half spectrum is mirrored back into a full NN-long spectrum before the
         ' inverse transform; the filter's count outputs tell 後半反転共益 where to work.
-        Dim CaCUTShitfing As Numerics.Complex() = 後半反転共益(CaCUT, NN, kNumberOfHp, kNumberOfSbLp)
+        Dim CaCUTShifted As Numerics.Complex() = 後半反転共益(CaCUT, NN, kNumberOfHp, kNumberOfSbLp)
 
         ' Direction 1 here pairs with the -1 used for the forward transform in 初期設定_入力波.
-        Dim XaCUT = FFTc(CaCUTShitfing, 1)
+        Dim XaCUT = FFTc(CaCUTShifted, 1)
 
         If XaCUT IsNot Nothing Then
             ' Only the real parts are kept. Xa_CUT is NN long, and the chart and the table trim it
