@@ -123,7 +123,7 @@ Partial Public Class 地盤入力
 
         ' This is set last, so it becomes True only after loading and the licence check have both
         ' finished.
-        isEventabled = True
+        isEventEnabled = True
     End Sub
 
     'DataGridView 設定初期化

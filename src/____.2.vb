@@ -78,9 +78,9 @@ Partial Public Class 地盤入力
     End Sub
 
     Private Sub イベント_DGV_水位層と地震波入力層(sender As Object, e As EventArgs) Handles DGV地盤データ.CurrentCellDirtyStateChanged
-        ' isEventabled blocks re-entry: writing False into other rows and committing edits would
+        ' isEventEnabled blocks re-entry: writing False into other rows and committing edits would
         ' raise this event again.
-        If Not isEventabled OrElse DGV地盤データ.CurrentCell Is Nothing Then Exit Sub
+        If Not isEventEnabled OrElse DGV地盤データ.CurrentCell Is Nothing Then Exit Sub
 
         Dim colIndex As Integer = DGV地盤データ.CurrentCell.ColumnIndex
         Dim rowIndex As Integer = DGV地盤データ.CurrentCell.RowIndex
@@ -90,7 +90,7 @@ Partial Public Class 地盤入力
             ' every other row is cleared.
             Case 3
                 If DGV地盤データ.IsCurrentCellDirty Then
-                    isEventabled = False
+                    isEventEnabled = False
                     Try
                         Mod_func.GetSafeBoolean(DGV地盤データ(colIndex, rowIndex).Value, False)
                         For i As Integer = 0 To 層メモリ数 - 1
@@ -103,14 +103,14 @@ Partial Public Class 地盤入力
                         DGV地盤データ.CommitEdit(DataGridViewDataErrorContexts.Commit)
                         水位層No抽出()
                     Finally
-                        isEventabled = True
+                        isEventEnabled = True
                     End Try
                 End If
 
             ' Column index 16 follows the same single-choice rule for 地震波入力層.
             Case 16
                 If DGV地盤データ.IsCurrentCellDirty Then
-                    isEventabled = False
+                    isEventEnabled = False
                     Try
                         Mod_func.GetSafeBoolean(DGV地盤データ(colIndex, rowIndex).Value, False)
                         For i As Integer = 0 To 層メモリ数 - 1
@@ -121,7 +121,7 @@ Partial Public Class 地盤入力
                         DGV地盤データ.CommitEdit(DataGridViewDataErrorContexts.Commit)
                         地震波入力層No抽出()
                     Finally
-                        isEventabled = True
+                        isEventEnabled = True
                     End Try
                 End If
 
@@ -129,14 +129,14 @@ Partial Public Class 地盤入力
             ' because Gmax may be estimated from Vs.
             Case 8
                 If DGV地盤データ.IsCurrentCellDirty Then
-                    isEventabled = False
+                    isEventEnabled = False
                     Try
                         DGV地盤データ.CommitEdit(DataGridViewDataErrorContexts.Commit)
                         DGV地盤データ.EndEdit()
                         自動設定_Vs(rowIndex)
                         自動設定_Gmax(rowIndex)
                     Finally
-                        isEventabled = True
+                        isEventEnabled = True
                     End Try
                 End If
 
@@ -144,7 +144,7 @@ Partial Public Class 地盤入力
             ' row is already filled.
             Case 12
                 If DGV地盤データ.IsCurrentCellDirty Then
-                    isEventabled = False
+                    isEventEnabled = False
                     Try
                         DGV地盤データ.CommitEdit(DataGridViewDataErrorContexts.Commit)
                         DGV地盤データ.EndEdit()
@@ -158,7 +158,7 @@ Partial Public Class 地盤入力
                         End If
                         更新_モデル設定状態(rowIndex)
                     Finally
-                        isEventabled = True
+                        isEventEnabled = True
                     End Try
                 End If
         End Select
@@ -365,10 +365,10 @@ Partial Public Class 地盤入力
 
 
         ' 全体更新中は「各ラジオボタンチェック毎に呼ばない」をやめる
-        Dim tmpOldEventabled As Boolean = isEventabled
+        Dim tmpOldEventabled As Boolean = isEventEnabled
         ' The previous value is restored in Finally rather than True, so a call made while
-        ' RB_Gmax_CheckedChanged holds isEventabled False keeps it False.
-        isEventabled = False
+        ' RB_Gmax_CheckedChanged holds isEventEnabled False keeps it False.
+        isEventEnabled = False
 
         Me.DGV地盤データ.SuspendLayout() ' ← 描画をまとめて抑止（見た目の点滅軽減）
         Try
@@ -424,7 +424,7 @@ Partial Public Class 地盤入力
 
         Finally
             Me.DGV地盤データ.ResumeLayout()
-            isEventabled = tmpOldEventabled
+            isEventEnabled = tmpOldEventabled
         End Try
 
     End Sub
@@ -458,8 +458,8 @@ Partial Public Class 地盤入力
 
 
         ' 全体更新中は「各ラジオボタンチェック毎に呼ばない」をやめる
-        Dim tmpOldEventabled As Boolean = isEventabled
-        isEventabled = False
+        Dim tmpOldEventabled As Boolean = isEventEnabled
+        isEventEnabled = False
 
         Me.DGV地盤データ.SuspendLayout() ' ← 描画をまとめて抑止（見た目の点滅軽減）
 
@@ -497,7 +497,7 @@ Partial Public Class 地盤入力
 
         Finally
             Me.DGV地盤データ.ResumeLayout()
-            isEventabled = tmpOldEventabled
+            isEventEnabled = tmpOldEventabled
         End Try
 
     End Sub

@@ -7,7 +7,7 @@ Partial Public Class 地盤入力
     ' ------------------------------------------------------------------ DataGridView イベント
     Private Sub イベント_DGV_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DGV地盤データ.CellValueChanged ' セル値変更
 
-        If Me.isEventabled = True Then
+        If Me.isEventEnabled = True Then
 
             Dim iRow As Integer = e.RowIndex
             Dim iColumn As Integer = e.ColumnIndex
@@ -15,11 +15,11 @@ Partial Public Class 地盤入力
                 Exit Sub
             End If
 
-            Dim RestoreisEventabled As Boolean = Me.isEventabled
+            Dim RestoreIsEventEnabled As Boolean = Me.isEventEnabled
             ' The code below writes cells, and each write raises CellValueChanged again. Events
             ' stay off until Finally restores them, and Finally also runs on every Exit Sub inside
             ' Try.
-            Me.isEventabled = False
+            Me.isEventEnabled = False
 
             Try
                 Select Case Me.DGV地盤データ.Columns(iColumn).Name
@@ -54,7 +54,7 @@ Jump_Create_SetBTN:
                 End If
 
             Finally
-                Me.isEventabled = RestoreisEventabled
+                Me.isEventEnabled = RestoreIsEventEnabled
             End Try
 
         End If
@@ -276,8 +276,8 @@ Jump_Create_SetBTN:
 
     Private Sub 自動設定_σv()
 
-        Dim RestoreisEventabled As Boolean = Me.isEventabled
-        Me.isEventabled = False
+        Dim RestoreIsEventEnabled As Boolean = Me.isEventEnabled
+        Me.isEventEnabled = False
         Try
             Dim 累加合計値 As Double = 0
             Dim 水位層No As Integer = GetSafeDTtoInt(Me.DTVarious, "水位層", 0, 0)
@@ -318,15 +318,15 @@ Jump_Create_SetBTN:
             Next
 
         Finally
-            Me.isEventabled = RestoreisEventabled
+            Me.isEventEnabled = RestoreIsEventEnabled
         End Try
 
     End Sub
 
     Private Sub 自動設定_Gmax拘束圧考慮()
 
-        Dim RestoreisEventabled As Boolean = Me.isEventabled
-        Me.isEventabled = False
+        Dim RestoreIsEventEnabled As Boolean = Me.isEventEnabled
+        Me.isEventEnabled = False
         Try
 
             For 層i As Integer = 0 To 層メモリ数 - 1
@@ -373,14 +373,14 @@ Jump_Create_SetBTN:
             Next
 
         Finally
-            Me.isEventabled = RestoreisEventabled
+            Me.isEventEnabled = RestoreIsEventEnabled
         End Try
 
     End Sub
 
     Private Sub 自動設定_モデルID()
-        Dim RestoreisEventabled As Boolean = Me.isEventabled
-        Me.isEventabled = False
+        Dim RestoreIsEventEnabled As Boolean = Me.isEventEnabled
+        Me.isEventEnabled = False
 
         Try
             For 層i As Integer = 0 To 層メモリ数 - 1
@@ -429,7 +429,7 @@ Jump_Create_SetBTN:
             Next
 
         Finally
-            Me.isEventabled = RestoreisEventabled
+            Me.isEventEnabled = RestoreIsEventEnabled
         End Try
     End Sub
 

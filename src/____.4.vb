@@ -140,8 +140,8 @@ Partial Public Class 地盤入力
             If result = DialogResult.OK Then
                 ' The previous flag value is kept and restored, because this check also runs from
                 ' the button handler, which has already switched events off.
-                Dim e As Boolean = isEventabled
-                isEventabled = False
+                Dim e As Boolean = isEventEnabled
+                isEventEnabled = False
                 Try
                     DGV地盤データ.Sort(New 深度比較(Me))
 
@@ -152,7 +152,7 @@ Partial Public Class 地盤入力
                     エラー判定 = False
                 Finally
                     Application.DoEvents()
-                    isEventabled = e
+                    isEventEnabled = e
                 End Try
             End If
         End If
@@ -323,8 +323,8 @@ Partial Public Class 地盤入力
 #Region "自動設定"
 
     Private Sub 自動設定_層厚()
-        Dim e As Boolean = isEventabled
-        isEventabled = False
+        Dim e As Boolean = isEventEnabled
+        isEventEnabled = False
         Try
 
             'まず、深度から層厚を計算する
@@ -343,14 +343,14 @@ Partial Public Class 地盤入力
                 End If
             Next
         Finally
-            isEventabled = e
+            isEventEnabled = e
         End Try
 
     End Sub
 
     Private Sub 自動設定_hmin()
-        Dim e As Boolean = isEventabled
-        isEventabled = False
+        Dim e As Boolean = isEventEnabled
+        isEventEnabled = False
         Try
             For I = 0 To 層メモリ数 - 1
                 ' A row with no model has its hmin cleared. Otherwise a blank or non-numeric hmin
@@ -367,13 +367,13 @@ Partial Public Class 地盤入力
                 End If
             Next
         Finally
-            isEventabled = e
+            isEventEnabled = e
         End Try
     End Sub
 
     Private Sub 自動設定_深度空欄行クリア()
-        Dim e As Boolean = isEventabled
-        isEventabled = False
+        Dim e As Boolean = isEventEnabled
+        isEventEnabled = False
         Try
             For I = 0 To 層メモリ数 - 1
                 Dim 深度 As Object = DGV地盤データ.Item("深度", I).Value
@@ -396,13 +396,13 @@ Partial Public Class 地盤入力
                 End If
             Next
         Finally
-            isEventabled = e
+            isEventEnabled = e
         End Try
     End Sub
 
     Private Sub 自動設定_空欄セル埋め()
-        Dim e As Boolean = isEventabled
-        isEventabled = False
+        Dim e As Boolean = isEventEnabled
+        isEventEnabled = False
         Try
             ' Rows without a numeric depth are skipped entirely. Only cells holding DBNull or an
             ' empty combo value are filled; a value already entered is kept.
@@ -460,14 +460,14 @@ Partial Public Class 地盤入力
                 End If
             Next
         Finally
-            isEventabled = e
+            isEventEnabled = e
         End Try
     End Sub
 
 
     Private Sub 自動設定_空欄セル埋め_単重()
-        Dim e As Boolean = isEventabled
-        isEventabled = False
+        Dim e As Boolean = isEventEnabled
+        isEventEnabled = False
         Try
             For I = 0 To 層メモリ数 - 1
                 ' 深度が入力されていて、単重が空欄の場合にのみ補完
@@ -478,7 +478,7 @@ Partial Public Class 地盤入力
                 End If
             Next
         Finally
-            isEventabled = e
+            isEventEnabled = e
         End Try
     End Sub
 
@@ -502,7 +502,7 @@ Partial Public Class 地盤入力
     Private Sub イベント_DGV_材料詳細ボタン(sender As Object, e As DataGridViewCellEventArgs) Handles DGV地盤データ.CellContentClick
 
         ' Clicks on the header row (index -1) and clicks while events are disabled are ignored.
-        If isEventabled = False OrElse e.RowIndex < 0 Then Exit Sub
+        If isEventEnabled = False OrElse e.RowIndex < 0 Then Exit Sub
 
         ' The column is matched by position rather than by name, so index 14 must stay in step
         ' with the grid's column order or the dialogs stop opening.
@@ -510,7 +510,7 @@ Partial Public Class 地盤入力
             ' The flag stays off while a dialog is open, so cell events raised by the checks, the
             ' sort or the dialog itself are ignored. Every Exit Sub below still runs the Finally
             ' block.
-            isEventabled = False
+            isEventEnabled = False
             Try
                 Select Case DGV地盤データ.Item("モデル", e.RowIndex).Value?.ToString
                     Case "弾性"
@@ -746,7 +746,7 @@ Partial Public Class 地盤入力
                 ' the dialog or the sort reach their handlers with events disabled. Afterwards the
                 ' flag is set to True, not restored to an earlier value.
                 Application.DoEvents()
-                isEventabled = True
+                isEventEnabled = True
             End Try
         End If
     End Sub

@@ -17,7 +17,7 @@ Partial Public Class 地盤入力
 
         ' Blocks the grid event handlers while the data set is rewritten. The Finally turns them
         ' back on even if a write throws.
-        isEventabled = False
+        isEventEnabled = False
         Try
 
             ' The before/after snapshot covers only these tables. DT散乱減衰Parameter is not in the
@@ -162,7 +162,7 @@ Partial Public Class 地盤入力
                 計算結果消去_二次結果()
             End If
         Finally
-            isEventabled = True
+            isEventEnabled = True
         End Try
     End Sub
 
@@ -204,12 +204,12 @@ Partial Public Class 地盤入力
 
     Private Sub BT_ソート_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_ソート.Click
         ' Ignores the click while another handler is rewriting the grid.
-        If isEventabled Then
+        If isEventEnabled Then
         Else
             Exit Sub
         End If
 
-        isEventabled = False
+        isEventEnabled = False
         Try
             'データソート
             ' Sorts on the grid's column index 1, ascending, using DGV地盤データ_SortCompare for the
@@ -221,7 +221,7 @@ Partial Public Class 地盤入力
             層Noリナンバー()
 
         Finally
-            isEventabled = True
+            isEventEnabled = True
         End Try
     End Sub
 
@@ -304,12 +304,12 @@ Partial Public Class 地盤入力
     End Sub
     Private Sub ToolStripMenuItem行を削除_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TSM_Item_行を削除.Click
 
-        If isEventabled AndAlso DGV地盤データ.SelectedCells.Count <> 0 Then
+        If isEventEnabled AndAlso DGV地盤データ.SelectedCells.Count <> 0 Then
         Else
             Exit Sub
         End If
 
-        isEventabled = False
+        isEventEnabled = False
         Try
             ' Only the row of SelectedCells(0) is deleted, even when cells in several rows are
             ' selected.
@@ -350,17 +350,17 @@ Partial Public Class 地盤入力
             層Noリナンバー()
 
         Finally
-            isEventabled = True
+            isEventEnabled = True
         End Try
     End Sub
 
     Private Sub ToolStripMenuItem行を挿入_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TSM_Item_行を挿入.Click
-        If isEventabled AndAlso DGV地盤データ.SelectedCells.Count <> 0 Then
+        If isEventEnabled AndAlso DGV地盤データ.SelectedCells.Count <> 0 Then
         Else
             Exit Sub
         End If
 
-        isEventabled = False
+        isEventEnabled = False
         Try
 
             Dim SelRowIndex2 As Integer = DGV地盤データ.SelectedCells(0).RowIndex
@@ -399,7 +399,7 @@ Partial Public Class 地盤入力
             層Noリナンバー()
 
         Finally
-            isEventabled = True
+            isEventEnabled = True
         End Try
     End Sub
 

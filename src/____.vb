@@ -61,7 +61,7 @@ Partial Public Class 地盤入力
     Private ReadOnly g As Double = CDbl(My.Forms.TOP画面.DS1.DT詳細設定_基本設定(0)("重力加速度"))
 
     Private Vs説明 As String = ""
-    Private isEventabled As Boolean = False
+    Private isEventEnabled As Boolean = False
     Private WithEvents EditingTextBox As TextBox = Nothing 'DataGridView行選択に用いる
     ''' <summary>
     ''' CellOn and CellOff differ only in BackColor; Color.Empty lets the grid's default background

@@ -67,7 +67,7 @@ Public Class WindowTests
             TestModel.Invoke(g, "地盤入力_Load", g, EventArgs.Empty)
             Dim d = g.DGV地盤データ
             d("深度", 0).Value = 20.0 : d("深度", 1).Value = "5"   ' typed text, as a new cell holds it
-            g.GetType().GetField("isEventabled", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(g, True)   ' set by Shown
+            g.GetType().GetField("isEventEnabled", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(g, True)   ' set by Shown
             TestModel.Invoke(g, "BT_ソート_Click", g, EventArgs.Empty)
             Assert.Equal({5.0, 20.0}, {CDbl(d("深度", 0).Value), CDbl(d("深度", 1).Value)})
             Assert.Equal(500.0, CDbl(d("Vs", 0).Value))   ' the row moved with its depth
@@ -81,7 +81,7 @@ Public Class WindowTests
         Using g As New 地盤入力()
             TestModel.Invoke(g, "地盤入力_Load", g, EventArgs.Empty)
             Assert.True(g.RB_Vs_道示.Checked)
-            g.GetType().GetField("isEventabled", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(g, True)   ' set by Shown
+            g.GetType().GetField("isEventEnabled", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(g, True)   ' set by Shown
             Dim d = g.DGV地盤データ
             d("N値", 0).Value = 8.0 : d("土質", 0).Value = "沖積粘性土"
             d("N値", 1).Value = 8.0 : d("土質", 1).Value = "洪積砂質土"
