@@ -108,9 +108,9 @@ Module Mod_LeastSquaresCoefficient
                             End If
                             ' Samples between this turning point and the previous one, taken as a
                             ' half period; forced to at least 1 before dividing.
-                            Dim VbXdmmy1 As Integer : VbXdmmy1 = (N - J2_N1)
-                            If VbXdmmy1 <= 0 Then VbXdmmy1 = 1
-                            TP_γ0 = 0.5 / VbXdmmy1 / dT : TP_γ = Math.Log10(TP_γ0)
+                            Dim 半周期サンプル数 As Integer : 半周期サンプル数 = (N - J2_N1)
+                            If 半周期サンプル数 <= 0 Then 半周期サンプル数 = 1
+                            TP_γ0 = 0.5 / 半周期サンプル数 / dT : TP_γ = Math.Log10(TP_γ0)
                             'w = 1 / tp_γ * a + b
                             If TP_γ >= fp_log Then
                                 If Dg1 > 0.0 Then
@@ -146,9 +146,9 @@ Module Mod_LeastSquaresCoefficient
                             Else
                                 Dg1 = Dg1 : gmax1 = Dg1
                             End If
-                            Dim VbXdmmy2 As Integer : VbXdmmy2 = (N - J2_N1)
-                            If VbXdmmy2 <= 0 Then VbXdmmy2 = 1
-                            TP_γ0 = 0.5 / VbXdmmy2 / dT : TP_γ = Math.Log10(TP_γ0)
+                            Dim 半周期サンプル数 As Integer : 半周期サンプル数 = (N - J2_N1)
+                            If 半周期サンプル数 <= 0 Then 半周期サンプル数 = 1
+                            TP_γ0 = 0.5 / 半周期サンプル数 / dT : TP_γ = Math.Log10(TP_γ0)
                             'w = 1 / tp_γ * a + b
                             If TP_γ >= fp_log Then
                                 Xtemp = (Math.Pow(TP_γ - fp_log, べきa))
