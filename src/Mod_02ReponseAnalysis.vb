@@ -780,9 +780,9 @@ Module Mod_02ReponseAnalysis
             , ByVal c入力波Cd_EF_基準層() As Numerics.Complex _
             , ByVal Hi As Double, ByVal kStart As Integer, ByVal kEnd As Integer) As Numerics.Complex()
 
-        Dim c総ひずみ增幅比() As Numerics.Complex : ReDim c総ひずみ增幅比(kEnd)
-        'c総ひずみ增幅比= ω / c複素波数() * (cE() - cF()) * c入力波Cd() / (cE(0) + cF(0))
-        c総ひずみ增幅比(0) = Numerics.Complex.Zero
+        Dim c総ひずみ増幅比() As Numerics.Complex : ReDim c総ひずみ増幅比(kEnd)
+        'c総ひずみ増幅比= ω / c複素波数() * (cE() - cF()) * c入力波Cd() / (cE(0) + cF(0))
+        c総ひずみ増幅比(0) = Numerics.Complex.Zero
 
         Dim cI As New Numerics.Complex(0, 1)
         Dim Hh As Double = Hi * 0.5
@@ -802,14 +802,14 @@ Module Mod_02ReponseAnalysis
             Dim cCentF_kk As Numerics.Complex = cF(Math.Min(kk, cF_UBound))
 
             ' Strain is i·k·(E·e^{ik·H/2} − F·e^{−ik·H/2}), scaled by the normalised input.
-            Dim P4Warasu1 = cI * cK_kk * (cCentE_kk * P3 - cCentF_kk * P4)
+            Dim cひずみ_kk = cI * cK_kk * (cCentE_kk * P3 - cCentF_kk * P4)
             Dim c入力波Cd_EF_基準層_kk As Numerics.Complex = c入力波Cd_EF_基準層(Math.Min(kk, c入力波Cd_EF_基準層_UBound))
 
-            c総ひずみ增幅比(kk) = P4Warasu1 * c入力波Cd_EF_基準層_kk
+            c総ひずみ増幅比(kk) = cひずみ_kk * c入力波Cd_EF_基準層_kk
 
         Next
 
-        Return c総ひずみ增幅比
+        Return c総ひずみ増幅比
     End Function
     Public Function せん断τ算定_増幅比(ByVal cE() As Numerics.Complex, ByVal cF() As Numerics.Complex, ByVal cK() As Numerics.Complex _
             , ByVal cG() As Numerics.Complex _
