@@ -71,7 +71,7 @@ Module Mod_ConvertUx_FtoT
         Dim kNYQ As Integer = NN \ 2
         ' The Nyquist bin is cleared. The check fails only when NN is zero.
         If kNYQ <= cCu.Length - 1 Then cCu(kNYQ) = Numerics.Complex.Zero
-        cCu = Mod_WaveConvert.後半反転共益(cCu, NN, kS, kE)
+        cCu = Mod_WaveConvert.後半反転共役(cCu, NN, kS, kE)
         Dim cXu() As Numerics.Complex = Mod_WaveConvert.CtoX(cCu)
         ' Imaginary parts are dropped.
         Return cXu.Select(Function(c) c.Real).ToArray

@@ -26,7 +26,7 @@ Module Mod_FFT
     ''' <param name="cX"></param>
     ''' <returns></returns>
     ''' <remarks>
-    ''' cX(k)とcX(NN-K)がcXの複素共益で与えられている場合のFFT逆変換
+    ''' cX(k)とcX(NN-K)がcXの複素共役で与えられている場合のFFT逆変換
     ''' NN=cX.length
     ''' </remarks>
     Public Function FFT_CtoX(cX() As Numerics.Complex) As Numerics.Complex()

@@ -252,7 +252,7 @@ Module Mod_WaveConvert
             変形後(k) = New System.Numerics.Complex(SUM_cos_Im_temp, SUM_cos_Re_temp)
         Next k
         変形後(NN \ 2) = New System.Numerics.Complex(-real_temp, 0)
-        ' Only bins 0 to NN/2 are filled; the upper half needs 後半反転共益 before an inverse transform.
+        ' Only bins 0 to NN/2 are filled; the upper half needs 後半反転共役 before an inverse transform.
         ReDim cC(NN - 1)
         For i = 0 To NN2 - 1
             cC(i) = 変形後(i) * KFactor
@@ -343,11 +343,11 @@ Module Mod_WaveConvert
         Next
         NN除算 = cCd
     End Function
-    Public Function 後半反転共益(ByVal 入力() As System.Numerics.Complex, ByVal NN As Integer, ByVal kStart As Integer, ByVal kEnd As Integer) As System.Numerics.Complex()
+    Public Function 後半反転共役(ByVal 入力() As System.Numerics.Complex, ByVal NN As Integer, ByVal kStart As Integer, ByVal kEnd As Integer) As System.Numerics.Complex()
         Dim Temp(NN - 1) As System.Numerics.Complex
-        Dim i如 As Integer
-        i如 = System.Math.Min(入力.Length, kEnd + 1)
-        Array.Copy(入力, Temp, i如)
+        Dim コピー数 As Integer
+        コピー数 = System.Math.Min(入力.Length, kEnd + 1)
+        Array.Copy(入力, Temp, コピー数)
         Dim NN2 As Integer = CInt(NN / 2) + 1
         ' Bin NN − k takes the conjugate of bin k, so the spectrum is conjugate-symmetric. DC and
         ' Nyquist come only from the copy. Example: NN=8 fills bins 7, 6 and 5 from bins 1, 2 and

@@ -424,7 +424,7 @@ Partial Public Class TOP画面
                 cCa_Rf = Mod_func.バンドパスフィルターComplex(cCa_Rf, DeltaF, flim, f1, f2, flim2, k1, k2, k3, k4)
 
                 '加速度　ピーク
-                Dim c_Cao() As System.Numerics.Complex = Mod_WaveConvert.後半反転共益(cCaf, NN, k1, k4)
+                Dim c_Cao() As System.Numerics.Complex = Mod_WaveConvert.後半反転共役(cCaf, NN, k1, k4)
                 Dim c_Xt = Mod_WaveConvert.CtoX(c_Cao)
                 carr_xt_R(ii)(i) = Mod_func.GetComplexRealParts(c_Xt)
 
@@ -441,7 +441,7 @@ Partial Public Class TOP画面
                 ' bin 0.
                 Array.Resize(cCaR_v, i_2)
                 cCaR_v(i_2 - 1) = cCaR_v(0)
-                c_Cao = Mod_WaveConvert.後半反転共益(cCaR_v, NN, k1, k4)
+                c_Cao = Mod_WaveConvert.後半反転共役(cCaR_v, NN, k1, k4)
                 Dim c_XtV = Mod_WaveConvert.CtoX(c_Cao)
                 carr_xt_Rv(ii)(i) = Mod_func.GetComplexRealParts(c_XtV)
 
@@ -449,7 +449,7 @@ Partial Public Class TOP画面
                 Array.Resize(cCaR_d, i_2)
                 cCaR_d(i_2 - 1) = cCaR_d(0)
 
-                c_Cao = Mod_WaveConvert.後半反転共益(cCaR_d, NN, k1, k4)
+                c_Cao = Mod_WaveConvert.後半反転共役(cCaR_d, NN, k1, k4)
                 Dim c_XtD = Mod_WaveConvert.CtoX(c_Cao)
                 carr_xt_Rx(ii)(i) = Mod_func.GetComplexRealParts(c_XtD)
 

@@ -86,7 +86,7 @@ Partial Public Class 出力01時刻歴
                             absAcc = Mod_func.バンドパスフィルターComplex(absAcc, Hz間隔, f初期, f1, f4, f5, Fn初期, Fn1, Fn4, Fn5)
                             relAcc = Mod_func.バンドパスフィルターComplex(relAcc, Hz間隔, f初期, f1, f4, f5, Fn初期, Fn1, Fn4, Fn5)
 
-                            Dim work As Complex() = Mod_WaveConvert.後半反転共益(absAcc, NN, Fn初期, Fn5)
+                            Dim work As Complex() = Mod_WaveConvert.後半反転共役(absAcc, NN, Fn初期, Fn5)
                             ' Each case writes only its own CASEi slot, so concurrent cases need
                             ' no locking.
                             q結果Uavdstep(CASEi) = Mod_WaveConvert.CtoX(work).Select(Function(c) c.Real).ToArray()
@@ -101,14 +101,14 @@ Partial Public Class 出力01時刻歴
                             ' before the mirrored conjugate fill.
                             ReDim Preserve work(NHalf - 1)
                             work(NHalf - 1) = work(0)
-                            work = Mod_WaveConvert.後半反転共益(work, NN, Fn初期, Fn5)
+                            work = Mod_WaveConvert.後半反転共役(work, NN, Fn初期, Fn5)
                             q結果Uvstep(CASEi) = Mod_WaveConvert.CtoX(work).Select(Function(c) c.Real).ToArray()
 
                             ' Displacement always comes from relAcc, whatever 速度相対絶対SW is.
                             work = Mod_WaveConvert.積分_周波数領域iω_2階(relAcc, 親フォーム._negω2, Fn初期, Fn5)
                             ReDim Preserve work(NHalf - 1)
                             work(NHalf - 1) = work(0)
-                            work = Mod_WaveConvert.後半反転共益(work, NN, Fn初期, Fn5)
+                            work = Mod_WaveConvert.後半反転共役(work, NN, Fn初期, Fn5)
                             q結果Udstep(CASEi) = Mod_WaveConvert.CtoX(work).Select(Function(c) c.Real).ToArray()
                         End If
 
@@ -117,7 +117,7 @@ Partial Public Class 出力01時刻歴
                         If layer <= 層数 - 2 Then
                             Dim strain As Complex() = Mod_02ReponseAnalysis.ひずみ算定_増幅比(cE(f)(layer), cF(f)(layer), cK(f)(layer), c入力波Cd_EF_基準層(f), LAY_Hi(layer), Fn初期, Fn5)
                             strain = Mod_func.バンドパスフィルターComplex(strain, Hz間隔, f初期, f1, f4, f5, Fn初期, Fn1, Fn4, Fn5)
-                            strain = Mod_WaveConvert.後半反転共益(strain, NN, Fn初期, Fn5)
+                            strain = Mod_WaveConvert.後半反転共役(strain, NN, Fn初期, Fn5)
                             q結果γstep(CASEi) = Mod_WaveConvert.CtoX(strain).Select(Function(c) c.Real).ToArray()
 
                             ' Entries outside Fn初期..Fn5 stay zero, and if せん断応力の算出方法 matches neither name the
@@ -134,7 +134,7 @@ Partial Public Class 出力01時刻歴
                                         stress(k) = cG(f)(layer)(k) * strain(k)
                                     Next
                             End Select
-                            stress = Mod_WaveConvert.後半反転共益(stress, NN, Fn初期, Fn5)
+                            stress = Mod_WaveConvert.後半反転共役(stress, NN, Fn初期, Fn5)
                             q結果τstep(CASEi) = Mod_WaveConvert.CtoX(stress).Select(Function(c) c.Real).ToArray()
                         End If
                 End Select

@@ -190,7 +190,7 @@ Partial Public Class 出力03応答スペクトル
                 acc(k) = If(層ケース(0)(caseIndex) = 1, cE(ia)(layer)(k) + cF(ia)(layer)(k), cE(ia)(layer)(k)) * c入力波Ca_EF_基準層(ia)(k)
             Next
             acc = バンドパスフィルターComplex(acc, df, zeros_real, poles_real, poles_real２, zeros_real２, ky, wy, ky２, wy２)
-            Dim 加速度波形() As Double = CtoX(後半反転共益(acc, NN, ky, wy２)).Take(入力波STEP数_考慮範囲).Select(Function(c) c.Real).ToArray()
+            Dim 加速度波形() As Double = CtoX(後半反転共役(acc, NN, ky, wy２)).Take(入力波STEP数_考慮範囲).Select(Function(c) c.Real).ToArray()
 
             For k As Integer = 0 To UBound(減衰ケース(caseIndex))
                 If 減衰ケース(caseIndex)(k) <= 0 Then Continue For          '計算総数と同じく h>0 のみ計算

@@ -344,7 +344,7 @@ Public Class 解析考慮周波数範囲の設定
 
         cCa_ORG = FFTc(cXa_ORG, -1)
         cCa_ORG = NN除算(cCa_ORG, NN, 0, NNfold - 1)
-        cCa_ORG = 後半反転共益(cCa_ORG, NN, 0, NNfold - 1)
+        cCa_ORG = 後半反転共役(cCa_ORG, NN, 0, NNfold - 1)
 
         Ca_ORG平滑化 = 平滑化_ラグウインドウC(cCa_ORG, NN, dt, 平滑化周波数)
 
@@ -1571,8 +1571,8 @@ Public Class 解析考慮周波数範囲の設定
         ' never reaches the wave, as Label1 tells the user.
         Dim CaCUT As Numerics.Complex() = バンドパスフィルターComplex(cCa_ORG, df, k通過下限遷移f, k開始f, k終了f, k通過上限遷移f, kNumberOfHp, kNumberOfLp, kNumberOfSbHp, kNumberOfSbLp)
         ' The band-passed half spectrum is mirrored back into a full NN-long spectrum before the
-        ' inverse transform; the filter's count outputs tell 後半反転共益 where to work.
-        Dim CaCUTShifted As Numerics.Complex() = 後半反転共益(CaCUT, NN, kNumberOfHp, kNumberOfSbLp)
+        ' inverse transform; the filter's count outputs tell 後半反転共役 where to work.
+        Dim CaCUTShifted As Numerics.Complex() = 後半反転共役(CaCUT, NN, kNumberOfHp, kNumberOfSbLp)
 
         ' Direction 1 here pairs with the -1 used for the forward transform in 初期設定_入力波.
         Dim XaCUT = FFTc(CaCUTShifted, 1)
