@@ -95,8 +95,8 @@ Public Class 詳細設定03解析出力設定
             NUD_応答スペクトル計算終了周期.Value = GetSafeDTtoDecimal(.DT詳細設定_解析出力設定, "応答スペクトル計算終了周期", 0, 0D)
             NUD_応答スペクトル計算周期間隔.Value = GetSafeDTtoDecimal(.DT詳細設定_解析出力設定, "応答スペクトル計算周期間隔", 0, 0D)
 
-            応答スペクトル計算開始周期 = CDec(NUD_応答スペクトル計算開始周期.Value)
-            応答スペクトル計算終了周期 = CDec(NUD_応答スペクトル計算終了周期.Value)
+            応答スペクトル計算開始周期 = NUD_応答スペクトル計算開始周期.Value
+            応答スペクトル計算終了周期 = NUD_応答スペクトル計算終了周期.Value
 
             NUD_ピーク振動数出力個数.Value = GetSafeDTtoDecimal(.DT詳細設定_解析出力設定, "ピーク出力個数", 0, 3D)
 

@@ -240,7 +240,7 @@ Partial Public Class 出力02スペクトル
                     DT出力.Rows(destR)(col_min) = yMin
                     DT出力.Rows(destR)(col_max) = yMax
                     ' [変更点] 非ゼロ更新が無い場合はゼロ表示を .0 に（ユーザ要望）
-                    DT出力.Rows(destR)(col_abs) = If(hasNonZeroAbsMax, CDbl(fAtAbsMax), 0.0)
+                    DT出力.Rows(destR)(col_abs) = If(hasNonZeroAbsMax, fAtAbsMax, 0.0)
                 End If
             End If
         Next iCol
