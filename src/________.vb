@@ -207,7 +207,7 @@ Partial Public Class 出力02スペクトル
             Dim anyValid As Boolean = False
             ' Set only when some |y| exceeds 0; otherwise fAtAbsMax is still 0 and 0.0 is written
             ' either way.
-            Dim hasNonZeroAbsMax As Boolean = False   ' [変更点] fAtAbsMaxが非ゼロで更新されたかを記録
+            Dim hasNonZeroAbsMax As Boolean = False   ' fAtAbsMaxが非ゼロで更新されたかを記録
 
             For Each row As DataRow In DT.Rows
                 Dim fv As Double = GetSafeDRtoDouble(row, "f", Double.NaN)
@@ -223,7 +223,7 @@ Partial Public Class 出力02スペクトル
                 If absyv > yAbsMax Then
                     yAbsMax = absyv
                     fAtAbsMax = fv
-                    hasNonZeroAbsMax = True ' [変更点]
+                    hasNonZeroAbsMax = True
                 End If
                 anyValid = True
             Next row
@@ -239,7 +239,7 @@ Partial Public Class 出力02スペクトル
                 If col_abs < DT出力.Columns.Count Then
                     DT出力.Rows(destR)(col_min) = yMin
                     DT出力.Rows(destR)(col_max) = yMax
-                    ' [変更点] 非ゼロ更新が無い場合はゼロ表示を .0 に（ユーザ要望）
+                    ' 非ゼロ更新が無い場合はゼロ表示を .0 に
                     DT出力.Rows(destR)(col_abs) = If(hasNonZeroAbsMax, fAtAbsMax, 0.0)
                 End If
             End If
