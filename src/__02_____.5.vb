@@ -28,7 +28,7 @@ Partial Public Class 出力02スペクトル
     ' 出力02スペクトル_ResizeBegin() : フォームが大きさが変わる直前 'by 仮置き
     ' 出力02スペクトル_ResizeEnd() : フォームが大きさが変わった直後 'by 仮置き
     ' TabControl1_Selecting() : 別のタブが選択される直前 'by 仮置き
-    ' TabControl1_SelectedIndexChanged_Rize() : 別のタブが選択された時 'by 仮置き
+    ' TabControl1_SelectedIndexChanged_Resize() : 別のタブが選択された時 'by 仮置き
     ' 速度グラフY軸タイトルセット() : 速度グラフY軸タイトルセット 'by 仮置き
     ' Y軸対数目盛ToolStripMenuItem_Click() : Y軸の対数表示の切り替え 'by 加速度法
     ' X軸対数目盛ToolStripMenuItem_Click() : X軸の対数表示の切り替え 'by 加速度法
@@ -407,7 +407,7 @@ Partial Public Class 出力02スペクトル
     '' 
     '' ------------------------------------------------------------------------------------------
     Private Sub TabControl1_Selecting(sender As Object, e As TabControlCancelEventArgs) Handles TabControl1.Selecting
-        ' Set before the tab changes and cleared in TabControl1_SelectedIndexChanged_Rize. This
+        ' Set before the tab changes and cleared in TabControl1_SelectedIndexChanged_Resize. This
         ' blocks splitter syncing caused by the layout change.
         isResizing = True
 
@@ -417,7 +417,7 @@ Partial Public Class 出力02スペクトル
     '' ◆nTabControlの別のタブが選択された時の処理(仮置き)
     '' 
     '' ------------------------------------------------------------------------------------------
-    Private Sub TabControl1_SelectedIndexChanged_Rize(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
+    Private Sub TabControl1_SelectedIndexChanged_Resize(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
         ' TabControl1_SelectedIndexChanged also handles this same event and skips its work while
         ' isResizing is True. Whether it runs its update after a tab change therefore depends on
         ' which of the two handlers runs first.
