@@ -114,8 +114,7 @@ Public Class ColumnarRichTextBox
         Dim flags = TextFormatFlags.NoPadding
         ' This averages ten wide glyphs to get one column width, e.g. 80 px / 10 = 8 px, and
         ' assumes a fixed-width font.
-        Dim size As Integer = CInt(System.Windows.Forms.TextRenderer.MeasureText("MMMMMMMMMM", MyBase.Font, New Size(Integer.MaxValue, Integer.MaxValue), flags).Width / 10)
-        Return size
+        Return CInt(System.Windows.Forms.TextRenderer.MeasureText("MMMMMMMMMM", MyBase.Font, New Size(Integer.MaxValue, Integer.MaxValue), flags).Width / 10)
     End Function
 
     Private Function CalculateAccurateLineHeight() As Integer

@@ -1794,8 +1794,7 @@ Module Mod_func
         '  X = Log(B/m) / Log(M/m)
         Dim baseRATIO As Double = chartMax / chartMin '2点間の比＝基準
         ' Example: min 1, max 100, value 10 gives 0.5.
-        Dim LogtRATIO As Double = (Math.Log(LogVal / chartMin) / Math.Log(baseRATIO)) '必要なRATIO
-        Return LogtRATIO
+        Return (Math.Log(LogVal / chartMin) / Math.Log(baseRATIO)) '必要なRATIO
 
     End Function
 

@@ -60,8 +60,7 @@ Partial Module ReportBuild
                           </Textbox> %>
                   </Report>
 
-        Dim textbox = Mod_func.最初と最後を削除してSTR化(Doc, "", "")
-        Return textbox
+        Return Mod_func.最初と最後を削除してSTR化(Doc, "", "")
     End Function
 
 #End Region
