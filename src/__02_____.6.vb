@@ -98,9 +98,9 @@ Partial Public Class 出力02スペクトル
             End If
 
             'ケース名から、行数をゲット
-            Dim StrufRowindex As Integer = DT検索(DT, "", ケース名Unit)
+            Dim ケース行Index As Integer = DT検索(DT, "", ケース名Unit)
 
-            If StrufRowindex >= 0 AndAlso StrufRowindex < DT.Rows.Count Then
+            If ケース行Index >= 0 AndAlso ケース行Index < DT.Rows.Count Then
                 ' 各列に対して処理を実行
                 For 列Index = 1 To DT.Columns.Count - 1
                     Dim 列名 As String = DT.Columns(列Index).ColumnName
@@ -108,7 +108,7 @@ Partial Public Class 出力02スペクトル
 
                     If DT_フィルタリング済みテーブル.Columns.Contains(列名) AndAlso
                        DT.Columns.Contains(列名) Then
-                        新規行(列名) = DT.Rows(StrufRowindex)(列名)
+                        新規行(列名) = DT.Rows(ケース行Index)(列名)
                     End If
                 Next
             End If
