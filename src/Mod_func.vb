@@ -20,7 +20,7 @@ Module Mod_func
     End Function
 
 
-    Function FormaterDouble(ByVal AAA As String, valmin As Double, valmax As Double) As Double?
+    Function FormatterDouble(ByVal AAA As String, valmin As Double, valmax As Double) As Double?
         Dim val As Double
         If Double.TryParse(AAA, val) Then
             '範囲内に収める

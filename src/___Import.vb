@@ -1434,9 +1434,9 @@ Public Class 入力波Import
 
             Dim wMin As Integer = 1
             Dim wMax As Integer = 9999
-            ' The typed frequency is passed through FormaterDouble with bounds 1 and 9999, and the
+            ' The typed frequency is passed through FormatterDouble with bounds 1 and 9999, and the
             ' combo shows the result.
-            Dim wStr As String = Mod_func.GetSafeString(Mod_func.FormaterDouble(Mod_func.GetSafeString(CBサンプリング周波数.Text, True), wMin, wMax), True)
+            Dim wStr As String = Mod_func.GetSafeString(Mod_func.FormatterDouble(Mod_func.GetSafeString(CBサンプリング周波数.Text, True), wMin, wMax), True)
 
             CBサンプリング周波数.Text = wStr
 
