@@ -230,8 +230,8 @@ Partial Public Class TOP画面
             Dim f_Start = GetSafeDouble(DS1.DTVarious(0)("入力波考慮範囲f_開始"))
             Dim f_End = GetSafeDouble(DS1.DTVarious(0)("入力波考慮範囲f_終了"))
 
-            Dim f_Start_hazai = GetSafeDouble(DS1.DTVarious(0)("入力波考慮範囲f_開始遷移帯幅"))
-            Dim f_End_hazai = GetSafeDouble(DS1.DTVarious(0)("入力波考慮範囲f_終了遷移帯幅"))
+            Dim f_Start遷移幅 = GetSafeDouble(DS1.DTVarious(0)("入力波考慮範囲f_開始遷移帯幅"))
+            Dim f_End遷移幅 = GetSafeDouble(DS1.DTVarious(0)("入力波考慮範囲f_終了遷移帯幅"))
 
             Dim ISOK As Boolean = False
             Using f As New 解析考慮周波数範囲の設定
@@ -247,10 +247,10 @@ Partial Public Class TOP画面
                 Dim f_Start2 = GetSafeDouble(DS1.DTVarious(0)("入力波考慮範囲f_開始"))
                 Dim f_End2 = GetSafeDouble(DS1.DTVarious(0)("入力波考慮範囲f_終了"))
 
-                Dim f_Start_hazai2 = GetSafeDouble(DS1.DTVarious(0)("入力波考慮範囲f_開始遷移帯幅"))
-                Dim f_End_hazai2 = GetSafeDouble(DS1.DTVarious(0)("入力波考慮範囲f_終了遷移帯幅"))
+                Dim f_Start遷移幅2 = GetSafeDouble(DS1.DTVarious(0)("入力波考慮範囲f_開始遷移帯幅"))
+                Dim f_End遷移幅2 = GetSafeDouble(DS1.DTVarious(0)("入力波考慮範囲f_終了遷移帯幅"))
 
-                If f_Start <> f_Start2 OrElse f_End <> f_End2 OrElse f_Start_hazai <> f_Start_hazai2 OrElse f_End_hazai <> f_End_hazai2 Then
+                If f_Start <> f_Start2 OrElse f_End <> f_End2 OrElse f_Start遷移幅 <> f_Start遷移幅2 OrElse f_End遷移幅 <> f_End遷移幅2 Then
 
 
                     計算結果消去_一次結果()
