@@ -56,7 +56,7 @@ Partial Module ReportBuild
         Dim name As String = "Chart" & ID_CT 'オブジェクト名
         ' The group name is derived from the chart name, so it is unique whenever the chart name
         ' is.
-        Dim grup As String = name & "_CategoryGroup" 'グループ式
+        Dim groupName As String = name & "_CategoryGroup" 'グループ式
 
         ' Each flag stays False unless 軸間隔設定 sets it. Its value alone decides whether minor
         ' gridlines are enabled on that axis.
@@ -156,7 +156,7 @@ Partial Module ReportBuild
                 <ChartCategoryHierarchy>
                     <ChartMembers>
                         <ChartMember>
-                            <Group Name=<%= grup %>/>
+                            <Group Name=<%= groupName %>/>
                             <SortExpressions>
                                 <SortExpression>
                                     <Value>=Fields!<%= Sortname %>.Value</Value>
