@@ -168,16 +168,16 @@ Public Class 入力波選択
                 Dim Index As Integer = CInt(Math.Ceiling(最大加速度 / Unit))                                      '目盛り間隔表のINDEX取得
 
                 Dim CH_MaxV As Double
-                Dim CH_MinV As Double
+                Dim CH_IntervalV As Double
                 If Index >= 0 AndAlso GridInterval IsNot Nothing AndAlso Index < GridInterval.Length Then
 
                     CH_MaxV = Index * Unit
-                    CH_MinV = GridInterval(Index) * Unit
+                    CH_IntervalV = GridInterval(Index) * Unit
 
                 Else
 
                     CH_MaxV = Index * Unit
-                    CH_MinV = 1 * Unit
+                    CH_IntervalV = 1 * Unit
 
                 End If
 
@@ -192,8 +192,8 @@ Public Class 入力波選択
 
                     .ChartAreas(0).AxisY.Maximum = CH_MaxV
                     .ChartAreas(0).AxisY.Minimum = -CH_MaxV
-                    .ChartAreas(0).AxisY.MajorGrid.Interval = CH_MinV
-                    .ChartAreas(0).AxisY.Interval = CH_MinV
+                    .ChartAreas(0).AxisY.MajorGrid.Interval = CH_IntervalV
+                    .ChartAreas(0).AxisY.Interval = CH_IntervalV
 
                     .Refresh()
 
@@ -205,7 +205,7 @@ Public Class 入力波選択
                 Dim CH_Max As Integer = 1                                           '加速度MAX
                 Dim CH_MaxV As Double = CH_Max * Unit
                 ' With no usable peak, the axis is ±1 with ticks every GridInterval(1)=0.5.
-                Dim CH_MinV As Double = If(GridInterval IsNot Nothing AndAlso CH_Max < GridInterval.Length,
+                Dim CH_IntervalV As Double = If(GridInterval IsNot Nothing AndAlso CH_Max < GridInterval.Length,
                                            GridInterval(CH_Max) * Unit,
                                            1)
 
@@ -219,8 +219,8 @@ Public Class 入力波選択
 
                     .ChartAreas(0).AxisY.Maximum = CH_MaxV
                     .ChartAreas(0).AxisY.Minimum = -CH_MaxV
-                    .ChartAreas(0).AxisY.MajorGrid.Interval = CH_MinV
-                    .ChartAreas(0).AxisY.Interval = CH_MinV
+                    .ChartAreas(0).AxisY.MajorGrid.Interval = CH_IntervalV
+                    .ChartAreas(0).AxisY.Interval = CH_IntervalV
 
                     .Refresh()
 
