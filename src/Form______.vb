@@ -75,7 +75,7 @@ Public Class グラフ設定
         Me.CB_カラー2.BackColor = System.Drawing.ColorTranslator.FromWin32(Me.カラー2)
         Me.CB_カラー3.BackColor = System.Drawing.ColorTranslator.FromWin32(Me.カラー3)
         'カラー透過率の設定
-        Dim calcValue As Decimal = CDec(Math.Round(CInt(255 - Me.カラー透過率) / 255 * 100))
+        Dim calcValue As Decimal = CDec(Math.Round((255 - Me.カラー透過率) / 255 * 100))
         '最大最小設定
         NUD_透過率.DecimalPlaces = 0
         NUD_透過率.Increment = 1

@@ -5,7 +5,7 @@ Module Mod_filter
         Dim 元データ数 As Integer = 入力波.Length
         ' The small subtraction stops an exact power of two from being doubled when rounded up.
         ' 1024 points stay 1024, and 1000 points pad to 1024.
-        Dim log2 As Double = CDbl(System.Math.Log(CDbl(元データ数)) / System.Math.Log(2.0#) - 0.000000001)
+        Dim log2 As Double = System.Math.Log(CDbl(元データ数)) / System.Math.Log(2.0#) - 0.000000001
         Dim データ数 As Integer = CInt(System.Math.Pow(2, RoundUp(log2, 0)))
         ' Bins run from 0 to データ数/2 inclusive, that is, from 0 Hz up to the Nyquist frequency.
         Dim 半分 As Integer = データ数 \ 2 + 1
@@ -43,7 +43,7 @@ Module Mod_filter
 
         ' Padding to at least input length + N - 1 keeps the circular convolution from wrapping
         ' the filter tail onto the start.
-        Dim log2 As Double = CDbl(System.Math.Log(入力波.Length + N - 1) / System.Math.Log(2.0#) - 0.000000001)
+        Dim log2 As Double = System.Math.Log(入力波.Length + N - 1) / System.Math.Log(2.0#) - 0.000000001
         Dim データ数 As Integer = CInt(System.Math.Pow(2, RoundUp(log2, 0)))
         Dim 半分 As Integer = データ数 \ 2 + 1
 
@@ -107,7 +107,7 @@ Module Mod_filter
         ReDim ret(n - 1)
         Dim m As Integer = (n - 1) \ 2
         For i As Integer = -m To m
-            Dim u As Integer = CInt(m + i)
+            Dim u As Integer = m + i
             ' Windowed low-pass tap. u = m + i maps the symmetric index onto 0 to n-1.
             Dim f As Double = 2 * fe2 * Sinc(2 * Math.PI * fe2 * i)
             ret(u) = New Numerics.Complex(f * w(u), 0)
@@ -122,7 +122,7 @@ Module Mod_filter
         ReDim ret(n - 1)
         Dim m As Integer = (n - 1) \ 2
         For i As Integer = -m To m
-            Dim u As Integer = CInt(m + i)
+            Dim u As Integer = m + i
             ' Same form as a low-pass at 0.5 minus a low-pass at fe1, since 2*0.5*Sinc(2π*0.5*i)
             ' is Sinc(πi).
             Dim f As Double = Sinc(Math.PI * i) - 2 * fe1 * Sinc(2 * Math.PI * fe1 * i)

@@ -209,7 +209,7 @@ Partial Public Class TOP画面
                 Label加速度MAX.Text = String.Format("加速度MAX: {0:0.000}(m/s2)", 最大加速度)
 
                 Labelデータ間隔.Text = String.Format("データ間隔: {0:0.000}(s)", 入力Ave)
-                Dim 入力時間 As Double = 入力Ave * CDbl(入力NUM)
+                Dim 入力時間 As Double = 入力Ave * 入力NUM
                 Label継続時間.Text = String.Format("継続時間: {0:0.00}(s)", 入力時間)
                 Exit Sub
             End If
