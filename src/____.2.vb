@@ -365,7 +365,7 @@ Partial Public Class 地盤入力
 
 
         ' 全体更新中は「各ラジオボタンチェック毎に呼ばない」をやめる
-        Dim tmpOldEventabled As Boolean = isEventEnabled
+        Dim tmpOldEventEnabled As Boolean = isEventEnabled
         ' The previous value is restored in Finally rather than True, so a call made while
         ' RB_Gmax_CheckedChanged holds isEventEnabled False keeps it False.
         isEventEnabled = False
@@ -424,7 +424,7 @@ Partial Public Class 地盤入力
 
         Finally
             Me.DGV地盤データ.ResumeLayout()
-            isEventEnabled = tmpOldEventabled
+            isEventEnabled = tmpOldEventEnabled
         End Try
 
     End Sub
@@ -458,7 +458,7 @@ Partial Public Class 地盤入力
 
 
         ' 全体更新中は「各ラジオボタンチェック毎に呼ばない」をやめる
-        Dim tmpOldEventabled As Boolean = isEventEnabled
+        Dim tmpOldEventEnabled As Boolean = isEventEnabled
         isEventEnabled = False
 
         Me.DGV地盤データ.SuspendLayout() ' ← 描画をまとめて抑止（見た目の点滅軽減）
@@ -497,7 +497,7 @@ Partial Public Class 地盤入力
 
         Finally
             Me.DGV地盤データ.ResumeLayout()
-            isEventEnabled = tmpOldEventabled
+            isEventEnabled = tmpOldEventEnabled
         End Try
 
     End Sub
