@@ -71,12 +71,12 @@ Partial Public Class 地盤入力
 
         ' Depth and unit weight are checked only in rows that have some entry. Exit For stops
         ' after the first bad row, so each column name appears in the message at most once.
-        Dim 空白敗訴 As String = ""
+        Dim 未入力列 As String = ""
         For I = 0 To 層メモリ数 - 1
             Dim 深度 As Object = DGV地盤データ.Item("深度", I).Value
             If ローカルエラー判定(I) Then
                 If (深度 Is Nothing) OrElse (IsDBNull(深度)) OrElse (IsNumeric(深度) = False) Then
-                    空白敗訴 &= "深度 "
+                    未入力列 &= "深度 "
                     Exit For
                 End If
             End If
@@ -85,18 +85,18 @@ Partial Public Class 地盤入力
             Dim 単重 As Object = DGV地盤データ.Item("単重", I).Value
             If ローカルエラー判定(I) Then
                 If (単重 Is Nothing) OrElse (IsDBNull(単重)) OrElse (IsNumeric(単重) = False) Then
-                    空白敗訴 &= "単重 "
+                    未入力列 &= "単重 "
                     Exit For
                 End If
             End If
         Next
 
         ' The result is always written here, so the caller's earlier value is overwritten.
-        If 空白敗訴 = "" Then   'エラーなし
+        If 未入力列 = "" Then   'エラーなし
             エラー判定 = False
         Else                    'エラー発生
             エラー判定 = True
-            ShowError(Me, 空白敗訴 & "に未入力セルがあります。", "エラー")
+            ShowError(Me, 未入力列 & "に未入力セルがあります。", "エラー")
         End If
     End Sub
 
