@@ -1099,9 +1099,8 @@ Public Class 入力波データベース登録
     End Sub
 
     ''' <summary>
-    ''' Builds tab-separated text from the selected cells in row-major order and assumes a
-    ''' rectangular selection. The column count is the cell count divided by the row span. Example:
-    ''' rows 3 to 7 in both columns give 10 cells over 5 rows, so 2 columns.
+    ''' Builds tab-separated text from the selected cells in row-major order. The text spans the
+    ''' selection's bounding rectangle; an unselected cell in it is left empty.
     ''' </summary>
     Private Sub クリップボードコピー()
         Dim dt As DataTable = New DataTable
@@ -1123,18 +1122,17 @@ Public Class 入力波データベース登録
             Dim sb = New System.Text.StringBuilder
             Dim rowMin As Integer = rows(0)("row")
             Dim rowMax As Integer = rows(selectedCells.Count - 1)("row")
-            Dim rowCnt As Integer = rowMax - rowMin + 1
             Dim colMin As Integer = dt.Compute("MIN(col)", "")
-            Dim colRnage As Integer = dt.Compute("MAX(col)", "") - colMin + 1
+            Dim colRange As Integer = dt.Compute("MAX(col)", "") - colMin + 1
 
             Dim idx As Integer = 0
             For r As Integer = rowMin To rowMax
-                For c As Integer = 1 To colRnage
+                For c As Integer = 1 To colRange
                     If idx <= rows.Length - 1 AndAlso rows(idx)("row") = r AndAlso rows(idx)("col") = colMin + c - 1 Then
                         sb.Append(If(rows(idx)("val")?.ToString(), ""))
                         idx += 1
                     End If
-                    If c < colRnage Then sb.Append(ChrW(Keys.Tab)) '指定列ないなら、セルを区切る(Tab)
+                    If c < colRange Then sb.Append(ChrW(Keys.Tab)) '指定列ないなら、セルを区切る(Tab)
                 Next
                 ' ChrW(Keys.Enter) is a lone CR, not CRLF. The paste routine also splits on CR, so
                 ' text copied here pastes back row for row.

@@ -168,16 +168,16 @@ Public Class 入力波選択
                 Dim Index As Integer = CInt(Math.Ceiling(最大加速度 / Unit))                                      '目盛り間隔表のINDEX取得
 
                 Dim CH_MaxV As Double
-                Dim CH_MinV As Double
+                Dim CH_IntervalV As Double
                 If Index >= 0 AndAlso GridInterval IsNot Nothing AndAlso Index < GridInterval.Length Then
 
                     CH_MaxV = Index * Unit
-                    CH_MinV = GridInterval(Index) * Unit
+                    CH_IntervalV = GridInterval(Index) * Unit
 
                 Else
 
                     CH_MaxV = Index * Unit
-                    CH_MinV = 1 * Unit
+                    CH_IntervalV = 1 * Unit
 
                 End If
 
@@ -192,8 +192,8 @@ Public Class 入力波選択
 
                     .ChartAreas(0).AxisY.Maximum = CH_MaxV
                     .ChartAreas(0).AxisY.Minimum = -CH_MaxV
-                    .ChartAreas(0).AxisY.MajorGrid.Interval = CH_MinV
-                    .ChartAreas(0).AxisY.Interval = CH_MinV
+                    .ChartAreas(0).AxisY.MajorGrid.Interval = CH_IntervalV
+                    .ChartAreas(0).AxisY.Interval = CH_IntervalV
 
                     .Refresh()
 
@@ -205,7 +205,7 @@ Public Class 入力波選択
                 Dim CH_Max As Integer = 1                                           '加速度MAX
                 Dim CH_MaxV As Double = CH_Max * Unit
                 ' With no usable peak, the axis is ±1 with ticks every GridInterval(1)=0.5.
-                Dim CH_MinV As Double = If(GridInterval IsNot Nothing AndAlso CH_Max < GridInterval.Length,
+                Dim CH_IntervalV As Double = If(GridInterval IsNot Nothing AndAlso CH_Max < GridInterval.Length,
                                            GridInterval(CH_Max) * Unit,
                                            1)
 
@@ -219,8 +219,8 @@ Public Class 入力波選択
 
                     .ChartAreas(0).AxisY.Maximum = CH_MaxV
                     .ChartAreas(0).AxisY.Minimum = -CH_MaxV
-                    .ChartAreas(0).AxisY.MajorGrid.Interval = CH_MinV
-                    .ChartAreas(0).AxisY.Interval = CH_MinV
+                    .ChartAreas(0).AxisY.MajorGrid.Interval = CH_IntervalV
+                    .ChartAreas(0).AxisY.Interval = CH_IntervalV
 
                     .Refresh()
 
@@ -373,18 +373,18 @@ Public Class 入力波選択
             For Index As Integer = 0 To DT登録入力波一覧.Rows.Count - 1
 
                 Dim NewRecord As DataRow = TOP画面.DS0.DT登録入力波一覧.NewRow
-                Dim Recode_A As DataRow = DT登録入力波一覧.Rows(Index)
+                Dim Record_A As DataRow = DT登録入力波一覧.Rows(Index)
 
-                NewRecord("ファイル名") = GetSafeDRtoString(Recode_A, "ファイル名", "")
-                NewRecord("登録名") = GetSafeDRtoString(Recode_A, "登録名", "")
+                NewRecord("ファイル名") = GetSafeDRtoString(Record_A, "ファイル名", "")
+                NewRecord("登録名") = GetSafeDRtoString(Record_A, "登録名", "")
 
-                NewRecord("ファイル名") = GetSafeDRtoString(Recode_A, "ファイル名", "")
-                NewRecord("登録名") = GetSafeDRtoString(Recode_A, "登録名", "")
-                NewRecord("波の種類") = GetSafeDRtoString(Recode_A, "波の種類", "")
-                NewRecord("データ間隔") = Recode_A("データ間隔")
-                NewRecord("データ数") = Recode_A("データ数")
-                NewRecord("最大加速度") = Recode_A("最大加速度")
-                NewRecord("ユーザーメモ") = GetSafeDRtoString(Recode_A, "ユーザーメモ", "")
+                NewRecord("ファイル名") = GetSafeDRtoString(Record_A, "ファイル名", "")
+                NewRecord("登録名") = GetSafeDRtoString(Record_A, "登録名", "")
+                NewRecord("波の種類") = GetSafeDRtoString(Record_A, "波の種類", "")
+                NewRecord("データ間隔") = Record_A("データ間隔")
+                NewRecord("データ数") = Record_A("データ数")
+                NewRecord("最大加速度") = Record_A("最大加速度")
+                NewRecord("ユーザーメモ") = GetSafeDRtoString(Record_A, "ユーザーメモ", "")
                 TOP画面.DS0.DT登録入力波一覧.Rows.Add(NewRecord)
             Next
 
