@@ -266,9 +266,6 @@ Module Mod_02ReponseAnalysis
         ' The strain spectrum is turned back into a time history, then the peak γmax and the
         ' frequency fp are taken from zero crossings.
         Mod_LeastSquaresCoefficient.ゼロクロス最大値(入力波Xx, WAV_DataN, dT, γmax, fp)
-        ' These floors keep the Log10 calls below finite.
-        If fp <= 0 Then fp = 0.00001
-        If γmax <= 0 Then γmax = 0.000000000000000000000000000001
 
         Dim 最小二乗AMPa As Double = 0.0
         Dim γeo As Double
@@ -537,8 +534,6 @@ Module Mod_02ReponseAnalysis
         Dim γkk() As Double = Mod_ConvertUx_FtoT.Convert_cCxtoXx("ひずみ", cfγ, kStart, kEnd, NN)
         Dim γmax = 0.0, fp = 0.0
         Mod_LeastSquaresCoefficient.ゼロクロス最大値(γkk, WAV_DataN, dt, γmax, fp)
-        If fp <= 0 Then fp = 0.00001
-        If γmax <= 0 Then γmax = 0.000000000000000000000000000001
 
         Dim 最小二乗A As Double
 

@@ -47,6 +47,9 @@ Module Mod_LeastSquaresCoefficient
         If T_N <= 0 Then T_N = WAV_DataN
         ' Example: 50 samples between crossings at dT=0.01 gives 1/(2·0.5) = 1 Hz.
         fp = 1 / 2 / T_N / dT
+        ' These floors keep the callers' Log10 calls finite.
+        If fp <= 0 Then fp = 0.00001
+        If γmax <= 0 Then γmax = 0.000000000000000000000000000001
     End Sub
 
 #Region "ゼロクロス法により係数a（kapaの傾き)を求める"
