@@ -148,8 +148,8 @@ Module a_vd変換
             Y(lengX - i) = New Complex(0, 0)
         Next
         Dim I1 As Double
-        For i = stage - 1 To m - 1
-            ' I1 rises from 0 at i = stage-1 to 1 at i = m-1; bins from m upward pass unchanged.
+        For i = stage To m - 1
+            ' I1 rises from 0 at bin stage-1, zeroed above, to 1 at i = m-1; bins from m upward pass unchanged.
             I1 = 0.5 - 0.5 * Cos((i - stage + 1) * PI / (m - stage)) 'ハニング窓
             Y(i) = I1 * Y(i)
             Y(lengX - i) = Complex.Conjugate(Y(i))

@@ -76,4 +76,13 @@ Public Class AnalysisTests
         Assert.InRange(Complex.Abs(top.cG(1)(0)(0)) / TestModel.Gmax, 0.999, 1.001)
     End Sub
 
+    <Fact>
+    Public Sub IntegrationWithACutOffBetweenTheFirstAndSecondBinGivesFiniteVelocityAndDisplacement()
+        ' 1024 samples at 0.01 s last 10.24 s, so 0.15 Hz lies at bin 1.54 and the taper ends at bin 2.
+        Dim acc = Enumerable.Range(0, 1024).Select(Function(i) Math.Sin(2 * Math.PI * 2 * i * 0.01)).ToArray()
+        Dim vel(), dis(), fAcc(), fVel(), fDis() As Double
+        a_vd変換.Integral(acc, vel, dis, fAcc, fVel, fDis, 0.01, 0.15)
+        Assert.All(vel.Concat(dis).Concat(fVel).Concat(fDis), Sub(v) Assert.False(Double.IsNaN(v)))
+    End Sub
+
 End Class
