@@ -136,6 +136,10 @@ Partial Public Class 出力01時刻歴
                             End Select
                             stress = Mod_WaveConvert.後半反転共役(stress, NN, Fn初期, Fn5)
                             q結果τstep(CASEi) = Mod_WaveConvert.CtoX(stress).Select(Function(c) c.Real).ToArray()
+                        Else
+                            ' The base layer has no strain: its case, ticked over the "－", gets zero series.
+                            q結果γstep(CASEi) = New Double(NN - 1) {}
+                            q結果τstep(CASEi) = New Double(NN - 1) {}
                         End If
                 End Select
             Next

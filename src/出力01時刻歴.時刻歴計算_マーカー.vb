@@ -362,7 +362,7 @@ Partial Public Class 出力01時刻歴
             Dim ケース名 As String = CB_表示層.Items(i1).ToString
             DR("ケース名") = ケース名
             'ケース名で検索してDRデータを流し込む
-            Dim RowNo As Integer = DT検索(DT, "", ケース名)
+            Dim RowNo As Integer = DT検索(DT, "ケース名", ケース名)
             If RowNo >= 0 Then
                 For i2 As Integer = 1 To DT.Columns.Count - 1
                     Dim FieldName As String = DT.Columns(i2).ColumnName 'Tag名（例：地盤増幅nn1）

@@ -85,4 +85,24 @@ Public Class AnalysisTests
         Assert.All(vel.Concat(dis).Concat(fVel).Concat(fDis), Sub(v) Assert.False(Double.IsNaN(v)))
     End Sub
 
+    <Fact>
+    Public Sub TimeHistoryRerunWithEveryShearCaseTickedKeepsTheMarkers()
+        TestModel.Analysed()
+        Using w = TestModel.Opened(Of 出力01時刻歴)()
+            ' 選択範囲全てをON also ticks the base layer's "－" cell, which has no strain.
+            Dim grid = w.DataGridView1
+            grid.ClearSelection()
+            For Each row As DataGridViewRow In grid.Rows
+                row.Cells("γτ").Selected = True
+            Next
+            TestModel.Invoke(w, "TSM_Item_選択範囲全てをON_Click", w, EventArgs.Empty)
+            For Each mark In {Nothing, "3.5"}
+                If mark IsNot Nothing Then CType(TestModel.Field(w, "DTグラフマーカーUavd"), DataTable)(0)("time_Ua") = mark
+                TestModel.Invoke(w, "BT解析_Click", w, EventArgs.Empty)
+                TestModel.Pump(Function() w.BT解析.Enabled)
+            Next
+            Assert.Equal(3.5, CDbl(CType(TestModel.Field(w, "DTグラフマーカーUavd"), DataTable)(0)("time_Ua")))
+        End Using
+    End Sub
+
 End Class
