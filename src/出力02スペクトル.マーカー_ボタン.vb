@@ -98,7 +98,7 @@ Partial Public Class 出力02スペクトル
             End If
 
             'ケース名から、行数をゲット
-            Dim ケース行Index As Integer = DT検索(DT, "", ケース名Unit)
+            Dim ケース行Index As Integer = DT検索(DT, "ケース名", ケース名Unit)
 
             If ケース行Index >= 0 AndAlso ケース行Index < DT.Rows.Count Then
                 ' 各列に対して処理を実行

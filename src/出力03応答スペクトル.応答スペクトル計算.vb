@@ -458,7 +458,7 @@ Partial Public Class 出力03応答スペクトル
                 DRnew("ケース名") = CBitemKey
 
                 '値取得は、同じケース名の行のマーカーデータがあれば、それをセットする
-                Dim ExistingIndex As Integer = DT検索(DTグラフマーカー, "", CBitemKey)
+                Dim ExistingIndex As Integer = DT検索(DTグラフマーカー, "ケース名", CBitemKey)
                 If ExistingIndex >= 0 AndAlso ExistingIndex < DTグラフマーカー.Rows.Count Then
                     For idx As Integer = 1 To DTグラフマーカー.Columns.Count - 1
                         Dim colName As String = DTグラフマーカー.Columns(idx).ColumnName

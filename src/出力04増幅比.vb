@@ -1194,7 +1194,7 @@ Public Class 出力04増幅比
                     '同じケース名のデータを探してセットする（新規の場合はすべて空白）
                     Dim index As Integer
 
-                    index = DT検索(DT, "", ケース表示名)
+                    index = DT検索(DT, "ケース名", ケース表示名)
                     If 0 <= index AndAlso index < DT.Rows.Count Then
                         For ii As Integer = 1 To DT.Columns.Count - 1
                             row2(ii) = DT.Rows(index)(ii)
@@ -1261,7 +1261,7 @@ Public Class 出力04増幅比
                     Dim ケース表示名 As String = item.ToString()
                     row2("ケース名") = ケース表示名
 
-                    Dim index As Integer = DT検索(DTグラフマーカー, "", ケース表示名)
+                    Dim index As Integer = DT検索(DTグラフマーカー, "ケース名", ケース表示名)
                     If 0 <= index AndAlso index < DTグラフマーカー.Rows.Count Then
                         For ii As Integer = 1 To DTグラフマーカー.Columns.Count - 1
                             row2(ii) = DTグラフマーカー.Rows(index)(ii)

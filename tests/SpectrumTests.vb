@@ -66,4 +66,23 @@ Public Class SpectrumTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub BothSpectrumWindowsKeepACasesMarkerWhenRerun()
+        TestModel.Analysed()
+        For Each w As Form In {New 出力02スペクトル(), New 出力03応答スペクトル()}
+            Dim marks = If(TypeOf w Is 出力02スペクトル, "DTグラフマーカーUavd", "DTグラフマーカー")
+            w.Show()
+            TestModel.Pump(Function() Not CBool(TestModel.Field(w, "isResizing")))
+            Dim analyse = CType(w.Controls.Find("BT解析", True).Single(), Button)
+            ' The first 解析 builds the marker table; the user's marker must survive the second.
+            For Each mark In {Nothing, "0.5"}
+                If mark IsNot Nothing Then Table(w, marks)(0)("T_Ua") = mark
+                TestModel.Invoke(w, "BT解析_Click", w, EventArgs.Empty)
+                TestModel.Pump(Function() analyse.Enabled)
+            Next
+            Assert.Equal(0.5, CDbl(Table(w, marks)(0)("T_Ua")))
+            w.Dispose()
+        Next
+    End Sub
+
 End Class

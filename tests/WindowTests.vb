@@ -41,6 +41,10 @@ Public Class WindowTests
                 Assert.Equal(TestModel.SineHz, marker.XValue, 9)
                 Assert.InRange(marker.YValues(0), Closed * 0.99, Closed * 1.01)
             End Using
+            ' 解析 rebuilds the marker table for its cases and keeps the case's marker.
+            TestModel.Invoke(w, "BT解析_Click", w, EventArgs.Empty)
+            TestModel.Pump(Function() w.BT解析.Enabled)
+            Assert.Equal(TestModel.SineHz, w.Chart増幅比.Series(3).Points.Single().XValue, 9)
         End Using
     End Sub
 
