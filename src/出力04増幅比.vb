@@ -1489,8 +1489,10 @@ Public Class 出力04増幅比
         グラフマーカー描画()
         Y軸範囲セット_既存maxmin(Chart増幅比, 0, DTChartSetting)
         X軸範囲セット_既存maxmin(Chart増幅比, 0, DTChartSetting)
-        '表の数値を更新
+        '表の行と数値を更新（ピーク数はTとfで変わる）
+        表Row確保()
         表数値代入()
+        表着色()
     End Sub
     Private Sub 周期T表示ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 周期T表示ToolStripMenuItem.Click
         If 周波数f表示ToolStripMenuItem Is Nothing OrElse 周期T表示ToolStripMenuItem Is Nothing OrElse 周期T表示ToolStripMenuItem.Checked Then Exit Sub
@@ -1507,8 +1509,10 @@ Public Class 出力04増幅比
         グラフマーカー描画()
         Y軸範囲セット_既存maxmin(Chart増幅比, 0, DTChartSetting)
         X軸範囲セット_既存maxmin(Chart増幅比, 0, DTChartSetting)
-        '表の数値を更新
+        '表の行と数値を更新（ピーク数はTとfで変わる）
+        表Row確保()
         表数値代入()
+        表着色()
     End Sub
     Private Sub BT設定_Click(sender As Object, e As EventArgs) Handles BT設定.Click
         If TOP画面?.DS1?.DT詳細設定_解析出力設定 Is Nothing OrElse TOP画面.DS1.DT詳細設定_解析出力設定.Rows.Count = 0 Then

@@ -49,6 +49,17 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub PeakTableHoldsOneRowPerPeakAfterSwitchingToPeriods()
+        Using w = Amplification()
+            TestModel.Invoke(w, "周期T表示ToolStripMenuItem_Click", w, EventArgs.Empty)
+            Dim peaks = CType(TestModel.Field(w, "DT増幅比_ピーク値"), DataTable).AsEnumerable().Select(Function(r) r("ピークTorf")).
+                Where(Function(t) Not IsDBNull(t) AndAlso CDbl(t) >= 0).Select(Function(t) CDbl(t)).ToArray()
+            ' The axis range changes with T, and so does the number of peaks found in it.
+            Assert.Equal(peaks, w.DataGridView増幅比.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CDbl(r.Cells(2).Value)).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DirectTableFormDrawsTheLayersTableWhenItOpens()
         Dim top = TestModel.Loaded("非線形(土研式モデル,洪積粘土)")
         top.DS1.DTGrand(0)("モデル") = "非線形(直接表指定)" : top.DS1.DTGrand(0)("モデルID") = 10
