@@ -458,10 +458,12 @@ Partial Public Class 地盤入力
             Next
 
             Dim PasteStr As New StringBuilder()
-            ' Example: cells (row 1, col 2) and (row 2, col 4) give 2 rows by 3 columns,
+            ' Example: cells (row 1, col 2) and (row 2, col 4) of visible columns 2 to 4 give 2 rows by 3 columns,
             ' "v<TAB><TAB>" CR "<TAB><TAB>v".
             For r As Integer = r1 To r2
                 For c As Integer = c1 To c2
+                    ' The paste fills visible columns only, so hidden columns give no field.
+                    If Not DGV地盤データ.Columns(c).Visible Then Continue For
                     Dim rows() As DataRow = dtSel.Select($"row = {r} AND col = {c}")
                     If rows.Length > 0 Then
                         PasteStr.Append(rows(0)("val").ToString())

@@ -91,6 +91,24 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub LayerCopiedFromItsNumberCellPastesIntoTheSameColumnsOfAnotherRow()
+        TestModel.Loaded().DS1.DTGrand設定(0)("RB_Vs") = 4   ' Vs entered directly
+        Using g As New 地盤入力()
+            TestModel.Invoke(g, "地盤入力_Load", g, EventArgs.Empty)
+            g.GetType().GetField("isEventEnabled", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(g, True)   ' set by Shown
+            Dim d = g.DGV地盤データ
+            ' A right click on 層No selects the row's visible cells; hidden columns lie between them.
+            For Each r In {0, 3}
+                TestModel.Invoke(g, "DGV地盤データ_CellMouseDown", d, New DataGridViewCellMouseEventArgs(0, r, 0, 0, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0)))
+                TestModel.Invoke(g, If(r = 0, "クリップボードコピー", "クリップボード貼り付け"))
+            Next
+            For Each column In {"深度", "単重", "Vs", "モデル"}
+                Assert.Equal(d(column, 0).Value.ToString(), d(column, 3).Value.ToString())
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub VsFromNBy道示FollowsClayOrSand()
         TestModel.Loaded()   ' RB_Vs 1: 道示
         Using g As New 地盤入力()
